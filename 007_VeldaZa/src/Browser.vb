@@ -1,0 +1,16 @@
+''' <summary>
+''' Form holding an embedded web browser control docked to fill it.
+''' </summary>
+Public Class Browser
+
+    Public Sub New()
+        MyBase.New()
+
+        'This call is required by the Windows Form Designer.
+        InitializeComponent()
+
+        'Add any initialization after the InitializeComponent() call
+
+    End Sub
+
+End Class

@@ -1,0 +1,60 @@
+Partial Class MainForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ShadowButtonSelMargineOff As NineRays.Windows.Forms.Magnetic.ShadowButton
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents ToolBarButton9 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ShadowButtonIndMargineOn As NineRays.Windows.Forms.Magnetic.ShadowButton
+    Friend WithEvents ShadowButtonIndMargineOff As NineRays.Windows.Forms.Magnetic.ShadowButton
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents ToolBarButton8 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents MagneticPanel1 As NineRays.Windows.Forms.Magnetic.MagneticPanel
+    Friend WithEvents FontComboBox1 As Syncfusion.Windows.Forms.Tools.FontComboBox
+    Friend WithEvents MagneticPanelImeMode As NineRays.Windows.Forms.Magnetic.MagneticPanel
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents MenuItem157 As System.Windows.Forms.MenuItem
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents Shape3DButtonNoControl As NineRays.Windows.Forms.Magnetic.Shape3DButton
+    Friend WithEvents Shape3DButtonAlphaFull As NineRays.Windows.Forms.Magnetic.Shape3DButton
+    Friend WithEvents ButtonOpenAssembles As NineRays.Windows.Forms.Magnetic.Shape3DButton
+    Friend WithEvents Shape3DButtonAlpha As NineRays.Windows.Forms.Magnetic.Shape3DButton
+    Friend WithEvents Shape3DButtonHangul As NineRays.Windows.Forms.Magnetic.Shape3DButton
+    Friend WithEvents Shape3DButtonHangulFull As NineRays.Windows.Forms.Magnetic.Shape3DButton
+    Friend WithEvents ButtonAssemblyInfo As NineRays.Windows.Forms.Magnetic.Shape3DButton
+    Friend WithEvents Shape3DButtonKatakanaHalf As NineRays.Windows.Forms.Magnetic.Shape3DButton
+    Friend WithEvents Shape3DButtonKatakana As NineRays.Windows.Forms.Magnetic.Shape3DButton
+    Friend WithEvents Shape3DButtonImeModeOn As NineRays.Windows.Forms.Magnetic.Shape3DButton
+    Friend WithEvents Shape3DButtonHiragana As NineRays.Windows.Forms.Magnetic.Shape3DButton
+    Friend WithEvents ButtonAssemblyClear As NineRays.Windows.Forms.Magnetic.Shape3DButton
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents UltraTreeCode As Infragistics.Win.UltraWinTree.UltraTree
+    Friend WithEvents GroupBarControls As Syncfusion.Windows.Forms.Tools.GroupBar
+    Friend WithEvents lbNamespaces As System.Windows.Forms.ListBox
+    Friend WithEvents GroupBarItemHTML As Syncfusion.Windows.Forms.Tools.GroupBarItem
+    Friend WithEvents GroupBarItemASP As Syncfusion.Windows.Forms.Tools.GroupBarItem
+    Friend WithEvents GroupBarItemVBNet As Syncfusion.Windows.Forms.Tools.GroupBarItem
+    Friend WithEvents tvInternals As System.Windows.Forms.TreeView
+    Friend WithEvents GroupBarItemCSharp As Syncfusion.Windows.Forms.Tools.GroupBarItem
+    Friend WithEvents GroupViewHTMLControls As Syncfusion.Windows.Forms.Tools.GroupView
+    Friend WithEvents GroupViewASPControls As Syncfusion.Windows.Forms.Tools.GroupView
+    Friend WithEvents GroupViewVBNet As Syncfusion.Windows.Forms.Tools.GroupView
+    Friend WithEvents PanelAssemblies As System.Windows.Forms.Panel
+    Friend WithEvents GroupViewCSharp As Syncfusion.Windows.Forms.Tools.GroupView
+    Friend WithEvents LicXLicenseComponent1 As licX.LicXLicenseComponent
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents XpTaskPage6 As Syncfusion.Windows.Forms.Tools.XPTaskPage
+    Friend WithEvents Shape3DButtonEnableScope As NineRays.Windows.Forms.Magnetic.Shape3DButton
+    Friend WithEvents Shape3DButtonDisableScope As NineRays.Windows.Forms.Magnetic.Shape3DButton
+    Friend WithEvents CommandBarController1 As Syncfusion.Windows.Forms.Tools.CommandBarController
+    Friend WithEvents MenuItem183 As System.Windows.Forms.MenuItem
+    Friend WithEvents ToolBarButtonStanNew As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButtonStanOpen As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButtonStanSave As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButton13 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents MenuItem182 As System.Windows.Forms.MenuItem
+    Friend WithEvents ToolBarButtonStanCut As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButtonStanCopy As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButtonStanPaste As System.Windows.Forms.ToolBarButton
+    Friend WithEvents MenuItem181 As System.Windows.Forms.MenuItem
+
+End Class
