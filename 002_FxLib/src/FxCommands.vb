@@ -25,8 +25,8 @@ Public Module FxCommands
 
         Dim lcFileSkeleton As String
         Dim lcPath As String
-        lcFileSkeleton = cFileSkeleton.Substring(1, InStrRevN("\", cFileSkeleton))
-        lcPath = cFileSkeleton.Substring(InStrRevN("\", cFileSkeleton) + 1)
+        lcFileSkeleton = cFileSkeleton.Substring(0, InStrRevN("\", cFileSkeleton))
+        lcPath = cFileSkeleton.Substring(InStrRevN("\", cFileSkeleton))
 
         Return Directory.GetFiles(lcFileSkeleton, lcPath)
     End Function

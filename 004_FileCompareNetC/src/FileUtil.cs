@@ -290,14 +290,14 @@ namespace FileCompareNetC
 		}
 
 		/// <summary>
-		/// eBackupSameFolder renames an existing target to name + ".BAK" through the shell,
+		/// eAddBakExtension renames an existing target to name + ".BAK" through the shell,
 		/// deleting any older .BAK first. Any other non-none option moves it into a Backup
 		/// subfolder, replacing an earlier backup of the same name. Example: target C:\Out\ and
 		/// source D:\a.txt give C:\Out\a.txt.BAK or C:\Out\Backup\a.txt.
 		/// </summary>
 		private static void DoFileReplaceOption(string[] fileList, string targetDir, int replaceOption)
 		{
-			if(replaceOption == UserOptions.BackupOption.eBackupNone)
+			if(replaceOption == UserOptions.eBackupReplaced.eNever)
 				return;
 			FileInfo fileInfo;
 			string   backupFilePath;
@@ -307,7 +307,7 @@ namespace FileCompareNetC
 				fileInfo = new FileInfo(targetDir + GetFileNameFromPath(fileList[i]));
 				if(fileInfo.Exists)
 				{
-					if(replaceOption == UserOptions.BackupOption.eBackupSameFolder)
+					if(replaceOption == UserOptions.eBackupReplaced.eAddBakExtension)
 					{
 						backupFilePath = fileInfo.FullName + ".BAK";
 						if(File.Exists(backupFilePath))
