@@ -17,8 +17,6 @@ Imports Compona.RapidSpellDict
 Imports JSParser
 Imports System.Data.SqlClient
 Imports Keyoti.RapidSpell
-Imports Interop.DHTMLEDLib
-Imports Interop.RepositoryTypeLib
 Imports Microsoft.JScript
 Imports Compona.XmlView.Base
 Imports System.Data.OleDb

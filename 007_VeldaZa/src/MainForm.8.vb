@@ -22,7 +22,6 @@ Imports VeldaZa.MainForm
 Imports System.Resources.ResourceManager
 Imports System.Resources.ResourceReader
 Imports System.Resources.ResourceWriter
-Imports System.Resources.IResourceReader
 Imports VeldaZa.FlyOut
 Imports Microsoft.Win32.Registry
 
