@@ -1072,7 +1072,7 @@ namespace DHTMLEDLib {
         /// instance's finalizer so that logic does not run a second time.
         /// </summary>
         public void Dispose() {
-            this.Finalize();
+            this.UnadviseAll();
             System.GC.SuppressFinalize(this);
         }
     }

@@ -1181,11 +1181,11 @@ namespace DHTMLEDLib {
         }
         
         /// <summary>
-        /// Calls this object's Finalize directly, then calls SuppressFinalize so the runtime does
+        /// Runs the finalizer's cleanup (UnadviseAll) directly, then calls SuppressFinalize so the runtime does
         /// not also queue the object for finalization.
         /// </summary>
         public void Dispose() {
-            Finalize();
+            UnadviseAll();
             System.GC.SuppressFinalize(this);
         }
     }
