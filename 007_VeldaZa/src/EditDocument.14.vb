@@ -914,6 +914,35 @@ Partial Public Class EditDocument
         ' in its final place.
         SyntaxBoxControl1.AutoListVisible = True
     End Function
+    ''' <summary>
+    ''' The System sibling of FrameworkTipMicrosoft: the same list, one line per namespace and public
+    ''' type below "System", read from the framework assemblies this program runs on.
+    ''' </summary>
+    Public Function FrameworkTipSystem()
+        On Error Resume Next
+        cp = SyntaxBoxControl1.Caret.Position
+        SyntaxBoxControl1.AutoListIcons = ImageListFramework
+        SyntaxBoxControl1.AutoListClear()
+        SyntaxBoxControl1.AutoListBeginLoad()
+        Dim names As New SortedList
+        Dim asm As System.Reflection.Assembly
+        For Each asm In New System.Reflection.Assembly() {GetType(Object).Assembly, GetType(Uri).Assembly, GetType(System.Xml.XmlDocument).Assembly, GetType(System.Data.DataSet).Assembly, GetType(Color).Assembly, GetType(Form).Assembly}
+            Dim t As Type
+            For Each t In asm.GetExportedTypes()
+                If Not t.IsNested AndAlso t.FullName.StartsWith("System.") AndAlso t.Namespace.StartsWith("System") Then
+                    If t.Namespace.Length > 6 Then names(t.Namespace.Substring(6)) = 0
+                    names(t.FullName.Substring(6)) = IIf(t.IsEnum, 3, IIf(t.IsInterface, 5, IIf(t.IsValueType, 2, 1)))
+                End If
+            Next
+        Next
+        Dim entry As DictionaryEntry
+        For Each entry In names
+            SyntaxBoxControl1.AutoListAdd(CStr(entry.Key), CInt(entry.Value))
+        Next
+        SyntaxBoxControl1.AutoListEndLoad()
+        SyntaxBoxControl1.AutoListPosition = New TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
+        SyntaxBoxControl1.AutoListVisible = True
+    End Function
 #End Region
 
 

@@ -39,6 +39,10 @@ Partial Public Class EditDocument
 	''' Folder the save dialogs open in.
 	''' </summary>
 	Dim CurDir As String
+	''' <summary>
+	''' Set by MainForm on a new blank document, which counts as saved until it is changed.
+	''' </summary>
+	Public TextSaved As Boolean
 
 	Friend WithEvents ProgressBarEx1 As Syncfusion.Windows.Forms.Tools.ProgressBarEx
 	Friend WithEvents SyntaxBoxControl1 As Compona.Windows.Forms.SyntaxBoxControl

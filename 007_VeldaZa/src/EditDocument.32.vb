@@ -250,6 +250,14 @@ Partial Public Class EditDocument
         End If
     End Function
 
+    ' PHP Functions
+    Public Function PHPCC()
+        ' The word typed before the underscore names the list: "mysql" opens PHPCodeComplete_mysql.
+        ' A word with no list of its own raises, and the error is skipped, so no list opens.
+        On Error Resume Next
+        CallByName(Me, "PHPCodeComplete_" & SyntaxBoxControl1.Caret.CurrentWord.Text.ToLower, CallType.Method)
+    End Function
+
     ' PHP Objects
     Public Function PHPDotCC()
         ' Each test is a case-insensitive "ends with" match, so a current word such as

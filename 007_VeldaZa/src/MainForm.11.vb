@@ -542,3 +542,63 @@ Partial Public Class MainForm
 #End Region
 
 End Class
+
+''' <summary>
+''' The items of GroupViewHTMLControls, in the order they stand in the group view, so SelectedItem
+''' compares with these values.
+''' </summary>
+Public Enum Containers
+    LABEL
+    TEXTBOX
+    TEXTAREA
+    PASSWORD
+    BUTTON
+    SUBMIT
+    RESET
+    CHECKBOX
+    RADIO
+    DROPDOWN
+    LISTBOX
+    FILE
+    FIELDSET
+    LINK
+    ANCHOR
+    IMAGE
+    TABLE
+    FORM
+    HR
+    BR
+    DIV
+    DHTML_EDITOR
+    IFRAME
+End Enum
+
+''' <summary>
+''' The items of GroupViewASPControls, in the order they stand in the group view.
+''' </summary>
+Public Enum ASPControls
+    LABEL
+    LITERAL
+    TEXTBOX
+    HYPERLINK
+    CHECKBOX
+    MULTI_CHECKBOX
+    RADIO
+    MULTI_RADIO
+    DROPDOWN
+    LISTBOX
+    BUTTON
+    LINKBUTTON
+    IMAGEBUTTON
+    IMAGE
+    PANEL
+    PLACEHOLDER
+    TABLE
+    CALENDAR
+    MXDATAGRID
+    DATAGRID
+    DATALIST
+    REPEATER
+    VALIDATIONSUMMARY
+    XML
+End Enum

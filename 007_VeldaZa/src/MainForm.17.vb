@@ -647,4 +647,20 @@ Partial Public Class MainForm
         TreeCode()
     End Sub
 
+    ''' <summary>
+    ''' Inserts the code held in the Tag of the code tree's active node at the caret of the active
+    ''' document, in one undo step, as ListSymbols does for a symbol.
+    ''' </summary>
+    Public Function TreeCode()
+        On Error Resume Next
+        ActiveDoc = ActiveMdiChild
+        cp = ActiveDoc.SyntaxBoxControl1.Caret.Position
+        If UltraTreeCode.ActiveNode.Tag Is Nothing Then Exit Function
+        ActiveDoc.SyntaxBoxControl1.Document.StartUndoCapture()
+        ActiveDoc.SyntaxBoxControl1.Document.InsertText(CStr(UltraTreeCode.ActiveNode.Tag), cp.X, cp.Y, True)
+        ActiveDoc.SyntaxBoxControl1.Caret.MoveEnd(False)
+        ActiveDoc.SyntaxBoxControl1.Focus()
+        ActiveDoc.SyntaxBoxControl1.Document.EndUndoCapture()
+    End Function
+
 End Class

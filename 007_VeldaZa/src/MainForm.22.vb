@@ -357,4 +357,36 @@ Partial Public Class MainForm
         NetFramework()
     End Sub
 
+    ''' <summary>
+    ''' Loads the namespaces of the .NET Framework this program runs on into the active document's
+    ''' completion list.
+    ''' </summary>
+    Function NetFramework()
+        On Error Resume Next
+        ActiveDoc = ActiveMdiChild
+        cp = ActiveDoc.SyntaxBoxControl1.Caret.Position
+
+        If ActiveMdiChild Is ActiveDoc Then
+            Dim names As New SortedList
+            Dim asm As System.Reflection.Assembly
+            For Each asm In New System.Reflection.Assembly() {GetType(Object).Assembly, GetType(Uri).Assembly, GetType(System.Xml.XmlDocument).Assembly, GetType(System.Data.DataSet).Assembly, GetType(Color).Assembly, GetType(Form).Assembly, GetType(Microsoft.VisualBasic.Interaction).Assembly}
+                Dim t As Type
+                For Each t In asm.GetExportedTypes()
+                    If Not t.Namespace Is Nothing Then names(t.Namespace) = 0
+                Next
+            Next
+            ActiveDoc.SyntaxBoxControl1.AutoListIcons = ImageListFramework
+            ActiveDoc.SyntaxBoxControl1.AutoListClear()
+            ActiveDoc.SyntaxBoxControl1.AutoListBeginLoad()
+            Dim entry As DictionaryEntry
+            For Each entry In names
+                ActiveDoc.SyntaxBoxControl1.AutoListAdd(CStr(entry.Key), 0)
+            Next
+            ActiveDoc.SyntaxBoxControl1.AutoListEndLoad()
+            ActiveDoc.SyntaxBoxControl1.AutoListPosition = New Compona.SourceCode.TextPoint(ActiveDoc.SyntaxBoxControl1.Caret.Position.X, _
+                                    ActiveDoc.SyntaxBoxControl1.Caret.Position.Y)
+            ActiveDoc.SyntaxBoxControl1.AutoListVisible = True
+        End If
+    End Function
+
 End Class

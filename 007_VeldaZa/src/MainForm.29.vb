@@ -337,4 +337,31 @@ Partial Public Class MainForm
         Handles ButtonCSharp.Click
         CSharpKeywords()
     End Sub
+
+    ''' <summary>
+    ''' Loads the C# keywords into the active document's completion list, as VBKeywords does for
+    ''' Visual Basic.
+    ''' </summary>
+    Public Function CSharpKeywords() As Object
+        On Error Resume Next
+        ActiveDoc = ActiveMdiChild
+        cp = ActiveDoc.SyntaxBoxControl1.Caret.Position
+
+        If ActiveMdiChild Is ActiveDoc Then
+            With ActiveDoc.SyntaxBoxControl1
+                .AutoListIcons = ImageListAuto
+                .AutoListClear()
+                .AutoListBeginLoad()
+                .AutoListAutoSelect = True
+                .AutoListSelectedText = ""
+                Dim keyword As String
+                For Each keyword In Split("abstract as base bool break byte case catch char checked class const continue decimal default delegate do double else enum event explicit extern false finally fixed float for foreach goto if implicit in int interface internal is lock long namespace new null object operator out override params private protected public readonly ref return sbyte sealed short sizeof stackalloc static string struct switch this throw true try typeof uint ulong unchecked unsafe ushort using virtual void volatile while")
+                    .AutoListAdd(keyword, keyword, "C# keyword " & keyword, 9)
+                Next
+                .AutoListEndLoad()
+                .AutoListPosition = New TextPoint(.Caret.Position.X, .Caret.Position.Y)
+                .AutoListVisible = True
+            End With
+        End If
+    End Function
 End Class
