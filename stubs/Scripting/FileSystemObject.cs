@@ -1,5 +1,6 @@
-// Stand-in for the COM Scripting runtime's FileSystemObject and File (scrrun): the same calls, done with
-// System.IO. Paths written with "\" are taken as paths with this system's separator.
+// Stand-in for the COM Scripting runtime's FileSystemObject and File: the same calls, done with System.IO.
+// Paths written with "\" are taken with this system's separator; a destination ending in a separator
+// names the folder to copy or move into.
 using System.IO;
 using System.Runtime.InteropServices;
 
@@ -15,16 +16,85 @@ namespace Scripting
     [ProgId("Scripting.FileSystemObject")]
     public class FileSystemObject
     {
-        public File GetFile(string filePath) { throw new System.NotImplementedException(); }
-        public void CopyFile(string source, string destination, bool overWriteFiles = true) { throw new System.NotImplementedException(); }
-        public void CopyFolder(string source, string destination, bool overWriteFiles = true) { throw new System.NotImplementedException(); }
-        public void CreateFolder(string path) { throw new System.NotImplementedException(); }
-        public void CreateTextFile(string fileName, bool overwrite = true, bool unicode = false) { throw new System.NotImplementedException(); }
-        public void DeleteFile(string fileSpec, bool force = false) { throw new System.NotImplementedException(); }
-        public void DeleteFolder(string folderSpec, bool force = false) { throw new System.NotImplementedException(); }
-        public bool FileExists(string fileSpec) { throw new System.NotImplementedException(); }
-        public bool FolderExists(string folderSpec) { throw new System.NotImplementedException(); }
-        public void MoveFile(string source, string destination) { throw new System.NotImplementedException(); }
-        public void MoveFolder(string source, string destination) { throw new System.NotImplementedException(); }
+        static string Norm(string path) { return path.Replace('\\', System.IO.Path.DirectorySeparatorChar); }
+
+        // A destination ending in a separator is the folder to put the source in, under its own name.
+        static string Target(string source, string destination)
+        {
+            string d = Norm(destination);
+            return d.EndsWith(System.IO.Path.DirectorySeparatorChar.ToString()) ? System.IO.Path.Combine(d, System.IO.Path.GetFileName(Norm(source).TrimEnd(System.IO.Path.DirectorySeparatorChar))) : d;
+        }
+
+        public File GetFile(string filePath)
+        {
+            if (!FileExists(filePath)) throw new FileNotFoundException("File not found", filePath);
+            return new File(System.IO.Path.GetFullPath(Norm(filePath)));
+        }
+
+        public bool FileExists(string fileSpec) { return System.IO.File.Exists(Norm(fileSpec)); }
+
+        public bool FolderExists(string folderSpec) { return Directory.Exists(Norm(folderSpec)); }
+
+        public void CopyFile(string source, string destination, bool overWriteFiles = true)
+        {
+            System.IO.File.Copy(Norm(source), Target(source, destination), overWriteFiles);
+        }
+
+        public void CopyFolder(string source, string destination, bool overWriteFiles = true)
+        {
+            string from = Norm(source), to = Target(source, destination);
+            if (!Directory.Exists(from)) throw new DirectoryNotFoundException("Path not found: " + source);
+            Directory.CreateDirectory(to);
+            foreach (string f in Directory.GetFiles(from))
+                System.IO.File.Copy(f, System.IO.Path.Combine(to, System.IO.Path.GetFileName(f)), overWriteFiles);
+            foreach (string d in Directory.GetDirectories(from))
+                CopyFolder(d, System.IO.Path.Combine(to, System.IO.Path.GetFileName(d)), overWriteFiles);
+        }
+
+        public void CreateFolder(string path)
+        {
+            if (Directory.Exists(Norm(path)) || System.IO.File.Exists(Norm(path))) throw new IOException("File already exists: " + path);
+            Directory.CreateDirectory(Norm(path));
+        }
+
+        // Creates an empty text file; a Unicode one starts with its byte-order mark.
+        public void CreateTextFile(string fileName, bool overwrite = true, bool unicode = false)
+        {
+            using (FileStream s = new FileStream(Norm(fileName), overwrite ? FileMode.Create : FileMode.CreateNew))
+                if (unicode) s.Write(new byte[] { 0xFF, 0xFE }, 0, 2);
+        }
+
+        // Without force a read-only file is refused.
+        public void DeleteFile(string fileSpec, bool force = false)
+        {
+            string f = Norm(fileSpec);
+            if (!System.IO.File.Exists(f)) throw new FileNotFoundException("File not found", fileSpec);
+            if ((System.IO.File.GetAttributes(f) & FileAttributes.ReadOnly) != 0)
+            {
+                if (!force) throw new System.UnauthorizedAccessException("Permission denied: " + fileSpec);
+                System.IO.File.SetAttributes(f, FileAttributes.Normal);
+            }
+            System.IO.File.Delete(f);
+        }
+
+        // Without force a folder holding a read-only file is refused.
+        public void DeleteFolder(string folderSpec, bool force = false)
+        {
+            string d = Norm(folderSpec);
+            if (!force)
+                foreach (string f in Directory.GetFiles(d, "*", SearchOption.AllDirectories))
+                    if ((System.IO.File.GetAttributes(f) & FileAttributes.ReadOnly) != 0) throw new System.UnauthorizedAccessException("Permission denied: " + f);
+            Directory.Delete(d, true);
+        }
+
+        public void MoveFile(string source, string destination)
+        {
+            System.IO.File.Move(Norm(source), Target(source, destination));
+        }
+
+        public void MoveFolder(string source, string destination)
+        {
+            Directory.Move(Norm(source), Target(source, destination));
+        }
     }
 }
