@@ -1,0 +1,45 @@
+// Stand-in for Infragistics' UltraTree (Infragistics.Win.UltraWinTree): a WinForms TreeView of
+// UltraTreeNodes; ActiveNode is the selected node, AfterSelect and DoubleClick come from the TreeView.
+using System;
+using System.Windows.Forms;
+
+namespace Infragistics.Win.UltraWinTree
+{
+    public class UltraTreeNode : TreeNode
+    {
+        public UltraTreeNode() { }
+        public UltraTreeNode(string key, string text) : base(text) { Name = key; }
+        public UltraTreeNode(string key, string text, object tag) : this(key, text) { Tag = tag; }
+    }
+
+    public class SelectEventArgs : EventArgs
+    {
+        public SelectEventArgs(UltraTreeNode node) { Node = node; }
+        public UltraTreeNode Node { get; private set; }
+    }
+
+    public class UltraTree : Control
+    {
+        private readonly TreeView tree = new TreeView { Dock = DockStyle.Fill, HideSelection = false };
+
+        public UltraTree()
+        {
+            Controls.Add(tree);
+            tree.AfterSelect += delegate { AfterSelect?.Invoke(this, new SelectEventArgs(ActiveNode)); };
+            tree.DoubleClick += delegate { OnDoubleClick(EventArgs.Empty); };
+        }
+
+        public event EventHandler<SelectEventArgs> AfterSelect;
+
+        public TreeNodeCollection Nodes { get { return tree.Nodes; } }
+
+        /// <summary>The selected node.</summary>
+        public UltraTreeNode ActiveNode
+        {
+            get { return tree.SelectedNode as UltraTreeNode; }
+            set { tree.SelectedNode = value; }
+        }
+
+        public void ExpandAll() { tree.ExpandAll(); }
+    }
+}

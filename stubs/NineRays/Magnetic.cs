@@ -1,0 +1,84 @@
+// Stand-ins for NineRays' Magnetic controls (NineRays.Windows.Forms.Magnetic): Shape3DButton, ShadowButton
+// and Push3DButton are WinForms buttons (Shape and Text3D kept as plain values); MagneticPanel is a panel;
+// MagneticGroupBox a group box that folds to its title line (IsCollapsed) and unfolds to ExpandSize when
+// its title is clicked.
+using System.Drawing;
+using System.Windows.Forms;
+
+namespace NineRays.Windows.Forms.Magnetic
+{
+    public enum ShapeKinds
+    {
+        FlatPush,
+        RoundedRectangle
+    }
+
+    public enum BevelStyles
+    {
+        None = 0,
+        Raised = 1,
+        Lowered = 2
+    }
+
+    /// <summary>How a button's caption is drawn in relief.</summary>
+    public class Text3D
+    {
+        public Text3D(bool enabled, bool raised, Color darkColor, Color lightColor)
+        {
+            Enabled = enabled;
+            Raised = raised;
+            DarkColor = darkColor;
+            LightColor = lightColor;
+        }
+
+        public bool Enabled { get; private set; }
+        public bool Raised { get; private set; }
+        public Color DarkColor { get; private set; }
+        public Color LightColor { get; private set; }
+    }
+
+    public class Shape3DButton : Button
+    {
+        public ShapeKinds Shape { get; set; } = ShapeKinds.RoundedRectangle;
+        public Text3D Text3D { get; set; }
+    }
+
+    public class ShadowButton : Button
+    {
+    }
+
+    public class Push3DButton : Button
+    {
+    }
+
+    public class MagneticPanel : Panel
+    {
+    }
+
+    public class MagneticGroupBox : GroupBox
+    {
+        private const int TitleHeight = 17;
+        private bool isCollapsed;
+
+        public BevelStyles BevelStyle { get; set; }
+        public BorderStyle BorderStyle { get; set; }
+        /// <summary>The box's size when unfolded.</summary>
+        public Size ExpandSize { get; set; }
+
+        public bool IsCollapsed
+        {
+            get { return isCollapsed; }
+            set
+            {
+                isCollapsed = value;
+                Size = value ? new Size(Width, TitleHeight) : (ExpandSize.IsEmpty ? Size : ExpandSize);
+            }
+        }
+
+        protected override void OnMouseClick(MouseEventArgs e)
+        {
+            base.OnMouseClick(e);
+            if (e.Y < TitleHeight) IsCollapsed = !IsCollapsed;
+        }
+    }
+}
