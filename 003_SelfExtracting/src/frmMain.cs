@@ -96,7 +96,7 @@ namespace SelfExtracting
 			string sTmp;
 			if (fileListBox1.SelectedIndex < 0) return;
 			sTmp = fileListBox1.Path;
-			if (!sTmp.EndsWith("\\")) sTmp += "\\";
+			if (!sTmp.EndsWith(Path.DirectorySeparatorChar.ToString())) sTmp += Path.DirectorySeparatorChar;
 			lstFileList.Items.Add(sTmp + fileListBox1.SelectedItem.ToString());
 
 		}
@@ -124,7 +124,7 @@ namespace SelfExtracting
 				for (int i = 1; i <= iNoItems ; i++)
 				{
 					sFileName = lstFileList.Items[i-1].ToString();
-					iPos = sFileName.LastIndexOf("\\");
+					iPos = sFileName.LastIndexOf(Path.DirectorySeparatorChar);
 					sFileName = sFileName.Substring(iPos+1,sFileName.Length - (iPos+1));
 					lblMessages.Text = "Processing " + sFileName + " - " + lstFileList.Items[i-1].ToString();
 
@@ -156,7 +156,7 @@ namespace SelfExtracting
 					oWriter.WriteEndElement();
 				}
 				if (txtCommand.Text.Length > 0){
-					oWriter.WriteStartElement("Execute Command");
+					oWriter.WriteStartElement("ExecuteCommand");
                     oWriter.WriteString(txtCommand.Text);
 					oWriter.WriteEndElement();
 				}
@@ -186,7 +186,7 @@ namespace SelfExtracting
 			if (openFileDialog1.FileName.Length == 0) return;
 
 			string sExtractFolder;
-			sExtractFolder = GetAppPath(false,openFileDialog1.FileName) + "extracted\\";
+			sExtractFolder = GetAppPath(false,openFileDialog1.FileName) + "extracted" + Path.DirectorySeparatorChar;
 			System.IO.Directory.CreateDirectory(sExtractFolder);
 			string sFile = openFileDialog1.FileName;
 			lblMessages.Text = "Openning XML File";
@@ -234,7 +234,7 @@ namespace SelfExtracting
 
 			private bool IsInsideFolder(string folder, string path){
 				string sBase = Path.GetFullPath(folder);
-				if (!sBase.EndsWith("\\")) sBase += "\\";
+				if (!sBase.EndsWith(Path.DirectorySeparatorChar.ToString())) sBase += Path.DirectorySeparatorChar;
 				string sFull = Path.GetFullPath(path);
 				return sFull.Length > sBase.Length && sFull.StartsWith(sBase, StringComparison.OrdinalIgnoreCase);
 			}
@@ -242,7 +242,7 @@ namespace SelfExtracting
 			private string GetAppPath(bool RemoveTrailingSlash,string appPath){
 				if (appPath.Length == 0)
 					appPath = System.Reflection.Assembly.GetExecutingAssembly().Location;
-				int iPos = appPath.LastIndexOf("\\");
+				int iPos = appPath.LastIndexOf(Path.DirectorySeparatorChar);
         		if (RemoveTrailingSlash)
 					return appPath.Remove(iPos,appPath.Length-iPos);
 				else
