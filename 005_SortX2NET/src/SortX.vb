@@ -18,6 +18,16 @@
     ''' </summary>
     Public SXThread As cProcess
     Private ErrRoutine As String
+    Private m_lMaxRecLen As Integer
+    Private m_lMinRecLen As Integer
+    Private m_lBufferSize As Integer
+    Private m_lFixedRecordLength As Integer
+    Private m_sCriteria As String
+    Private m_sFileIn As String
+    Private m_sFileOut As String
+    Private m_sMessages As String
+    Private m_bShowProgress As Boolean
+    Private m_bDebug As Boolean
 
     ''' <summary>
     ''' Execute compares the values from 100 to 108 and 999 with the return code of
@@ -230,7 +240,7 @@
 
         ' The same file number is reused for the output file once this one has been closed.
         tmpInFileNum = FreeFile()
-        FileOpen(tmpInFileNum, "c:\sortxtemparray.tmp", OpenMode.Output)
+        FileOpen(tmpInFileNum, Path.GetTempPath() & "sortxtemparray.tmp", OpenMode.Output)
         ' WriteLine puts string values in double quotes. Each record in the temporary file
         ' therefore begins with a quote character, and column positions in the key definitions
         ' count it.
@@ -243,9 +253,9 @@
         ' setting stays 0 on the instance after the call returns.
         Me.FixedRecordLength = 0
 
-        ExecuteArray = Execute("c:\sortxtemparray.tmp", "c:\sortxtemparrayout.tmp")
+        ExecuteArray = Execute(Path.GetTempPath() & "sortxtemparray.tmp", Path.GetTempPath() & "sortxtemparrayout.tmp")
 
-        FileOpen(tmpInFileNum, "c:\sortxtemparrayout.tmp", OpenMode.Input)
+        FileOpen(tmpInFileNum, Path.GetTempPath() & "sortxtemparrayout.tmp", OpenMode.Input)
         i = 1
         Do While Not EOF(tmpInFileNum)
             ' Input removes the quotes that WriteLine added. The loop runs until end of file, so
