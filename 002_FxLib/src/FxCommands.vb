@@ -60,7 +60,7 @@ Public Module FxCommands
         End While
 
 
-        ReDim aArray(lnCount)
+        ReDim aArray(lnCount - 1)
         lnCount = 0
 
         ' The same enumerator is rewound and walked again, so the second pass visits the
@@ -104,7 +104,7 @@ Public Module FxCommands
         Dim lnCount As Integer
         loFonts = loInstalledFonts.Families
 
-        ReDim aArray(loFonts.Length)
+        ReDim aArray(loFonts.Length - 1)
         ' SetValue writes each family name boxed as Object into the String array, one slot per
         ' family index.
         For lnCount = 0 To loFonts.Length - 1
@@ -438,47 +438,28 @@ Public Module FxCommands
 
 #Region "DISK"
     ''' <summary>
-    ''' Asks WMI's Win32_LogicalDisk for the drive named like "C:" and returns its Size when
+    ''' Looks through DriveInfo.GetDrives for the drive named like "C:" and returns its Size when
     ''' tnType is 1, or its FreeSpace for any other tnType. The result is -1 when no disk
     ''' matches.
     ''' </summary>
     Public Function DiskSpace(ByVal tcDrive As String, ByVal tnType As Integer) As Long
 
-        Dim current As System.Management.ManagementObject
-        Dim drives As System.Management.ManagementClass
-        Dim instances As System.Management.ManagementObjectCollection
         Dim res As Long = (-1)
         Dim llRes As Boolean = False
-        Dim total As String = "-1"
-        Dim free As String = "-1"
         ' GetDrive turns inputs like "c:\temp" into "C:", the upper-case form that
-        ' Win32_LogicalDisk uses in its Name property.
-        tcDrive = GetDrive(tcDrive.Trim).ToUpper
+        ' drive names are compared in.
+        If tcDrive.Trim.Length > 0 Then tcDrive = GetDrive(tcDrive.Trim).ToUpper
 
-        drives = New System.Management.ManagementClass("Win32_LogicalDisk")
-        instances = drives.GetInstances
-
-        For Each current In instances
-            ' When the normalized drive text is empty, the first disk whose DriveType reads 3
-            ' is taken; otherwise the disk is matched by its exact Name.
-            llRes = (tcDrive.Trim.Length = 0 And current("DriveType").ToString = "3")
-            If Not llRes Then llRes = (current("Name").ToString = tcDrive)
+        For Each current As DriveInfo In DriveInfo.GetDrives()
+            ' When the normalized drive text is empty, the first fixed disk is taken;
+            ' otherwise the disk is matched by its normalized Name.
+            llRes = (tcDrive.Trim.Length = 0 And current.DriveType = System.IO.DriveType.Fixed)
+            If Not llRes Then llRes = (GetDrive(current.Name).ToUpper = tcDrive)
             If llRes Then
-                Dim children As System.Management.PropertyDataCollection = current.Properties
-
-                For Each child As System.Management.PropertyData In children
-
-                    If child.Name = "Size" Then total = current(child.Name).ToString
-                    If child.Name = "FreeSpace" Then free = current(child.Name).ToString
-
-                Next
-
-                ' Size and FreeSpace arrive as text from the property loop above and are
-                ' parsed as Long byte counts.
                 If tnType = 1 Then
-                    res = Long.Parse(total)
+                    res = current.TotalSize
                 Else
-                    res = Long.Parse(free)
+                    res = current.TotalFreeSpace
                 End If
                 ' Only the first matching disk is used.
                 Exit For
@@ -509,25 +490,18 @@ Public Module FxCommands
     End Function
 
     ''' <summary>
-    ''' Runs a WQL query for the disk with the normalized name and returns its numeric
-    ''' DriveType, or -1 when the query returns no row.
+    ''' Looks for the disk with the normalized name and returns its numeric DriveType (3 for a
+    ''' fixed disk), or -1 when no disk has that name.
     ''' </summary>
     Public Function DriveType(ByVal tcDrive As String) As Integer
 
-        Dim searcher As System.Management.ManagementObjectSearcher
-        Dim Query As System.Management.SelectQuery
-        Dim loItem As System.Management.ManagementBaseObject
         Dim res As Integer = (-1)
 
         tcDrive = GetDrive(tcDrive.Trim).ToUpper
 
-        ' The drive letter is placed inside double quotes in the WQL WHERE clause; GetDrive
-        ' has already reduced it to a form like "C:".
-        Query = New System.Management.SelectQuery("SELECT Name, DriveType, FreeSpace FROM Win32_LogicalDisk where Name = """ + tcDrive + """")
-        searcher = New System.Management.ManagementObjectSearcher(Query)
-
-        For Each loItem In searcher.Get
-            res = Int32.Parse(loItem("DriveType").ToString())
+        ' GetDrive has already reduced the drive to a form like "C:".
+        For Each loItem As DriveInfo In DriveInfo.GetDrives()
+            If GetDrive(loItem.Name).ToUpper = tcDrive Then res = loItem.DriveType
         Next
 
         Return res
@@ -629,29 +603,29 @@ Public Module FxCommands
 #Region "FilePicker"
 
     ''' <summary>
-    ''' Derives from FolderNameEditor only to reach its nested FolderBrowser class, which is
-    ''' protected and so can be created only from inside a subclass.
+    ''' Derives from FolderNameEditor, whose nested FolderBrowser Mono lacks, so the folder is
+    ''' picked with the FolderBrowserDialog of Windows Forms.
     ''' </summary>
     Private Class GetDirBrowser
         Inherits FolderNameEditor
 
 
-        Private fBrowser As FolderNameEditor.FolderBrowser
+        Private fBrowser As FolderBrowserDialog
 
         Sub New()
-            fBrowser = New FolderNameEditor.FolderBrowser
+            fBrowser = New FolderBrowserDialog
 
         End Sub
 
         ''' <summary>
         ''' Shows the folder browser modally with the given description text and returns its
-        ''' DirectoryPath; the dialog result is not inspected here.
+        ''' SelectedPath; the dialog result is not inspected here.
         ''' </summary>
         Function ShowIt(ByVal textdescription As String) As String
             fBrowser.Description = textdescription
             fBrowser.ShowDialog()
 
-            Return fBrowser.DirectoryPath
+            Return fBrowser.SelectedPath
         End Function
 
     End Class
@@ -1144,8 +1118,9 @@ Public Module FxCommands
 
         lnBeginPosition = InStrN(" ", cString, nWordPosition - 1)
         lnEndPosition = InStrN(" ", cString, nWordPosition)
+        If lnEndPosition = 0 Then lnEndPosition = cString.Length + 1
 
-        Return cString.Substring(lnBeginPosition + 1, lnEndPosition - 1 - lnBeginPosition)
+        Return cString.Substring(lnBeginPosition, lnEndPosition - 1 - lnBeginPosition)
 
     End Function
 
@@ -1467,9 +1442,10 @@ Public Module FxCommands
             cEndDelim = cEndDelim.ToLower
         End If
 
-        ' InStrN gives a 1-based position, which is also the 0-based index just after the
-        ' delimiter's first character; the end search starts one character after that.
+        ' InStrN gives a 1-based position; plus the delimiter's length less one, that is the
+        ' 0-based index just after the delimiter; the end search starts one character after that.
         lnFirstDelim = InStrN(cBeginDelim, cSearchExpression, nBeginOccurence)
+        If lnFirstDelim > 0 Then lnFirstDelim += cBeginDelim.Length - 1
         lnSecondDelim = cSearchExpression.IndexOf(cEndDelim, lnFirstDelim + 1)
 
 
@@ -1487,9 +1463,10 @@ Public Module FxCommands
 
         Dim lnOccurence As Integer
 
-        ' The 1-based position of a one-character delimiter is the 0-based index just after
-        ' it, so ("key=value", "=") gives "value".
+        ' The 1-based position plus the delimiter's length less one is the 0-based index just
+        ' after it, so ("key=value", "=") gives "value".
         lnOccurence = InStrN(cBeginDelim, cSearchExpression)
+        If lnOccurence > 0 Then lnOccurence += cBeginDelim.Length - 1
 
         ' When the delimiter is absent, InStrN gives 0 and the whole string is returned.
         Return cSearchExpression.Substring(lnOccurence)
@@ -1585,7 +1562,6 @@ Public Module FxCommands
     Public Function ReplaceString(ByVal cSearchIn As String, ByVal cSearchFor As String, ByVal cReplaceWith As String) As String
 
         Dim sbrSearchIn As System.Text.StringBuilder = New System.Text.StringBuilder(cSearchIn)
-        sbrSearchIn.Replace(cSearchFor, cReplaceWith)
         Return sbrSearchIn.Replace(cSearchFor, cReplaceWith).ToString
 
     End Function
@@ -1593,7 +1569,6 @@ Public Module FxCommands
     Public Function ReplaceString(ByVal cSearchIn As String, ByVal cSearchFor As String, ByVal cReplaceWith As String, ByVal nStartoccurence As Integer, ByVal nCount As Integer) As String
 
         Dim sbrSearchIn As System.Text.StringBuilder = New System.Text.StringBuilder(cSearchIn)
-        sbrSearchIn.Replace(cSearchFor, cReplaceWith)
         Return sbrSearchIn.Replace(cSearchFor, cReplaceWith, nStartoccurence, nCount).ToString
 
     End Function
