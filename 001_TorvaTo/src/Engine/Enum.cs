@@ -50,6 +50,20 @@ namespace TorvaTo.Engine
 
 		Error3000				=	3000,
 
-		Error9999				=	9999
+		Error9999				=	9999,
+
+		// The codes the host, the engine and the transformer throw by name
+		FileNotFound			=	1101,
+		UnknownExt				=	1102,
+		UnknownSwitch			=	1103,
+		INVALIDOUTDIR			=	1104,
+		UNKNOWNASSEMBLY			=	1105,
+		INVENTRYTYPE			=	1106,
+		INVENTRYMETHOD			=	1107,
+		NULLARGS				=	1108,
+		UNKNOWNFILE				=	1109,
+		RESOURCE				=	1110,
+		CONVERT					=	1111,
+		GENERATED				=	3001
 	}
 }

@@ -294,6 +294,7 @@ namespace TorvaTo.Engine
 				// CompilerOptions from scratch but adds to the existing reference list. Calling
 				// this method again therefore replaces the switches while references pile up.
 				case ScriptLanguage.JScript:
+					InitJS();
 					cmpp.GenerateExecutable = true;
 
 					// print something to command line
@@ -324,6 +325,7 @@ namespace TorvaTo.Engine
 
 				// /optionexplicit- lets Visual Basic scripts use variables they never declare.
 				case ScriptLanguage.VisualBasic:
+					icc = (new Microsoft.VisualBasic.VBCodeProvider()).CreateCompiler();
 					cmpp.GenerateExecutable = false;
 
 					// do not print anything to command line
@@ -346,6 +348,7 @@ namespace TorvaTo.Engine
 				// C# needs no extra switches; setting CompilerOptions to null also removes
 				// switches left by an earlier call.
 				case ScriptLanguage.CSharp:
+					icc = (new Microsoft.CSharp.CSharpCodeProvider()).CreateCompiler();
 					cmpp.GenerateExecutable = false;
 
 					// do not print anything to command line
@@ -366,6 +369,7 @@ namespace TorvaTo.Engine
 				// The entry type is not set here, so it keeps what Init chose: the EntryType
 				// option or Script. The default method name is lowercase main.
 				case ScriptLanguage.VJSharp:
+					InitVJ();
 					cmpp.GenerateExecutable = false;
 
 					// do not print anything to command line
@@ -381,6 +385,34 @@ namespace TorvaTo.Engine
 					break;
 
 			}
+		}
+
+		/// <summary>
+		/// Compiles the script into the output folder, named after the script file. A build there
+		/// that is newer than the script is used again unless the Compile option forces a new one.
+		/// Compiler errors, and with the Verbose option the warnings too, end in a CompilerError.
+		/// </summary>
+		public void Compile(ScriptSource script)
+		{
+			ConfigureLanguage(script.Language);
+			cmpp.OutputAssembly = Path.Combine(strOutputDir, Path.GetFileNameWithoutExtension(script.Path) + (cmpp.GenerateExecutable ? ".exe" : ".dll"));
+			success = !HostOptions.HasFlag(CommandOptions.Compile) && File.Exists(cmpp.OutputAssembly)
+				&& File.GetLastWriteTime(cmpp.OutputAssembly) > script.LastModified;
+			if (success)
+				return;
+
+			CompilerResults cr = icc.CompileAssemblyFromSource(cmpp, script.Source);
+			StringBuilder sb = new StringBuilder();
+			foreach (CompilerError ce in cr.Errors)
+			{
+				if (!ce.IsWarning || HostOptions.HasFlag(CommandOptions.Verbose))
+					sb.Append("\n" + ce.ToString());
+			}
+			success = !cr.Errors.HasErrors;
+			if (!success)
+				throw new ScriptException(ErrorCode.CompilerError, sb.ToString());
+			if (sb.Length > 0)
+				Console.WriteLine(sb.ToString().TrimStart());
 		}
 
 		/// <summary>

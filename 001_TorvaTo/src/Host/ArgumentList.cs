@@ -31,6 +31,23 @@ namespace TorvaTo.Host
 		private string[] astrArg;
 
 		/// <summary>
+		/// Creates the list of values given for an option; a switch without values keeps a null array.
+		/// </summary>
+		public ArgumentList(CommandOptions option, string[] args)
+		{
+			strOption = option;
+			astrArg = args;
+		}
+
+		/// <summary>
+		/// Gets the option the values belong to.
+		/// </summary>
+		public CommandOptions Option
+		{
+			get {return strOption;}
+		}
+
+		/// <summary>
 		/// Gets an item from the list at the specified position.
 		/// </summary>
 		public string this[int i]

@@ -45,7 +45,7 @@ namespace TorvaTo.WinHost
 			RegistryKey rKey = Registry.CurrentUser;
 			// CreateSubKey opens the key or creates it, so on a first run every GetValue below
 			// returns its second argument as the default.
-			rKey = rKey.CreateSubKey("Software\\Eldator\\FendeBex");  // open or create it
+			rKey = rKey.CreateSubKey("Software\\Eldator\\AxWscript");  // open or create it
 			// SetValue stores a bool as the string "True" or "False", and Convert.ToBoolean parses
 			// that string back.
 			cbStopSeconds.Checked = Convert.ToBoolean(rKey.GetValue("StopAfterSeconds", false));
@@ -286,7 +286,7 @@ namespace TorvaTo.WinHost
 		{
 			// save settings to registry
 			RegistryKey rKey = Registry.CurrentUser;
-			rKey = rKey.CreateSubKey("Software\\Eldator\\FendeBex");  // open or create it
+			rKey = rKey.CreateSubKey("Software\\Eldator\\AxWscript");  // open or create it
 			rKey.SetValue("StopAfterSeconds", cbStopSeconds.Checked);
 			rKey.SetValue("StopAfterSecondsValue", tbStopSecondsValue.Text);
 			rKey.SetValue("ShowNotification", cbShowNotification.Checked);
