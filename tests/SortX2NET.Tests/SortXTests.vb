@@ -101,17 +101,17 @@ Public Class SortXTests
     <Fact>
     Public Sub ErrorsAreRaisedAsTheirSxError()
         Dim sx As New SortX2NET.SortX
-        Assert.Equal(sxError.BadInputfile, ErrNumber(Sub() sx.Execute(m_In & ".missing", m_Out)))
-        Assert.Equal(sxError.ColFirstTooSmall, ErrNumber(Sub() sx.DefineMid(0, 2)))
+        Assert.Equal(CInt(sxError.BadInputfile), ErrNumber(Sub() sx.Execute(m_In & ".missing", m_Out)))
+        Assert.Equal(CInt(sxError.ColFirstTooSmall), ErrNumber(Sub() sx.DefineMid(0, 2)))
         sx.ClearDefinitions()
         File.WriteAllText(m_In, "")
-        Assert.Equal(sxError.EEmptyInputFile, ErrNumber(Sub() sx.Execute(m_In, m_Out)))
+        Assert.Equal(CInt(sxError.EEmptyInputFile), ErrNumber(Sub() sx.Execute(m_In, m_Out)))
         sx.MaxRecordLength = 10
-        Assert.Equal(sxError.ELreclTooLong, ErrNumber(Sub() Sort(sx, "short|a record of 20 bytes")))
+        Assert.Equal(CInt(sxError.ELreclTooLong), ErrNumber(Sub() Sort(sx, "short|a record of 20 bytes")))
         ' A 1 MB buffer has room for 10485 records of MinRecordLength 100.
         sx.BufferSizeMB = 1
         sx.MinRecordLength = 100
-        Assert.Equal(sxError.ELreclTooShort, ErrNumber(Sub() Sort(sx, String.Join("|", Enumerable.Repeat("a", 10486)))))
+        Assert.Equal(CInt(sxError.ELreclTooShort), ErrNumber(Sub() Sort(sx, String.Join("|", Enumerable.Repeat("a", 10486)))))
     End Sub
 
     <Fact>
