@@ -15,7 +15,7 @@ using DHTMLEDLib;
 
 namespace AxDHTMLEDLib
 {
-    public class AxDHTMLEdit : Control, ISupportInitialize
+    public class AxDHTMLEdit : UserControl, ISupportInitialize
     {
         readonly TextBox box = new TextBox { Multiline = true, ScrollBars = ScrollBars.Both, Dock = DockStyle.Fill, HideSelection = false, AcceptsTab = true };
         readonly TextBox view = new TextBox { Multiline = true, ReadOnly = true, ScrollBars = ScrollBars.Both, Dock = DockStyle.Fill, Visible = false };
@@ -92,7 +92,7 @@ namespace AxDHTMLEDLib
                 case DHTMLEDITCMDID.DECMD_SEND_TO_BACK: Layer(-1, true); break;
                 case DHTMLEDITCMDID.DECMD_FINDTEXT:
                     string what = ask ? Interaction.InputBox("Find what:", "Find", box.SelectedText) : pVar.ToString();
-                    int at = what.Length > 0 ? box.Text.IndexOf(what, box.SelectionStart + box.SelectionLength, StringComparison.CurrentCultureIgnoreCase) : -1;
+                    int at = what.Length > 0 ? box.Text.IndexOf(what, box.SelectionStart + box.SelectedText.Length, StringComparison.CurrentCultureIgnoreCase) : -1;
                     if (at >= 0) box.Select(at, what.Length);
                     break;
                 case DHTMLEDITCMDID.DECMD_CUT: box.Cut(); break;
@@ -149,7 +149,7 @@ namespace AxDHTMLEDLib
         void Put(string html)
         {
             int at = box.SelectionStart;
-            box.Text = box.Text.Remove(at, box.SelectionLength).Insert(at, html);
+            box.Text = box.Text.Remove(at, box.SelectedText.Length).Insert(at, html);
             box.Select(at, html.Length);
         }
 
@@ -213,9 +213,9 @@ namespace AxDHTMLEDLib
         {
             string t = Regex.Replace(html, @"<(script|style)\b.*?</\1\s*>", "", RegexOptions.Singleline | RegexOptions.IgnoreCase);
             t = Regex.Replace(t, @"\s+", " ");
-            t = Regex.Replace(t, @"<(br|p|div|li|tr|h\d|title)\b[^>]*>", "\r\n", RegexOptions.IgnoreCase);
+            t = Regex.Replace(t, @"</?(br|p|div|li|tr|h\d|title)\b[^>]*>", "\r\n", RegexOptions.IgnoreCase);
             t = WebUtility.HtmlDecode(Regex.Replace(t, "<[^>]*>", ""));
-            return Regex.Replace(t, @" *\r\n *", "\r\n").Trim();
+            return Regex.Replace(t, @"( *\r\n *)+", "\r\n").Trim();
         }
 
         void ISupportInitialize.BeginInit() { }

@@ -29,13 +29,14 @@ namespace Com.Keyoti.RapidSpell
         {
             words = new HashSet<string>(File.ReadAllLines(DictFilePath), StringComparer.OrdinalIgnoreCase);
             box = textBox;
+            box.HideSelection = false;
             at = 0;
             dialog = new Form { Text = "Spelling", FormBorderStyle = FormBorderStyle.FixedDialog, ClientSize = new Size(320, 84), MaximizeBox = false, MinimizeBox = false, ShowInTaskbar = false, StartPosition = FormStartPosition.CenterParent };
             dialog.Controls.Add(new Label { Text = "Not in dictionary:", Location = new Point(8, 10), AutoSize = true });
             wordBox = new TextBox { Location = new Point(8, 30), Width = 304 };
             dialog.Controls.Add(wordBox);
             AddButton("&Replace", 8, Replace);
-            AddButton("&Ignore", 88, delegate { at = box.SelectionStart + box.SelectionLength; Next(); });
+            AddButton("&Ignore", 88, delegate { at = box.SelectionStart + box.SelectedText.Length; Next(); });
             AddButton("&Close", 232, delegate { dialog.Close(); });
             dialog.FormClosed += delegate { Closed?.Invoke(this, EventArgs.Empty); };
             dialog.Show(box.FindForm());

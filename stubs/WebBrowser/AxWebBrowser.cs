@@ -12,7 +12,7 @@ using System.Windows.Forms;
 
 namespace AxSHDocVw
 {
-    public class AxWebBrowser : Control, ISupportInitialize
+    public class AxWebBrowser : UserControl, ISupportInitialize
     {
         readonly TextBox page = new TextBox { Multiline = true, ReadOnly = true, ScrollBars = ScrollBars.Both, Dock = DockStyle.Fill };
         readonly List<Uri> history = new List<Uri>();
@@ -73,9 +73,9 @@ namespace AxSHDocVw
         {
             string t = Regex.Replace(html, @"<(script|style)\b.*?</\1\s*>", "", RegexOptions.Singleline | RegexOptions.IgnoreCase);
             t = Regex.Replace(t, @"\s+", " ");
-            t = Regex.Replace(t, @"<(br|p|div|li|tr|h\d|title)\b[^>]*>", "\r\n", RegexOptions.IgnoreCase);
+            t = Regex.Replace(t, @"</?(br|p|div|li|tr|h\d|title)\b[^>]*>", "\r\n", RegexOptions.IgnoreCase);
             t = WebUtility.HtmlDecode(Regex.Replace(t, "<[^>]*>", ""));
-            return Regex.Replace(t, @" *\r\n *", "\r\n").Trim();
+            return Regex.Replace(t, @"( *\r\n *)+", "\r\n").Trim();
         }
 
         void ISupportInitialize.BeginInit() { }
