@@ -46,9 +46,11 @@ namespace Compona.SourceCode
         bool capturing;
         List<Edit> captured;
 
-        /// <summary>Raised after every change of the text; Hint is where the caret belongs after an undo or redo, else null.</summary>
+        /// <summary>Raised after every change of the text: the text from ChangeStart to ChangeOldEnd became ChangeText.
+        /// Hint is where the caret belongs after an undo or redo, else null.</summary>
         internal event EventHandler Change;
-        internal TextPoint Hint;
+        internal TextPoint ChangeStart, ChangeOldEnd, Hint;
+        internal string ChangeText;
 
         public SyntaxDocument() { }
         public SyntaxDocument(IContainer container) { container.Add(this); }
@@ -178,7 +180,7 @@ namespace Compona.SourceCode
                 }
             }
             Modified = true;
-            Hint = hint;
+            ChangeStart = a; ChangeOldEnd = b; ChangeText = string.Join("\r\n", lines); Hint = hint;
             Change?.Invoke(this, EventArgs.Empty);
             Hint = null;
         }

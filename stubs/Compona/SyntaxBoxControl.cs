@@ -22,9 +22,9 @@ namespace Compona.Windows.Forms
         bool syncing;
         int anchor = -1;        // the fixed end of a selection made by the caret's Move methods
         string findText = "";
-        readonly ListBox autoList = new ListBox { Visible = false, TabStop = false, Size = new Size(240, 150), DrawMode = DrawMode.OwnerDrawFixed, ItemHeight = 18 };
+        readonly ListBox autoList = new ListBox { Visible = false, TabStop = false, BackColor = SystemColors.Window, Size = new Size(240, 150), DrawMode = DrawMode.OwnerDrawFixed, ItemHeight = 18 };
         readonly ToolTip autoListTip = new ToolTip();
-        readonly Label infoTip = new Label { Visible = false, AutoSize = true, MaximumSize = new Size(420, 0), BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle, BackColor = SystemColors.Info, ForeColor = SystemColors.InfoText, ImageAlign = ContentAlignment.TopLeft };
+        readonly Tip infoTip = new Tip();
         TextPoint autoListPosition, infoTipPosition;
         string infoTipText = "";
         Image infoTipImage;
@@ -32,6 +32,30 @@ namespace Compona.Windows.Forms
         string fontName = "Courier New";
         float fontSize = 10;
         BorderStyle borderStyle = BorderStyle.FixedSingle;
+
+        /// <summary>The InfoTip's box: an image at the left, the text wrapped beside it.</summary>
+        class Tip : Control
+        {
+            Image image;
+            public Tip() { Visible = false; TabStop = false; BackColor = SystemColors.Info; ForeColor = SystemColors.InfoText; }
+            int TextLeft { get { return image != null ? image.Width + 8 : 4; } }
+
+            public void Set(string text, Image image)
+            {
+                this.image = image;
+                Text = text;
+                var size = TextRenderer.MeasureText(text, Font, new Size(400, 0), TextFormatFlags.WordBreak);
+                Size = new Size(TextLeft + size.Width + 6, Math.Max(size.Height, image?.Height ?? 0) + 8);
+                Invalidate();
+            }
+
+            protected override void OnPaint(PaintEventArgs e)
+            {
+                e.Graphics.DrawRectangle(SystemPens.WindowFrame, 0, 0, Width - 1, Height - 1);
+                if (image != null) e.Graphics.DrawImage(image, 4, 4, image.Width, image.Height);
+                TextRenderer.DrawText(e.Graphics, Text, Font, new Rectangle(TextLeft, 4, Width - TextLeft - 2, Height - 6), ForeColor, TextFormatFlags.WordBreak);
+            }
+        }
 
         class AutoListItem
         {
@@ -83,10 +107,28 @@ namespace Compona.Windows.Forms
 
         // ---- keeping the text box and the document in step ----
 
+        /// <summary>Shows a change made through the document (not typed here) and keeps the caret with its text.</summary>
         void Document_Change(object sender, EventArgs e)
         {
-            if (!syncing) Reload(document.Hint ?? Caret.Position);
+            if (syncing) return;
+            TextPoint c = Caret.Position, a = document.ChangeStart, b = document.ChangeOldEnd;
+            var lines = SyntaxDocument.Split(document.ChangeText);
+            var n = new TextPoint((lines.Length == 1 ? a.X : 0) + lines[lines.Length - 1].Length, a.Y + lines.Length - 1);
+            var to = document.Hint ?? (NotAfter(c, a) ? new TextPoint(c.X, c.Y) : !NotAfter(b, c) ? a
+                     : c.Y == b.Y ? new TextPoint(n.X + c.X - b.X, n.Y) : new TextPoint(c.X, c.Y + n.Y - b.Y));
+            int i0 = IndexOf(a), i1 = IndexOf(b);
+            syncing = true;
+            if (i0 == 0 && i1 >= shown.Length) base.Text = document.Text;
+            else { SelectRange(i0, i1 - i0); SelectedText = document.ChangeText; }
+            shown = base.Text;
+            syncing = false;
+            MoveTo(to, false);
         }
+
+        static bool NotAfter(TextPoint p, TextPoint q) { return p.Y < q.Y || (p.Y == q.Y && p.X <= q.X); }
+
+        /// <summary>Selects a range; the selection is collapsed first, as Mono's text box misplaces a range set over a line break otherwise.</summary>
+        void SelectRange(int start, int length) { Select(start, 0); Select(start, length); }
 
         void Reload(TextPoint caret)
         {
@@ -151,8 +193,8 @@ namespace Compona.Windows.Forms
         {
             get
             {
-                int end = SelectionStart + SelectionLength;
-                return SelectionLength > 0 && anchor == end ? SelectionStart : end;
+                int length = SelectedText.Length, end = SelectionStart + length;   // Mono miscounts SelectionLength over line breaks
+                return length > 0 && anchor == end ? SelectionStart : end;
             }
         }
 
@@ -164,8 +206,8 @@ namespace Compona.Windows.Forms
             int i = IndexOf(document.Clamp(p)), from = CaretIndex;
             if (select)
             {
-                if (SelectionLength == 0 || anchor < 0) anchor = from;
-                Select(Math.Min(anchor, i), Math.Abs(anchor - i));
+                if (SelectedText.Length == 0 || anchor < 0) anchor = from;
+                SelectRange(Math.Min(anchor, i), Math.Abs(anchor - i));
                 if (anchor == i) anchor = -1;
             }
             else { anchor = -1; Select(i, 0); }
@@ -180,8 +222,8 @@ namespace Compona.Windows.Forms
 
         public void Delete()
         {
-            if (SelectionLength == 0 && SelectionStart < TextLength)
-                Select(SelectionStart, SelectionStart + 1 < shown.Length && shown[SelectionStart] == '\r' && shown[SelectionStart + 1] == '\n' ? 2 : 1);
+            if (SelectedText.Length == 0 && SelectionStart < shown.Length)
+                SelectRange(SelectionStart, SelectionStart + 1 < shown.Length && shown[SelectionStart] == '\r' && shown[SelectionStart + 1] == '\n' ? 2 : 1);
             SelectedText = "";
         }
 
@@ -191,18 +233,18 @@ namespace Compona.Windows.Forms
         public void FindNext()
         {
             if (findText.Length == 0 && !AskFindText()) return;
-            int from = Math.Min(SelectionStart + SelectionLength, shown.Length);
+            int from = Math.Min(SelectionStart + SelectedText.Length, shown.Length);
             int i = shown.IndexOf(findText, from, StringComparison.CurrentCultureIgnoreCase);
             if (i < 0) i = shown.IndexOf(findText, 0, StringComparison.CurrentCultureIgnoreCase);
             if (i < 0) { MessageBox.Show(this, "\"" + findText + "\" was not found.", "Find"); return; }
             anchor = -1;
-            Select(i, findText.Length);
+            SelectRange(i, findText.Length);
             ScrollToCaret();
         }
 
         bool AskFindText()
         {
-            string s = Prompt("Find", "Find what:", SelectionLength > 0 ? SelectedText : findText);
+            string s = Prompt("Find", "Find what:", SelectedText.Length > 0 ? SelectedText : findText);
             if (string.IsNullOrEmpty(s)) return false;
             findText = s;
             return true;
@@ -252,7 +294,7 @@ namespace Compona.Windows.Forms
             {
                 switch (keyData)
                 {
-                    case Keys.Escape: AutoListVisible = false; return true;
+                    case Keys.Escape: AutoListVisible = false; InfoTipVisible = false; return true;
                     case Keys.Enter: case Keys.Tab: AutoListInsert(); return true;
                     case Keys.Up: case Keys.Down: case Keys.PageUp: case Keys.PageDown:
                         int step = keyData == Keys.Up ? -1 : keyData == Keys.Down ? 1 : keyData == Keys.PageUp ? -8 : 8;
@@ -261,6 +303,7 @@ namespace Compona.Windows.Forms
                         return true;
                 }
             }
+            if (keyData == Keys.Escape && infoTip.Visible) { InfoTipVisible = false; return true; }
             Keys key = keyData & Keys.KeyCode;
             bool shift = (keyData & Keys.Shift) != 0, control = (keyData & Keys.Control) != 0, alt = (keyData & Keys.Alt) != 0;
             foreach (var action in KeyboardActions.ToArray())
@@ -392,9 +435,7 @@ namespace Compona.Windows.Forms
             text = Regex.Replace(text, "<[^>]*>", "").Replace("&lt;", "<").Replace("&gt;", ">").Replace("&amp;", "&");
             text = Regex.Replace(text, " *\n[ \n]*", "\n").Trim();
             if (infoTipCount > 1) text = infoTipSelectedIndex + " of " + infoTipCount + "\n" + text;
-            infoTip.Image = infoTipImage;
-            infoTip.Padding = new Padding(infoTipImage != null ? infoTipImage.Width + 4 : 2, 2, 2, 2);
-            infoTip.Text = text;
+            infoTip.Set(text, infoTipImage);
             Place(infoTip, infoTipPosition ?? Caret.Position);
             infoTip.Visible = infoTip.Parent != null;
             infoTip.BringToFront();
@@ -533,6 +574,6 @@ namespace Compona.Windows.Forms.SyntaxBox
         }
 
         TextPoint Start { get { return box.PointOfIndex(box.SelectionStart); } }
-        TextPoint End { get { return box.PointOfIndex(box.SelectionStart + box.SelectionLength); } }
+        TextPoint End { get { return box.PointOfIndex(box.SelectionStart + box.SelectedText.Length); } }
     }
 }
