@@ -18,7 +18,10 @@ namespace licX
 
         public LicXLicenseComponent(IContainer container) { container.Add(this); }
 
+        // Never raised: no evaluation licence is granted either.
+#pragma warning disable CS0067
         public event EventHandler<EvaluationLicenseUsedEventArgs> EvaluationLicenseUsed;
+#pragma warning restore CS0067
         public event EventHandler<LicenseCheckFailedEventArgs> LicenseCheckFailed;
 
         internal void OnLicenseCheckFailed() { LicenseCheckFailed?.Invoke(this, new LicenseCheckFailedEventArgs()); }
