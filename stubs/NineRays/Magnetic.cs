@@ -1,7 +1,7 @@
 // Stand-ins for NineRays' Magnetic controls (NineRays.Windows.Forms.Magnetic): Shape3DButton, ShadowButton
 // and Push3DButton are WinForms buttons (Shape and Text3D kept as plain values); MagneticPanel is a panel;
-// MagneticGroupBox a group box that folds to its title line (IsCollapsed) and unfolds to ExpandSize when
-// its title is clicked.
+// MagneticGroupBox a group box that folds to its title line (IsCollapsed) and unfolds to the height of
+// ExpandSize when its title is clicked.
 using System.Drawing;
 using System.Windows.Forms;
 
@@ -62,7 +62,7 @@ namespace NineRays.Windows.Forms.Magnetic
 
         public BevelStyles BevelStyle { get; set; }
         public BorderStyle BorderStyle { get; set; }
-        /// <summary>The box's size when unfolded.</summary>
+        /// <summary>The box's size when unfolded (its width follows the box's anchoring).</summary>
         public Size ExpandSize { get; set; }
 
         public bool IsCollapsed
@@ -71,7 +71,8 @@ namespace NineRays.Windows.Forms.Magnetic
             set
             {
                 isCollapsed = value;
-                Size = value ? new Size(Width, TitleHeight) : (ExpandSize.IsEmpty ? Size : ExpandSize);
+                if (value) Height = TitleHeight;
+                else if (!ExpandSize.IsEmpty) Height = ExpandSize.Height;
             }
         }
 

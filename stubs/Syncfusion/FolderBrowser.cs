@@ -33,7 +33,7 @@ namespace Syncfusion.Windows.Forms
             {
                 dialog.Description = Description;
                 DialogResult result = dialog.ShowDialog(owner);
-                if (result == DialogResult.OK)
+                if (result == DialogResult.OK && dialog.SelectedPath.Length > 0)
                     FolderBrowserCallback?.Invoke(this, new FolderBrowserCallbackEventArgs(dialog.SelectedPath));
                 return result;
             }

@@ -6,7 +6,6 @@ using System;
 using System.Collections.Generic;
 using System.Collections.ObjectModel;
 using System.ComponentModel;
-using System.Drawing;
 using System.Windows.Forms;
 
 namespace Syncfusion.Windows.Forms.Tools
@@ -119,12 +118,6 @@ namespace Syncfusion.Windows.Forms.Tools
         {
             get { return list.SelectedIndex; }
             set { list.SelectedIndex = value; }
-        }
-
-        public override Color BackColor
-        {
-            get { return list.BackColor; }
-            set { list.BackColor = value; base.BackColor = value; }
         }
 
         public class GroupViewItemCollection : Collection<GroupViewItem>

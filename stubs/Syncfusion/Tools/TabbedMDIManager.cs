@@ -44,9 +44,9 @@ namespace Syncfusion.Windows.Forms.Tools
             tabs = new TabControl { Dock = DockStyle.Top, Height = 22 };
             tabs.SelectedIndexChanged += TabSelected;
             form.Controls.Add(tabs);
-            // Dock the strip just before the MDI area so it sits directly above it.
+            // Docked last of the form's bars, so it sits directly above the MDI area.
             MdiClient client = form.Controls.OfType<MdiClient>().FirstOrDefault();
-            if (client != null) form.Controls.SetChildIndex(tabs, form.Controls.GetChildIndex(client) + 1);
+            form.Controls.SetChildIndex(tabs, client != null && form.Controls.GetChildIndex(client) == 0 ? 1 : 0);
             form.MdiChildActivate += ChildActivated;
             foreach (Form child in form.MdiChildren) child.WindowState = FormWindowState.Maximized;
             Sync();

@@ -39,7 +39,7 @@ namespace Syncfusion.Windows.Forms.Tools
             if (page == null) return;
             pages.Add(page);
             page.Dock = DockStyle.Fill;
-            page.SendToBack();
+            page.BringToFront();
             picker.Items.Add(page.Text);
             page.TextChanged += delegate { picker.Items[pages.IndexOf(page)] = page.Text; };
             if (picker.SelectedIndex < 0) picker.SelectedIndex = 0;
