@@ -1,7 +1,6 @@
 // Stand-in for Infragistics' UltraColorPicker (Infragistics.Win.UltraWinEditors): a swatch with a button that
 // opens the WinForms ColorDialog; Color is the chosen colour (Empty until one is chosen), ColorHtml and
 // ColorWin32 the same colour in HTML and Win32 form.
-using System;
 using System.Drawing;
 using System.Windows.Forms;
 

@@ -37,7 +37,6 @@ namespace Infragistics.Win.UltraWinTree
         public UltraTreeNode ActiveNode
         {
             get { return tree.SelectedNode as UltraTreeNode; }
-            set { tree.SelectedNode = value; }
         }
 
         public void ExpandAll() { tree.ExpandAll(); }

@@ -51,6 +51,7 @@ namespace Syncfusion.Windows.Forms.Tools
             close.FlatAppearance.BorderSize = 0;
             close.Click += delegate { SetDockVisibility(control, false); };
             caption.Controls.Add(close);
+            control.TextChanged += delegate { caption.Text = control.Text; };
             control.Dock = DockStyle.Fill;
             frame.Controls.Add(control);
             frame.Controls.Add(caption);

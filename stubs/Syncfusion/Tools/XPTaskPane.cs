@@ -1,6 +1,5 @@
 // Stand-in for Syncfusion's XPTaskPane and XPTaskPage (Syncfusion.Windows.Forms.Tools): a pane that shows
 // one of its pages at a time, picked from a drop-down list of the pages' titles (their Text).
-using System;
 using System.Collections.Generic;
 using System.Windows.Forms;
 
@@ -22,13 +21,6 @@ namespace Syncfusion.Windows.Forms.Tools
             {
                 for (int i = 0; i < pages.Count; i++) pages[i].Visible = i == picker.SelectedIndex;
             };
-        }
-
-        /// <summary>The shown page's index.</summary>
-        public int SelectedIndex
-        {
-            get { return picker.SelectedIndex; }
-            set { picker.SelectedIndex = value; }
         }
 
         // A page added to Controls fills the pane below the list and gets an entry in the list.
