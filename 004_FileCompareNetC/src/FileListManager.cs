@@ -211,10 +211,10 @@ namespace FileCompareNetC
 		public void ToggleArchive(int listIndex)
 		{
 			string	path = this.lists[listIndex].Path;
-			// Adds a trailing backslash so each selected item's text, the file name in column 0,
+			// Adds a trailing separator so each selected item's text, the file name in column 0,
 			// can be appended as the full path.
-			if (!path.EndsWith("\\"))
-				path += "\\";
+			if (!path.EndsWith(System.IO.Path.DirectorySeparatorChar.ToString()))
+				path += System.IO.Path.DirectorySeparatorChar;
 			// Selected items are read before RefreshDir, whose redraw clears the ListView.
 			foreach (ListViewItem fnm in this.listView[listIndex].SelectedItems)
 				FileUtil.ToggleArchive(path + fnm.Text);

@@ -1,9 +1,10 @@
 /*
- * Wraps Windows shell and file APIs for the comparison tool. SHFileOperation does Recycle Bin
- * deletes and renames, SHBrowseForFolder with SHGetPathFromIDList gives a folder picker, and
- * GetDriveType classifies drive roots for the folder tree. CopyFiles first runs
+ * Wraps shell and file APIs for the comparison tool. DeleteViaRecycler and RenameViaSHFileOp
+ * delete and rename through File/Directory, SHBrowseForFolder with SHGetPathFromIDList gives an
+ * unused Windows-only folder picker, and GetDriveType classifies drive roots for the folder
+ * tree. CopyFiles first runs
  * DoFileReplaceOption to move aside target files that would be overwritten, then copies each
- * source and restores its creation time. Target directories get a trailing backslash before names
+ * source and restores its creation time. Target directories get a trailing separator before names
  * are joined, and GetFileNameFromPath supplies the bare name for both the copy and the backup
  * step. Every member is static and no state is kept between calls.
  */
@@ -93,8 +94,8 @@ namespace FileCompareNetC
 		/// Returns one of the DRIVE_* values below; fSelectDir.GetDriveIcon uses it to pick tree
 		/// icons.
 		/// </summary>
-		[DllImport("Kernel32.Dll")]  
-		public static extern uint GetDriveType(String lpRootPathName);
+		public static uint GetDriveType(String lpRootPathName)
+		{ return (uint)new DriveInfo(lpRootPathName).DriveType; }
 		
 		public const uint DRIVE_UNKNOWN = 0;
 		public const uint DRIVE_NO_ROOT_DIR = 1;
@@ -160,34 +161,33 @@ namespace FileCompareNetC
 			return strResult;
 		}
         /// <summary>
-        /// Deletes a file or directory using SHFileOperation through the Recycle Bin
+        /// Deletes a file or directory (with its contents); there is no Recycle Bin here
         /// </summary>
 		public static int DeleteViaRecycler(IntPtr hWnd, FileInfo fileInfo, bool askConfirm)
 		{
 			return DeleteViaRecycler(hWnd,fileInfo.FullName, askConfirm);
 		}
 		/// <summary>
-		/// Returns SHFileOperation's result, where 0 means success; fSelectDir moves its selection
-		/// to the parent only on 0. FOF_ALLOWUNDO is always set, and FOF_NOCONFIRMATION is added
-		/// when askConfirm is false so the shell does not prompt.
+		/// Returns 0 on success; fSelectDir moves its selection to the parent only on 0. When
+		/// askConfirm is true the user is asked first, and a refusal or an error returns 1.
 		/// </summary>
 		public static int DeleteViaRecycler(IntPtr hWnd, string path, bool askConfirm)
 		{
-			SHFILEOPSTRUCT shFileOp = new SHFILEOPSTRUCT();
-     
-			shFileOp.hwnd = hWnd;
-			shFileOp.wFunc = FO_DELETE;
-			if(askConfirm)
-				shFileOp.fFlags = FOF_ALLOWUNDO;
-			else
-				shFileOp.fFlags = (short)(FOF_ALLOWUNDO | FOF_NOCONFIRMATION);
-
-			shFileOp.pFrom = path + '\0'; 
-			shFileOp.pTo = null;
- 
-			int iResult =  SHFileOperation(ref shFileOp);
-
-			return iResult;
+			if(askConfirm && MessageBox.Show("Delete " + path + "?", "Confirm Delete", MessageBoxButtons.OKCancel) != DialogResult.OK)
+				return 1;
+			try
+			{
+				if(Directory.Exists(path))
+					Directory.Delete(path, true);
+				else
+					File.Delete(path);
+			}
+			catch(Exception ex)
+			{
+				MessageBox.Show(ex.Message);
+				return 1;
+			}
+			return 0;
 		}
 
 		/// <summary>
@@ -248,8 +248,8 @@ namespace FileCompareNetC
 		{
 			try
 			{
-				if( ! targetDir.EndsWith("\\") )
-					targetDir += "\\";
+				if( ! targetDir.EndsWith(Path.DirectorySeparatorChar.ToString()) )
+					targetDir += Path.DirectorySeparatorChar;
 
 				// Must run before the copy loop, because the overwriting copy would otherwise
 				// destroy the old target content.
@@ -281,8 +281,8 @@ namespace FileCompareNetC
 		public static string FindReplaceFiles(string[] fileList, string targetDir)
 		{
 			string replaceFiles="";
-			if( ! targetDir.EndsWith("\\") )
-				targetDir += "\\";
+			if( ! targetDir.EndsWith(Path.DirectorySeparatorChar.ToString()) )
+				targetDir += Path.DirectorySeparatorChar;
 			for(int i=0; i<fileList.Length; i++)
 				if( File.Exists( targetDir + GetFileNameFromPath(fileList[i]) ))
 					replaceFiles += fileList[i] + "\n";
@@ -301,7 +301,7 @@ namespace FileCompareNetC
 				return;
 			FileInfo fileInfo;
 			string   backupFilePath;
-			string backupDir = targetDir + "Backup\\";
+			string backupDir = targetDir + "Backup" + Path.DirectorySeparatorChar;
 			for(int i=0; i<fileList.Length; i++)
 			{
 				fileInfo = new FileInfo(targetDir + GetFileNameFromPath(fileList[i]));
@@ -329,32 +329,22 @@ namespace FileCompareNetC
 		}
 
 		/// <summary>
-		/// Renames with no owner window and no confirmation prompt; returns true only when
-		/// SHFileOperation returns 0.
+		/// Renames with no confirmation prompt; a failure throws (for example when the new name
+		/// exists already).
 		/// </summary>
 		public static bool RenameViaSHFileOp(string filePath, string newFilePath)
 		{
-			SHFILEOPSTRUCT shFileOp = new SHFILEOPSTRUCT(); 
-			
-			shFileOp.wFunc = FO_RENAME;
-			shFileOp.fFlags = (short)(FOF_ALLOWUNDO | FOF_NOCONFIRMATION);
-
-			shFileOp.pFrom = filePath + '\0'; 
-			shFileOp.pTo = newFilePath + '\0';
-
-			int iResult =  SHFileOperation(ref shFileOp); 
-			return iResult == 0 ? true : false;
+			File.Move(filePath, newFilePath);
+			return true;
 		}
 
 		/// <summary>
-		/// Returns the text after the last backslash, so C:\dir\f.txt gives f.txt. With no
-		/// backslash, LastIndexOf gives -1, Substring starts at 0, and the whole string is
-		/// returned.
+		/// Returns the text after the last directory separator, so C:\dir\f.txt gives f.txt. With no
+		/// separator the whole string is returned.
 		/// </summary>
 		private static string GetFileNameFromPath(string path)
 		{
-			int iLastSlash = path.LastIndexOf("\\");
-			return path.Substring(iLastSlash+1);
+			return Path.GetFileName(path);
 		}
 		/// <summary>
 		/// Flips only the Archive flag and writes the attributes back. Subtracting clears the bit

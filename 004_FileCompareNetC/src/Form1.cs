@@ -779,7 +779,7 @@ namespace FileCompareNetC {
           popMenuToggleArchive.Enabled = false;
         }
         IDataObject idata = Clipboard.GetDataObject();
-        if (idata.GetDataPresent(DataFormats.FileDrop))
+        if (idata != null && idata.GetDataPresent(DataFormats.FileDrop))  // null when the clipboard is empty (Mono)
           popMenuPaste.Enabled = true;
         else
           popMenuPaste.Enabled = false;
@@ -833,8 +833,8 @@ namespace FileCompareNetC {
         result = txtPath0.Text;
       else
         result = txtPath1.Text;
-      if (!result.EndsWith("\\"))
-        result += "\\";
+      if (!result.EndsWith(Path.DirectorySeparatorChar.ToString()))
+        result += Path.DirectorySeparatorChar;
       return result + fileName;
     }
 
@@ -1014,8 +1014,8 @@ namespace FileCompareNetC {
         path = txtPath0.Text;
       else
         path = txtPath1.Text;
-      if (!path.EndsWith("\\"))
-        path += "\\";
+      if (!path.EndsWith(Path.DirectorySeparatorChar.ToString()))
+        path += Path.DirectorySeparatorChar;
 
       int i=0;
       foreach (ListViewItem selectedFile in list.SelectedItems) {
@@ -1031,14 +1031,14 @@ namespace FileCompareNetC {
     /// <summary>
     /// obj is FileDrop data, an array of path strings, copied into a string array for FileUtil. The
     /// copy is confirmed first and then the replacement list, and either refusal stops before
-    /// anything is copied.
+    /// anything is copied. Returns true only when the files were copied.
     /// </summary>
-    private void DoPaste(object obj, bool isLeft) {
+    private bool DoPaste(object obj, bool isLeft) {
       // if confirmation is required, raise confirmation dialog
       if (userOptions.GetConfirmOption(UserOptions.ConfirmOption.eConfirmCopy)) {
         DialogResult result = MessageBox.Show(this, "Copy files to this directory?", "Confirm copy", MessageBoxButtons.OKCancel);
         if (result != DialogResult.OK)
-          return;
+          return false;
       }
       Array array = (Array)obj;
       string[] files = new string[array.Length];
@@ -1057,7 +1057,7 @@ namespace FileCompareNetC {
           DialogResult result = MessageBox.Show(this, "The following files will be replaced:\n" +
             replaceFiles, "Confirm replace", MessageBoxButtons.OKCancel);
           if (result != DialogResult.OK)
-            return;
+            return false;
         }
       }
 
@@ -1075,7 +1075,9 @@ namespace FileCompareNetC {
           fileListManager.CompareLists();
           fileListManager.Refresh(1);   // ListView1
         }
+        return true;
       }
+      return false;
     }
 
     private void popMenuCopy_Click(object sender, System.EventArgs e) {
@@ -1111,9 +1113,10 @@ namespace FileCompareNetC {
         object data = iData.GetData(DataFormats.FileDrop, true);
         int index = (activeList == 0) ? 0 : 1;
         bool isLeft = (index == 0) ? true : false;
-        DoPaste(data, isLeft);
+        bool pasted = DoPaste(data, isLeft);
         statusBar.Text = "File(s) pasted from clipboard.";
-        if (CopyCutOp == eCopyCutOp.eCut) {
+        // The sources of a Cut are deleted only once they were copied (not after a refusal).
+        if (pasted && CopyCutOp == eCopyCutOp.eCut) {
             Array array = (Array)data;
             string[] files = new string[array.Length];
             Array.Copy(array, files, array.Length);
@@ -1172,8 +1175,8 @@ namespace FileCompareNetC {
         return;
       }
       string oldPath = (sender == (object)lvFiles0) ? txtPath0.Text : txtPath1.Text;
-      if (!oldPath.EndsWith("\\"))
-        oldPath += "\\";
+      if (!oldPath.EndsWith(Path.DirectorySeparatorChar.ToString()))
+        oldPath += Path.DirectorySeparatorChar;
       string oldFileName = ((ListView)sender).Items[e.Item].Text;
       // The file is renamed on disk first. If that fails, the edit is cancelled so the list keeps
       // showing the real name and the cache is left alone.

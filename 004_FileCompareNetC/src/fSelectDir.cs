@@ -5,7 +5,7 @@
  * dialog is hidden. Setting Path walks the tree one segment at a time through findTVDir, or
  * findTVDirShare for \\server\share paths, and each step calls treeAfterSelect to load the next
  * level. A right-click menu adds a placeholder node whose label edit creates the folder on disk,
- * and the Delete key sends the selected folder to the Recycle Bin through FileUtil.
+ * and the Delete key deletes the selected folder through FileUtil.
  */
 using System;
 using System.Drawing;
@@ -187,7 +187,7 @@ namespace FileCompareNetC
 			this.btnCancel.Size = new System.Drawing.Size(72, 20);
 			this.btnCancel.TabIndex = 3;
 			this.btnCancel.Text = "Cancel";
-			this.btnCancel.Click += new System.EventHandler(this.btnOK_Click);
+			this.btnCancel.Click += new System.EventHandler(this.btnCancel_Click);
 			// 
 			// btnOK
 			// 
@@ -298,7 +298,7 @@ namespace FileCompareNetC
 		private void treeKeyUp(object sender, KeyEventArgs e)
 		{
 			if(e.KeyCode == Keys.Enter)
-				this.Hide();
+				this.DialogResult = DialogResult.OK;	// ends ShowDialog (Hide leaves the owner disabled on Mono)
 			else if(e.KeyCode == Keys.Delete)
 			{
 				if(tree.SelectedNode.Parent == null)
@@ -317,7 +317,7 @@ namespace FileCompareNetC
 
 		private void treeDoubleClick(object sender, System.EventArgs e)
 		{
-			this.Hide();
+			this.DialogResult = DialogResult.OK;
 		}
 		#endregion
 
@@ -364,7 +364,9 @@ namespace FileCompareNetC
 		/// </summary>
 		private void findTVDir(String path)
 		{
-			string[] subDirs   = path.Split(new char[]{'\\'} );
+			string[] subDirs   = path.Split(new char[]{System.IO.Path.DirectorySeparatorChar} );
+			if(path.StartsWith("/"))
+				subDirs[0] = "/";	// the root "/" is the one drive node here
 			DirNode  dirNode;
 
 			System.Windows.Forms.TreeNodeCollection nodes   = rootNode.Nodes;
@@ -414,7 +416,12 @@ namespace FileCompareNetC
 		}
 		private void btnOK_Click(object sender, System.EventArgs e)
 		{
-			this.Hide();
+			this.DialogResult = DialogResult.OK;
+		}
+		private void btnCancel_Click(object sender, System.EventArgs e)
+		{
+			sPath = "";
+			this.DialogResult = DialogResult.Cancel;
 		}
 
 		/// <summary>
@@ -450,8 +457,8 @@ namespace FileCompareNetC
 				try
 				{
 					string path = ((DirNode)parentNode).GetFullPath;
-					if(!path.EndsWith("\\"))	// if parent doesn't end with '\', add one
-						path += '\\';
+					if(!path.EndsWith(System.IO.Path.DirectorySeparatorChar.ToString()))	// if parent doesn't end with '\', add one
+						path += System.IO.Path.DirectorySeparatorChar;
 					path += e.Label;			// add the directory name for the new node
 					Directory.CreateDirectory(path);	// create it
 					DirNode node = (DirNode)e.Node;
