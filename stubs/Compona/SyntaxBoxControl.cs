@@ -119,7 +119,7 @@ namespace Compona.Windows.Forms
             int i0 = IndexOf(a), i1 = IndexOf(b);
             syncing = true;
             if (i0 == 0 && i1 >= shown.Length) base.Text = document.Text;
-            else { SelectRange(i0, i1 - i0); SelectedText = document.ChangeText; }
+            else { Select(i0, i1 - i0); SelectedText = document.ChangeText; }
             shown = base.Text;
             syncing = false;
             MoveTo(to, false);
@@ -128,7 +128,7 @@ namespace Compona.Windows.Forms
         static bool NotAfter(TextPoint p, TextPoint q) { return p.Y < q.Y || (p.Y == q.Y && p.X <= q.X); }
 
         /// <summary>Selects a range; the selection is collapsed first, as Mono's text box misplaces a range set over a line break otherwise.</summary>
-        void SelectRange(int start, int length) { Select(start, 0); Select(start, length); }
+        public new void Select(int start, int length) { base.Select(start, 0); base.Select(start, length); }
 
         void Reload(TextPoint caret)
         {
@@ -207,7 +207,7 @@ namespace Compona.Windows.Forms
             if (select)
             {
                 if (SelectedText.Length == 0 || anchor < 0) anchor = from;
-                SelectRange(Math.Min(anchor, i), Math.Abs(anchor - i));
+                Select(Math.Min(anchor, i), Math.Abs(anchor - i));
                 if (anchor == i) anchor = -1;
             }
             else { anchor = -1; Select(i, 0); }
@@ -223,7 +223,7 @@ namespace Compona.Windows.Forms
         public void Delete()
         {
             if (SelectedText.Length == 0 && SelectionStart < shown.Length)
-                SelectRange(SelectionStart, SelectionStart + 1 < shown.Length && shown[SelectionStart] == '\r' && shown[SelectionStart + 1] == '\n' ? 2 : 1);
+                Select(SelectionStart, SelectionStart + 1 < shown.Length && shown[SelectionStart] == '\r' && shown[SelectionStart + 1] == '\n' ? 2 : 1);
             SelectedText = "";
         }
 
@@ -238,7 +238,7 @@ namespace Compona.Windows.Forms
             if (i < 0) i = shown.IndexOf(findText, 0, StringComparison.CurrentCultureIgnoreCase);
             if (i < 0) { MessageBox.Show(this, "\"" + findText + "\" was not found.", "Find"); return; }
             anchor = -1;
-            SelectRange(i, findText.Length);
+            Select(i, findText.Length);
             ScrollToCaret();
         }
 
@@ -375,18 +375,27 @@ namespace Compona.Windows.Forms
             }
         }
 
-        /// <summary>Text typed since the list opened; the list closes when the caret leaves that span.</summary>
+        /// <summary>Follows the word typed since the list opened (after the key that opened it); the list closes when
+        /// the caret leaves that span or anything but a word is typed.</summary>
         void UpdateAutoList()
         {
             if (!autoList.Visible || autoListPosition == null) return;
             var c = Caret.Position;
             if (c.Y != autoListPosition.Y || c.X < autoListPosition.X) { AutoListVisible = false; return; }
-            if (!AutoListAutoSelect) return;
-            string typed = document.GetRange(document.Clamp(autoListPosition), document.Clamp(c)).TrimStart('.', '<', '_', '$', ' ');
-            if (typed.Length == 0) return;
+            string typed = document.GetRange(document.Clamp(autoListPosition), document.Clamp(c));
+            if (typed.Length > 0 && !IsWordChar(typed[0])) typed = typed.Substring(1);
+            foreach (char ch in typed) if (!IsWordChar(ch)) { AutoListVisible = false; return; }
+            if (!AutoListAutoSelect || typed.Length == 0) return;
             for (int i = 0; i < autoList.Items.Count; i++)
-                if (((AutoListItem)autoList.Items[i]).Text.StartsWith(typed, StringComparison.OrdinalIgnoreCase)) { autoList.SelectedIndex = i; return; }
+            {
+                string text = ((AutoListItem)autoList.Items[i]).Text;
+                int w = 0;
+                while (w < text.Length && !IsWordChar(text[w])) w++;   // "<table>" is matched from "table>"
+                if (string.Compare(text, w, typed, 0, typed.Length, StringComparison.OrdinalIgnoreCase) == 0) { autoList.SelectedIndex = i; return; }
+            }
         }
+
+        internal static bool IsWordChar(char c) { return char.IsLetterOrDigit(c) || c == '_'; }
 
         void AutoListInsert()
         {
@@ -547,8 +556,8 @@ namespace Compona.Windows.Forms.SyntaxBox
             {
                 string s = CurrentRow.Text;
                 int x = Math.Min(Position.X, s.Length), a = x, b = x;
-                while (a > 0 && (char.IsLetterOrDigit(s[a - 1]) || s[a - 1] == '_')) a--;
-                while (b < s.Length && (char.IsLetterOrDigit(s[b]) || s[b] == '_')) b++;
+                while (a > 0 && SyntaxBoxControl.IsWordChar(s[a - 1])) a--;
+                while (b < s.Length && SyntaxBoxControl.IsWordChar(s[b])) b++;
                 if (a > 0 && (s[a - 1] == '<' || s[a - 1] == '$')) a--;
                 return new Word(s.Substring(a, b - a));
             }
