@@ -35,6 +35,9 @@ namespace Compona.Windows.Forms
 
         public int MaxItems { get { return MaxDropDownItems; } set { MaxDropDownItems = Math.Max(1, value); } }
 
+        /// <summary>0 leaves the list as wide as the box.</summary>
+        public new int DropDownWidth { get { return base.DropDownWidth; } set { if (value > 0) base.DropDownWidth = value; } }
+
         protected override void OnDrawItem(DrawItemEventArgs e)
         {
             e.DrawBackground();

@@ -74,13 +74,13 @@ namespace Compona.SourceCode
             ParsingCompleted?.Invoke(this, EventArgs.Empty);
         }
 
-        /// <summary>Loading text replaces the document: the undo buffer is emptied and Modified is cleared.</summary>
+        /// <summary>Loading text replaces the document: the undo buffer is emptied, Modified is cleared, the caret goes home.</summary>
         public string Text
         {
             get { return string.Join("\r\n", Lines); }
             set
             {
-                Replace(new TextPoint(0, 0), End, value ?? "", false);
+                Replace(new TextPoint(0, 0), End, value ?? "", false, new TextPoint(0, 0));
                 undo.Clear(); undoStep = 0; Modified = false;
             }
         }
