@@ -24,7 +24,7 @@ Partial Public Class EditDocument
 	''' <summary>
 	''' Prefix joined to the spell-check dictionary path in MenuItem26_Click.
 	''' </summary>
-	Dim Appath As String
+	Dim Appath As String = Application.StartupPath & Path.DirectorySeparatorChar
 	''' <summary>
 	''' Path that every save writes to; a value matching the pattern "Untitled *" marks a document
 	''' with no file yet, and saves then go through a dialog instead.
@@ -38,7 +38,7 @@ Partial Public Class EditDocument
 	''' <summary>
 	''' Folder the save dialogs open in.
 	''' </summary>
-	Dim CurDir As String
+	Dim CurDir As String = Environment.CurrentDirectory
 	''' <summary>
 	''' Set by MainForm on a new blank document, which counts as saved until it is changed.
 	''' </summary>

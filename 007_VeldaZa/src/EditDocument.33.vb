@@ -18,7 +18,7 @@ Partial Public Class EditDocument
     ''' <summary>
     ''' Subfolder under Appath that holds the .syn files. See Appath for how the full path is built.
     ''' </summary>
-    Private SynPath As String
+    Private SynPath As String = ".\bin\Syntax\"
 
     ''' <summary>
     ''' Builds the find and replace dialog as soon as the form loads, so the shortcuts and the Show

@@ -1,7 +1,7 @@
 Imports System.Windows.Forms
 Public Class RegWiz
 
-  Public Appath As String = Application.StartupPath
+  Public Appath As String = Application.StartupPath & IO.Path.DirectorySeparatorChar
 
   Public Sub New()
     MyBase.New()

@@ -4,21 +4,13 @@ Imports VB = Microsoft.VisualBasic
 Module mdMain
 
     ''' <summary>
-    ''' Buffer length in characters passed to the directory API calls below.
+    ''' Buffer length in characters of a Windows path.
     ''' </summary>
     Public Const MAX_PATH = 260
     ''' <summary>
     ''' ExitWindowsEx flag that ends the current user's session.
     ''' </summary>
     Public Const EWX_LOGOFF = 0
-
-    Public Declare Function GetWindowsDirectory Lib "kernel32" _
-    Alias "GetWindowsDirectoryA" (ByVal lpBuffer As String, _
-    ByVal nSize As Long) As Long
-
-    Public Declare Function GetSystemDirectory Lib "kernel32" _
-    Alias "GetSystemDirectoryA" (ByVal lpBuffer As String, _
-    ByVal nSize As Long) As Long
 
     Public Declare Function ExitWindowsEx Lib "user32" _
       (ByVal uFlags As Long, ByVal dwReserved As Long) As Long
@@ -130,11 +122,11 @@ Module mdMain
         Dim Result As Long
         Dim WinPath As String
 
-        ' The API writes into this pre-filled string, and the path ends at the first null
-        ' character, so "C:\WINDOWS" followed by nulls is cut to those 10 characters.
-        WinPath = New String(Chr(0), MAX_PATH)
+        ' The path ends at the first null character, so "C:\WINDOWS" followed by a null is cut
+        ' to those 10 characters; an empty folder gives a zero result.
+        WinPath = Environment.GetFolderPath(Environment.SpecialFolder.Windows) & Chr(0)
 
-        Result = GetWindowsDirectory(WinPath, MAX_PATH)
+        Result = Len(WinPath) - 1
 
         ' A zero result means the call failed, and an empty string is returned.
         If CBool(Result) Then
@@ -150,10 +142,10 @@ Module mdMain
         Dim Result As Long
         Dim SysPath As String
 
-        SysPath = New String(Chr(0), MAX_PATH)
+        SysPath = Environment.SystemDirectory & Chr(0)
 
         ' Uses the same buffer-and-trim steps as GetWinPath, here for the system directory.
-        Result = GetSystemDirectory(SysPath, MAX_PATH)
+        Result = Len(SysPath) - 1
 
         If CBool(Result) Then
             GetSysPath = VB.Left$(SysPath, InStr(SysPath, Chr(0)) - 1)
