@@ -68,7 +68,7 @@ namespace Compona.Windows.Forms
         {
             Multiline = true; WordWrap = false; ScrollBars = ScrollBars.Both;
             AcceptsTab = true; AcceptsReturn = true; HideSelection = false; MaxLength = int.MaxValue;
-            Font = new Font(fontName, fontSize);
+            ApplyFont();
             Caret = new Caret(this);
             Selection = new Selection(this);
             KeyboardActions = new KeyboardActionList
@@ -465,8 +465,9 @@ namespace Compona.Windows.Forms
 
         // ---- view settings (drawn by the original's renderer; kept as plain values here) ----
 
-        public string FontName { get { return fontName; } set { fontName = value; Font = new Font(fontName, fontSize); } }
-        public float FontSize { get { return fontSize; } set { fontSize = value; Font = new Font(fontName, fontSize); } }
+        public string FontName { get { return fontName; } set { fontName = value; ApplyFont(); } }
+        public float FontSize { get { return fontSize; } set { fontSize = value; ApplyFont(); } }
+        void ApplyFont() { if (fontSize > 0) Font = new Font(fontName, fontSize); }
 
         public new BorderStyle BorderStyle
         {
