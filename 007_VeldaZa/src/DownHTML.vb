@@ -13,7 +13,7 @@ Public Class DownHTML
     ''' Startup folder of the application; DownHTML_Load builds the path of the syntax
     ''' definition file from it.
     ''' </summary>
-    Public Appath As String = System.Windows.Forms.Application.StartupPath & Path.DirectorySeparatorChar
+    Public Appath As String = AppDomain.CurrentDomain.BaseDirectory & Path.DirectorySeparatorChar
     ''' <summary>
     ''' One dialog is kept for the form's whole life, so every SFDlg call reuses the same
     ''' instance and its settings.

@@ -24,7 +24,7 @@ Partial Public Class EditDocument
 	''' <summary>
 	''' Prefix joined to the spell-check dictionary path in MenuItem26_Click.
 	''' </summary>
-	Dim Appath As String = Application.StartupPath & Path.DirectorySeparatorChar
+	Dim Appath As String = AppDomain.CurrentDomain.BaseDirectory & Path.DirectorySeparatorChar
 	''' <summary>
 	''' Path that every save writes to; a value matching the pattern "Untitled *" marks a document
 	''' with no file yet, and saves then go through a dialog instead.

@@ -57,27 +57,27 @@ Partial Public Class MainForm
     Dim DHTMLChild As New DHTML
     ''' <summary>
     ''' Each script type gets one fixed temporary file name, built by appending a relative
-    ''' suffix onto Application.StartupPath and a separator, so every run of the same type reuses the
+    ''' suffix onto the program's folder and a separator, so every run of the same type reuses the
     ''' same file name.
     ''' </summary>
-    Dim MY_VBS As String = Application.StartupPath + Path.DirectorySeparatorChar + ".\bin\Temp\test.vbs"
-    Dim MY_JS As String = Application.StartupPath + Path.DirectorySeparatorChar + ".\bin\Temp\test.js"
-    Dim MY_HTML As String = Application.StartupPath + Path.DirectorySeparatorChar + ".\bin\Temp\test.html"
-    Dim MY_BAT As String = Application.StartupPath + Path.DirectorySeparatorChar + ".\bin\Temp\test.bat"
-    Dim MY_VBX As String = Application.StartupPath + Path.DirectorySeparatorChar + ".\bin\Temp\test.vbx"
-    Dim MY_JSX As String = Application.StartupPath + Path.DirectorySeparatorChar + ".\bin\Temp\test.jsx"
-    Dim MY_CSX As String = Application.StartupPath + Path.DirectorySeparatorChar + ".\bin\Temp\test.csx"
-    Dim MY_VJX As String = Application.StartupPath + Path.DirectorySeparatorChar + ".\bin\Temp\test.vjx"
-    Dim MY_PSF As String = Application.StartupPath + Path.DirectorySeparatorChar + ".\bin\Temp\test.psf"
-    Dim MY_NCS As String = Application.StartupPath + Path.DirectorySeparatorChar + ".\bin\Temp\test.ncs"
-    Dim MY_NVB As String = Application.StartupPath + Path.DirectorySeparatorChar + ".\bin\Temp\test.nvb"
-    Dim MY_NJS As String = Application.StartupPath + Path.DirectorySeparatorChar + ".\bin\Temp\test.njs"
-    Dim MY_KIX As String = Application.StartupPath + Path.DirectorySeparatorChar + ".\bin\Temp\test.kix"
-    Dim MY_PHP As String = Application.StartupPath + Path.DirectorySeparatorChar + ".\bin\Temp\test.php"
-    Dim MY_REXX As String = Application.StartupPath + Path.DirectorySeparatorChar + ".\bin\Temp\test.rexx"
+    Dim MY_VBS As String = AppDomain.CurrentDomain.BaseDirectory + Path.DirectorySeparatorChar + ".\bin\Temp\test.vbs"
+    Dim MY_JS As String = AppDomain.CurrentDomain.BaseDirectory + Path.DirectorySeparatorChar + ".\bin\Temp\test.js"
+    Dim MY_HTML As String = AppDomain.CurrentDomain.BaseDirectory + Path.DirectorySeparatorChar + ".\bin\Temp\test.html"
+    Dim MY_BAT As String = AppDomain.CurrentDomain.BaseDirectory + Path.DirectorySeparatorChar + ".\bin\Temp\test.bat"
+    Dim MY_VBX As String = AppDomain.CurrentDomain.BaseDirectory + Path.DirectorySeparatorChar + ".\bin\Temp\test.vbx"
+    Dim MY_JSX As String = AppDomain.CurrentDomain.BaseDirectory + Path.DirectorySeparatorChar + ".\bin\Temp\test.jsx"
+    Dim MY_CSX As String = AppDomain.CurrentDomain.BaseDirectory + Path.DirectorySeparatorChar + ".\bin\Temp\test.csx"
+    Dim MY_VJX As String = AppDomain.CurrentDomain.BaseDirectory + Path.DirectorySeparatorChar + ".\bin\Temp\test.vjx"
+    Dim MY_PSF As String = AppDomain.CurrentDomain.BaseDirectory + Path.DirectorySeparatorChar + ".\bin\Temp\test.psf"
+    Dim MY_NCS As String = AppDomain.CurrentDomain.BaseDirectory + Path.DirectorySeparatorChar + ".\bin\Temp\test.ncs"
+    Dim MY_NVB As String = AppDomain.CurrentDomain.BaseDirectory + Path.DirectorySeparatorChar + ".\bin\Temp\test.nvb"
+    Dim MY_NJS As String = AppDomain.CurrentDomain.BaseDirectory + Path.DirectorySeparatorChar + ".\bin\Temp\test.njs"
+    Dim MY_KIX As String = AppDomain.CurrentDomain.BaseDirectory + Path.DirectorySeparatorChar + ".\bin\Temp\test.kix"
+    Dim MY_PHP As String = AppDomain.CurrentDomain.BaseDirectory + Path.DirectorySeparatorChar + ".\bin\Temp\test.php"
+    Dim MY_REXX As String = AppDomain.CurrentDomain.BaseDirectory + Path.DirectorySeparatorChar + ".\bin\Temp\test.rexx"
     Dim OFD As New OpenFileDialog
     Dim SFD As New SaveFileDialog
-    Dim Appath As String = Application.StartupPath & Path.DirectorySeparatorChar
+    Dim Appath As String = AppDomain.CurrentDomain.BaseDirectory & Path.DirectorySeparatorChar
     Dim filepath As String = Path.GetFileName(Tempfile)
     Dim curfile As String = Path.GetFileName(curfile)
     Dim CurDir As String = Environment.CurrentDirectory

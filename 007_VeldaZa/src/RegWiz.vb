@@ -1,7 +1,7 @@
 Imports System.Windows.Forms
 Public Class RegWiz
 
-  Public Appath As String = Application.StartupPath & IO.Path.DirectorySeparatorChar
+  Public Appath As String = AppDomain.CurrentDomain.BaseDirectory & IO.Path.DirectorySeparatorChar
 
   Public Sub New()
     MyBase.New()

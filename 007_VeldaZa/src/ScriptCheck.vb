@@ -8,7 +8,7 @@ Module ScriptCheck
     ''' <summary>
     ''' Base of the marker-file folder built in each check.
     ''' </summary>
-    Public Appath As String = Application.StartupPath & Path.DirectorySeparatorChar
+    Public Appath As String = AppDomain.CurrentDomain.BaseDirectory & Path.DirectorySeparatorChar
     Private mMainForm As MainForm
 
     'Creating the registry setting

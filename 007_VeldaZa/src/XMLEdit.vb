@@ -20,7 +20,7 @@ Public Class XMLEdit
     ''' Startup folder, used by the Load handler to build the path of the highlighting rules
     ''' file.
     ''' </summary>
-    Public Appath As String = Application.StartupPath & Path.DirectorySeparatorChar
+    Public Appath As String = AppDomain.CurrentDomain.BaseDirectory & Path.DirectorySeparatorChar
 
     ''' <summary>
     ''' Starts empty, so showing the schema or saving before any read works on a DataSet with no
