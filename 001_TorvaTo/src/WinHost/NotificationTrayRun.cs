@@ -26,6 +26,12 @@ namespace TorvaTo.WinHost
 				HostOptions options = ReadOptions(args);
 				EngineState.defaultOptions = options;
 
+				// The usage text begins with the banner
+				if (HostOptions.HasFlag(CommandOptions.Help) || !HostOptions.HasFlag(CommandOptions.File))
+				{
+					Version.WriteUsage();
+					return;
+				}
 				if (!HostOptions.HasFlag(CommandOptions.NoLogo))
 					Version.WriteBanner();
 				if (HostOptions.HasFlag(CommandOptions.DisplayOptions))
@@ -33,11 +39,6 @@ namespace TorvaTo.WinHost
 					foreach (CommandOptions o in Enum.GetValues(typeof(CommandOptions)))
 						if (HostOptions.HasFlag(o))
 							Console.WriteLine("{0} {1}", o, options[o].Arguments == null ? "" : String.Join(",", options[o].Arguments));
-				}
-				if (HostOptions.HasFlag(CommandOptions.Help) || !HostOptions.HasFlag(CommandOptions.File))
-				{
-					Version.WriteUsage();
-					return;
 				}
 
 				ScriptEngine engine = new ScriptEngine(options);
@@ -147,7 +148,15 @@ namespace TorvaTo.WinHost
 				}
 			}
 			if (HostOptions.HasFlag(CommandOptions.DisplayInfo))
-				Process.Start(XslTransformer.TransformXmlFile(psf, Path.Combine(Path.GetTempPath(), Path.GetFileNameWithoutExtension(psf) + ".html")));
+			{
+				string page = XslTransformer.TransformXmlFile(psf, Path.Combine(Path.GetTempPath(), Path.GetFileNameWithoutExtension(psf) + ".html"));
+				// Mono opens no document through the desktop's opener, so off Windows the page goes
+				// to xdg-open
+				if (ScriptHost.IsWinNT)
+					Process.Start(page);
+				else
+					Process.Start("xdg-open", "\"" + page + "\"");
+			}
 		}
 
 		private static void Trace(string message)
