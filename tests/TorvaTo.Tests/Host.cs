@@ -2,6 +2,7 @@
 // the dialogs it opens from timers on that thread, and start Axwscript.exe as a child process.
 using System;
 using System.Collections.Concurrent;
+using System.Collections.Generic;
 using System.Diagnostics;
 using System.IO;
 using System.Linq;
@@ -12,10 +13,34 @@ using System.Windows.Forms;
 using Microsoft.Win32;
 using Xunit;
 
-[assembly: CollectionBehavior(DisableTestParallelization = true)]
-
 namespace TorvaTo.Tests
 {
+	[CollectionDefinition("Host")]
+	public class HostCollection : ICollectionFixture<HostSettings> { }
+
+	/// <summary>The tests run with the host's default settings; the user's come back at the end.</summary>
+	public sealed class HostSettings : IDisposable
+	{
+		private readonly Dictionary<string, object> saved;
+
+		public HostSettings()
+		{
+			using (RegistryKey key = Registry.CurrentUser.CreateSubKey(Host.Settings))
+				saved = key.GetValueNames().ToDictionary(n => n, n => key.GetValue(n));
+			Host.ResetSettings();
+		}
+
+		public void Dispose()
+		{
+			Host.ResetSettings();
+			if (saved.Count > 0)
+				using (RegistryKey key = Registry.CurrentUser.CreateSubKey(Host.Settings))
+					foreach (var v in saved)
+						key.SetValue(v.Key, v.Value);
+			Directory.Delete(Host.Dir, true);
+		}
+	}
+
 	internal static class Host
 	{
 		public static readonly Assembly Exe = typeof(TorvaTo.ScriptHost).Assembly;
@@ -32,21 +57,9 @@ namespace TorvaTo.Tests
 				root = Path.GetDirectoryName(root.TrimEnd('/'));
 			Environment.SetEnvironmentVariable("PATH", Path.Combine(root, "stubs", "vbnc") + ":" + Environment.GetEnvironmentVariable("PATH"));
 
-			// The tests run with the host's default settings; the user's come back at the end.
-			RegistryKey key = Registry.CurrentUser.CreateSubKey(Settings);
-			var saved = key.GetValueNames().ToDictionary(n => n, n => key.GetValue(n));
-			ResetSettings();
-			AppDomain.CurrentDomain.ProcessExit += (s, e) =>
-			{
-				ResetSettings();
-				if (saved.Count > 0)
-					using (RegistryKey k = Registry.CurrentUser.CreateSubKey(Settings))
-						foreach (var v in saved)
-							k.SetValue(v.Key, v.Value);
-			};
 
-			// Mono sends the end of every message loop to the thread that first used the display,
-			// so all windows of the tests live on this one thread.
+			// As in the program, whose windows all belong to its main thread, the tests make every
+			// window on one thread of their own.
 			Thread ui = new Thread(() => { foreach (Action a in work.GetConsumingEnumerable()) a(); });
 			ui.IsBackground = true;
 			ui.SetApartmentState(ApartmentState.STA);

@@ -6,6 +6,7 @@ using Xunit;
 
 namespace TorvaTo.Tests
 {
+	[Collection("Host")]
 	public class RunTests
 	{
 		private const string CSharp = @"using System;

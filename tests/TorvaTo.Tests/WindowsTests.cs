@@ -9,6 +9,7 @@ using Xunit;
 
 namespace TorvaTo.Tests
 {
+	[Collection("Host")]
 	public class WindowsTests
 	{
 		[Fact]
