@@ -464,15 +464,15 @@ Partial Public Class MainForm
 	End Sub
 
 	Private Sub MenuItem33_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem33.Click
-		' Process.Start with a web address hands it to the shell, which opens it in the user's
+		' ShellOpen hands a web address to the shell, which opens it in the user's
 		' default browser.
-		System.Diagnostics.Process.Start("http://www.product.example/purchase.html")
+		ShellOpen("http://www.product.example/purchase.html")
 
 	End Sub
 	Private Sub MenuItem32_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem32.Click
 		' This uses the same shell hand-off as the purchase page, so the default browser opens the
 		' address.
-		System.Diagnostics.Process.Start("http://www.product.example")
+		ShellOpen("http://www.product.example")
 
 	End Sub
 

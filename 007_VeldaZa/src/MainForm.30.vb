@@ -331,7 +331,7 @@ Partial Public Class MainForm
             End If
 
         ElseIf e.Button Is ToolBarButtonIE Then
-            ' Opens content in the system's default handler through Process.Start. Nothing
+            ' Opens content in the system's default handler through ShellOpen. Nothing
             ' happens when no tab is open.
             If tabbedMDIManager.MdiChildren.Length > 0 Then
                 ' Text of 10 characters or fewer is treated as "no address." In that case the
@@ -351,12 +351,12 @@ Partial Public Class MainForm
                         FilePath = Appath + ".\bin\Temp\test.html"
                         Dim Writer As New StreamWriter(New FileStream(FilePath, FileMode.Create))
                         Writer.Write(ActiveDoc.SyntaxBoxControl1.Document.Text)
-                        ' Close flushes and releases the file before Process.Start hands it to
+                        ' Close flushes and releases the file before ShellOpen hands it to
                         ' another program.
                         Writer.Close()
 
                         ActiveURL = Appath + ".\bin\Temp\test.html"
-                        Process.Start(ActiveURL)
+                        ShellOpen(ActiveURL)
 
 
                     Else
@@ -366,9 +366,9 @@ Partial Public Class MainForm
                 Else
 
                     ActiveURL = ComboBoxNav.Text
-                    ' The combo text is passed unchanged to Process.Start, so the shell
+                    ' The combo text is passed unchanged to ShellOpen, so the shell
                     ' decides what opens it, whether a web address or a local path.
-                    Process.Start(ActiveURL)
+                    ShellOpen(ActiveURL)
                 End If
             Else
                 Exit Sub

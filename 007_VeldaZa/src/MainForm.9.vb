@@ -197,7 +197,7 @@ Partial Public Class MainForm
             ActiveURL = Appath + ".\bin\Temp\test.html"
             ' Starting a document path goes through the shell, so the page opens in whatever
             ' program is associated with .html.
-            Process.Start(ActiveURL)
+            ShellOpen(ActiveURL)
         End If
     End Sub
 

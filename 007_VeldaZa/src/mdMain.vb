@@ -155,6 +155,16 @@ Module mdMain
 
     End Function
 
+    ''' <summary>
+    ''' Opens a document or web address with the program the desktop associates with it. Mono
+    ''' hands no document to the desktop's opener, so off Windows it goes to xdg-open, with the
+    ''' path's backslashes as slashes.
+    ''' </summary>
+    Public Function ShellOpen(ByVal target As String) As Process
+        If Environment.OSVersion.Platform = PlatformID.Unix Then Return Process.Start("xdg-open", """" & target.Replace("\", "/") & """")
+        Return Process.Start(target)
+    End Function
+
     Public Sub LogOffWindows()
 
         ' The result of the call is ignored, so a refused logoff is not reported.

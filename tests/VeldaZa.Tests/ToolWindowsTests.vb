@@ -1,0 +1,226 @@
+Imports System.Linq
+Imports System.Net
+Imports System.Net.Sockets
+Imports System.Reflection
+Imports System.Text
+
+''' <summary>
+''' The main window for one test of issue 17, in a fresh folder, with a timer that answers the
+''' program's modal dialogs in turn as a user would: a caption presses that button (on a message box
+''' or an input box), a path is typed into a file dialog and opened or saved, an action does what it
+''' says. A dialog nobody queued an answer for is closed, so no test blocks on it.
+''' </summary>
+Friend NotInheritable Class Window17
+    Implements IDisposable
+
+    Public ReadOnly Form As New TestMainForm
+    Public ReadOnly Dir As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "vz17-" & Guid.NewGuid().ToString("N"))).FullName
+    ''' <summary>The texts of the message boxes shown, in order.</summary>
+    Public ReadOnly Messages As New List(Of String)
+    Private ReadOnly answers As New Queue(Of Object)
+    Private WithEvents timer As New Timer With {.Interval = 40}
+    Private answered As Form
+    Private dialogError As Exception
+
+    Public Sub New()
+        Form.Show()
+        Application.DoEvents()
+        timer.Start()
+    End Sub
+
+    Public Sub Answer(ParamArray replies() As Object)
+        For Each r As Object In replies
+            answers.Enqueue(r)
+        Next
+    End Sub
+
+    Private Sub timer_Tick(sender As Object, e As EventArgs) Handles timer.Tick
+        Dim dialog As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal AndAlso f.Visible)
+        If dialog Is Nothing OrElse dialog Is answered Then Return
+        answered = dialog
+        Dim text As FieldInfo = dialog.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
+        If text IsNot Nothing Then Messages.Add(CStr(text.GetValue(dialog)))
+        Dim reply As Object = If(answers.Count > 0, answers.Dequeue(), Nothing)
+        Try
+            If TypeOf reply Is Action(Of Form) Then
+                CType(reply, Action(Of Form))(dialog)
+            ElseIf reply Is Nothing Then
+                dialog.Close()
+            ElseIf CStr(reply).Contains("/") Then
+                Controls(dialog).OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = CStr(reply)
+                Click(dialog, "Open", "Save")
+            Else
+                Click(dialog, CStr(reply))
+            End If
+        Catch ex As Exception
+            dialogError = ex
+            dialog.Close()
+        End Try
+    End Sub
+
+    ''' <summary>Presses the first button of the form with one of these captions.</summary>
+    Public Shared Sub Click(form As Control, ParamArray captions() As String)
+        Controls(form).OfType(Of Button)().First(Function(b) captions.Contains(b.Text.Replace("&", ""))).PerformClick()
+    End Sub
+
+    Public Shared Iterator Function Controls(parent As Control) As IEnumerable(Of Control)
+        For Each c As Control In parent.Controls
+            Yield c
+            For Each d As Control In Controls(c)
+                Yield d
+            Next
+        Next
+    End Function
+
+    ''' <summary>A field or property of the object (or of its base classes), whatever its access.</summary>
+    Public Shared Function [Get](o As Object, name As String) As Object
+        Dim t As Type = o.GetType()
+        Do
+            Dim p As PropertyInfo = t.GetProperty(name, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.DeclaredOnly)
+            If p IsNot Nothing Then Return p.GetValue(o)
+            Dim f As FieldInfo = t.GetField(name, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.DeclaredOnly)
+            If f IsNot Nothing Then Return f.GetValue(o)
+            t = t.BaseType
+        Loop
+    End Function
+
+    ''' <summary>Raises a control's event through its protected On... method, as a click or a change would.</summary>
+    Public Shared Sub Raise(control As Object, onEvent As String, e As EventArgs)
+        Try
+            control.GetType().GetMethod(onEvent, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, New Type() {e.GetType()}, Nothing).Invoke(control, New Object() {e})
+        Catch ex As TargetInvocationException
+            Throw ex.InnerException
+        End Try
+    End Sub
+
+    ''' <summary>Clicks a button (of the main window when it is a name) whatever window it is in.</summary>
+    Public Sub Press(owner As Object, button As String)
+        Raise([Get](owner, button), "OnClick", EventArgs.Empty)
+    End Sub
+
+    ''' <summary>Clicks a menu item of the window.</summary>
+    Public Sub Menu(owner As Object, item As String)
+        CType([Get](owner, item), MenuItem).PerformClick()
+    End Sub
+
+    ''' <summary>Clicks a toolbar button as its toolbar reports it.</summary>
+    Public Sub Tool(owner As Object, toolbar As String, button As String)
+        Raise([Get](owner, toolbar), "OnButtonClick", New ToolBarButtonClickEventArgs(CType([Get](owner, button), ToolBarButton)))
+    End Sub
+
+    ''' <summary>The newest open child of this type.</summary>
+    Public Function Child(Of T As Form)() As T
+        Return Form.MdiChildren.OfType(Of T)().Last()
+    End Function
+
+    ''' <summary>Waits, handling events, until the condition holds (up to five seconds).</summary>
+    Public Shared Function WaitFor(condition As Func(Of Boolean)) As Boolean
+        Dim until As Date = Now.AddSeconds(5)
+        Do Until condition()
+            If Now > until Then Return False
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+        Return True
+    End Function
+
+    ''' <summary>Shows the System Tools pane at the page with this title.</summary>
+    Public Sub ShowToolsPage(title As String)
+        Dim pane As Control = [Get](Form, "XpTaskPaneSysTools")
+        If Not CBool([Get](Form, "DockingManager1").GetDockVisibility(pane)) Then Menu(Form, "MenuItem21")
+        Dim picker As ComboBox = pane.Controls.OfType(Of ComboBox)().First()
+        picker.SelectedIndex = picker.Items.IndexOf(title)
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>
+    ''' Puts an opener named xdg-open first on the PATH that only notes what it is asked to open;
+    ''' returns the file of notes.
+    ''' </summary>
+    Public Function FakeOpener() As String
+        Dim bin As String = Directory.CreateDirectory(Path.Combine(Dir, "opener")).FullName
+        Dim notes As String = Path.Combine(bin, "opened")
+        File.WriteAllText(Path.Combine(bin, "xdg-open"), "#!/bin/sh" & vbLf & "printf '%s\n' ""$1"" >> """ & notes & """" & vbLf)
+        Process.Start("chmod", "+x """ & Path.Combine(bin, "xdg-open") & """").WaitForExit()
+        pathBefore = Environment.GetEnvironmentVariable("PATH")
+        Environment.SetEnvironmentVariable("PATH", bin & ":" & pathBefore)
+        Return notes
+    End Function
+    Private pathBefore As String
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        timer.Stop()
+        If pathBefore IsNot Nothing Then Environment.SetEnvironmentVariable("PATH", pathBefore)
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) x IsNot Form AndAlso x.MdiParent Is Nothing).ToArray()
+            f.Dispose()
+        Next
+        Form.Dispose()
+        Directory.Delete(Dir, True)
+        If dialogError IsNot Nothing Then Throw New Exception("in a dialog", dialogError)
+    End Sub
+End Class
+
+''' <summary>
+''' A web server on this machine (127.0.0.1) for one test. It answers every request with a small page
+''' naming the address asked for, so it serves as a site and as a proxy alike; an address with "slow"
+''' is answered after a second, one with "login" asks a proxy client for its credentials (407) first
+''' and shows the user it then gets.
+''' </summary>
+Friend NotInheritable Class LocalWeb
+    Implements IDisposable
+
+    Private ReadOnly listener As New TcpListener(IPAddress.Loopback, 0)
+    Public ReadOnly Requests As New List(Of String)
+
+    Public Sub New()
+        listener.Start()
+        Dim serving As New Threading.Thread(AddressOf Serve) With {.IsBackground = True}
+        serving.Start()
+    End Sub
+
+    Public ReadOnly Property Port As Integer
+        Get
+            Return CType(listener.LocalEndpoint, IPEndPoint).Port
+        End Get
+    End Property
+
+    Public ReadOnly Property Url As String
+        Get
+            Return "http://127.0.0.1:" & Port & "/"
+        End Get
+    End Property
+
+    Private Sub Serve()
+        Try
+            Do
+                Using client As TcpClient = listener.AcceptTcpClient(), stream As NetworkStream = client.GetStream()
+                    Dim reader As New StreamReader(stream, Encoding.ASCII)
+                    Dim target As String = reader.ReadLine().Split(" "c)(1)
+                    Dim user As String = "", line As String = reader.ReadLine()
+                    Do While line <> ""
+                        If line.StartsWith("Proxy-Authorization: Basic ") Then user = Encoding.UTF8.GetString(Convert.FromBase64String(line.Substring(27)))
+                        line = reader.ReadLine()
+                    Loop
+                    SyncLock Requests
+                        Requests.Add(target)
+                    End SyncLock
+                    If target.Contains("slow") Then Threading.Thread.Sleep(1000)
+                    Dim head As String = "200 OK" & vbCrLf & "Content-Type: text/html; charset=utf-8"
+                    Dim body As String = "<html><head><title>Local page</title></head><body><p>Page " & target & "</p><p>C++ is a+b=c</p><p>" & user & "</p></body></html>"
+                    If target.Contains("login") AndAlso user = "" Then head = "407 Proxy Authentication Required" & vbCrLf & "Proxy-Authenticate: Basic realm=""local""" : body = ""
+                    Dim bytes As Byte() = Encoding.UTF8.GetBytes(body)
+                    Dim reply As Byte() = Encoding.ASCII.GetBytes("HTTP/1.1 " & head & vbCrLf & "Content-Length: " & bytes.Length & vbCrLf & "Connection: close" & vbCrLf & vbCrLf)
+                    stream.Write(reply, 0, reply.Length)
+                    stream.Write(bytes, 0, bytes.Length)
+                    client.Client.Shutdown(SocketShutdown.Send)
+                End Using
+            Loop
+        Catch ex As Exception
+            ' The listener was stopped.
+        End Try
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        listener.Stop()
+    End Sub
+End Class
