@@ -61,7 +61,7 @@ Partial Public Class MainForm
 			Dim myProcess As New System.Diagnostics.Process()
 			' Start is called with only the MY_REXX string and no arguments. The temp file path is
 			' not passed by this call, so the command itself has to locate the script.
-			myProcess.Start(Me.MY_REXX)
+			ShellOpen(Me.MY_REXX)
 		End If
 	End Sub
 
@@ -105,7 +105,7 @@ Partial Public Class MainForm
 			Dim myProcess As New System.Diagnostics.Process()
 			' Only the MY_PHP command string is launched. The handler neither waits for the
 			' process to exit nor captures its output into EditControlOutput.
-			myProcess.Start(Me.MY_PHP)
+			ShellOpen(Me.MY_PHP)
 		End If
 	End Sub
 
@@ -511,7 +511,7 @@ Partial Public Class MainForm
 			Dim myProcess As New System.Diagnostics.Process()
 			' The launch gets only the MY_VBS command string and does not wait for the process to
 			' exit.
-			myProcess.Start(Me.MY_VBS)
+			ShellOpen(Me.MY_VBS)
 		End If
 	End Sub
 
@@ -544,7 +544,7 @@ Partial Public Class MainForm
 
 			Dim myProcess As New System.Diagnostics.Process()
 			' The file is closed before MY_JS starts, so the process sees the complete text.
-			myProcess.Start(Me.MY_JS)
+			ShellOpen(Me.MY_JS)
 		End If
 	End Sub
 

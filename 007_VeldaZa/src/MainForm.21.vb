@@ -63,7 +63,7 @@ Partial Public Class MainForm
                     ' follows.
                     tmyStreamWriter.Close()
 
-                    System.Diagnostics.Process.Start(MY_VBS)
+                    ShellOpen(MY_VBS)
                 ElseIf ComboBoxScripts.SelectedItem Is "WScript" Then
                     Dim tmyScriptFile As String = Appath + ".\bin\Temp\" + "test.vbs"
                     Dim tmyFileStream As New System.IO.FileStream(tmyScriptFile, IO.FileMode.Create)
@@ -71,7 +71,7 @@ Partial Public Class MainForm
                     tmyStreamWriter.Write(ActiveDoc.SyntaxBoxControl1.Document.Text)
                     tmyStreamWriter.Close()
 
-                    System.Diagnostics.Process.Start(MY_VBS)
+                    ShellOpen(MY_VBS)
 
 
                 Else : MsgBox("You must select a ""Script Type"" before execution")
@@ -100,7 +100,7 @@ Partial Public Class MainForm
                     tmyStreamWriter.Write(ActiveDoc.SyntaxBoxControl1.Document.Text)
                     tmyStreamWriter.Close()
 
-                    System.Diagnostics.Process.Start(MY_JS)
+                    ShellOpen(MY_JS)
 
                 ElseIf ComboBoxScripts.SelectedItem Is "WScript" Then
                     Dim tmyScriptFile As String = Appath + ".\bin\Temp\" + "test.js"
@@ -110,7 +110,7 @@ Partial Public Class MainForm
                     tmyStreamWriter.Write(ActiveDoc.SyntaxBoxControl1.Document.Text)
                     tmyStreamWriter.Close()
 
-                    System.Diagnostics.Process.Start(MY_JS)
+                    ShellOpen(MY_JS)
                 Else : MsgBox("You must select a ""Script Type"" before execution")
 
                 End If
@@ -133,7 +133,7 @@ Partial Public Class MainForm
                 tmyStreamWriter.Write(ActiveDoc.SyntaxBoxControl1.Document.Text)
                 tmyStreamWriter.Close()
 
-                System.Diagnostics.Process.Start(MY_BAT)
+                ShellOpen(MY_BAT)
             End If
         ElseIf e.Button Is ToolBarButtonRunKiXtart Then
             If tabbedMDIManager.MdiChildren.Length <= 0 Then
@@ -142,7 +142,7 @@ Partial Public Class MainForm
             On Error Resume Next
             ActiveDoc = ActiveMdiChild
             If ActiveMdiChild Is ActiveDoc Then
-                ' Execution of a saved KiXtart file goes through the shell: Process.Start on the
+                ' Execution of a saved KiXtart file goes through the shell: ShellOpen on the
                 ' document's own path launches whatever program Windows associates with its
                 ' extension. No temporary copy is involved.
                 ScriptCheck.KiXtartExecChk()
@@ -171,7 +171,7 @@ Partial Public Class MainForm
                         ' without a message. Only the unmodified path below reports the wrong
                         ' extension.
                         If kExtChk.EndsWith(".kix") Then
-                            System.Diagnostics.Process.Start(ActiveDoc.filename)
+                            ShellOpen(ActiveDoc.filename)
                             Exit Sub
                         Else
                         End If
@@ -182,7 +182,7 @@ Partial Public Class MainForm
                     ' An unmodified document is checked and started directly, with no save prompt.
                     Dim kExtChk As String = System.IO.Path.GetExtension(ActiveDoc.filename)
                     If kExtChk.EndsWith(".kix") Then
-                        System.Diagnostics.Process.Start(ActiveDoc.filename)
+                        ShellOpen(ActiveDoc.filename)
                         Exit Sub
                     Else
                         MsgBox("This file does not appear to be a valid KiXtart file!  Files with the extension " & kExtChk & " cannot be executed by KiXtart! ")
@@ -220,7 +220,7 @@ Partial Public Class MainForm
                         ActiveDoc.SaveFile()
                         Dim pExtChk As String = System.IO.Path.GetExtension(ActiveDoc.filename)
                         If pExtChk.EndsWith(".php") Then
-                            System.Diagnostics.Process.Start(ActiveDoc.filename)
+                            ShellOpen(ActiveDoc.filename)
                         Else
                         End If
                     Else : MsgBox("Execution cancelled")
@@ -231,7 +231,7 @@ Partial Public Class MainForm
                     ' that extension, and nothing runs.
                     Dim pExtChk As String = System.IO.Path.GetExtension(ActiveDoc.filename)
                     If pExtChk.EndsWith(".php") Then
-                        System.Diagnostics.Process.Start(ActiveDoc.filename)
+                        ShellOpen(ActiveDoc.filename)
                     Else
                         MsgBox("This file does not appear to be a valid PHP file!  Files with the extension " & pExtChk & " cannot be executed by PHP! ")
                         Exit Sub
@@ -262,7 +262,7 @@ Partial Public Class MainForm
                         ActiveDoc.SaveFile()
                         Dim iExtChk As String = System.IO.Path.GetExtension(ActiveDoc.filename)
                         If iExtChk.EndsWith(".rexx") Then
-                            System.Diagnostics.Process.Start(ActiveDoc.filename)
+                            ShellOpen(ActiveDoc.filename)
                         Else
                         End If
                     Else : MsgBox("Execution cancelled")
@@ -271,7 +271,7 @@ Partial Public Class MainForm
                 Else
                     Dim iExtChk As String = System.IO.Path.GetExtension(ActiveDoc.filename)
                     If iExtChk.EndsWith(".rexx") Then
-                        System.Diagnostics.Process.Start(ActiveDoc.filename)
+                        ShellOpen(ActiveDoc.filename)
                     Else
                         MsgBox("This file does not appear to be a valid Rexx file!  Files with the extension " & iExtChk & " cannot be executed by Rexx! ")
                         Exit Sub
@@ -311,15 +311,15 @@ Partial Public Class MainForm
                     ' list PerlExtChk uses. A change to one list must be made in both places.
                     Dim tExtChk As String = System.IO.Path.GetExtension(ActiveDoc.filename)
                     If tExtChk.EndsWith(".pl") Then
-                        System.Diagnostics.Process.Start(ActiveDoc.filename)
+                        ShellOpen(ActiveDoc.filename)
                     ElseIf tExtChk.EndsWith(".plx") Then
-                        System.Diagnostics.Process.Start(ActiveDoc.filename)
+                        ShellOpen(ActiveDoc.filename)
                     ElseIf tExtChk.EndsWith(".cgi") Then
-                        System.Diagnostics.Process.Start(ActiveDoc.filename)
+                        ShellOpen(ActiveDoc.filename)
                     ElseIf tExtChk.EndsWith(".perl") Then
-                        System.Diagnostics.Process.Start(ActiveDoc.filename)
+                        ShellOpen(ActiveDoc.filename)
                     ElseIf tExtChk.EndsWith(".pm") Then
-                        System.Diagnostics.Process.Start(ActiveDoc.filename)
+                        ShellOpen(ActiveDoc.filename)
                     Else
                         MsgBox("This file does not appear to be a valid Perl file!  Files with the extension " & tExtChk & " cannot be executed by Perl! ")
                         Exit Sub
@@ -350,13 +350,13 @@ Partial Public Class MainForm
                         ' Whatever program is associated with the saved file's extension is
                         ' started.
                         ActiveDoc.SaveFile()
-                        System.Diagnostics.Process.Start(ActiveDoc.filename)
+                        ShellOpen(ActiveDoc.filename)
                     Else : MsgBox("Execution cancelled")
                         Exit Sub
                     End If
                 Else
                     ' An unmodified, already-named document is handed straight to the shell.
-                    System.Diagnostics.Process.Start(ActiveDoc.filename)
+                    ShellOpen(ActiveDoc.filename)
                 End If
             Else
             End If
@@ -374,15 +374,15 @@ Partial Public Class MainForm
         ' run after any save that can rename it.
         Dim tExtChk As String = System.IO.Path.GetExtension(tDoc.filename)
         If tExtChk.EndsWith(".pl") Then
-            System.Diagnostics.Process.Start(tDoc.filename)
+            ShellOpen(tDoc.filename)
         ElseIf tExtChk.EndsWith(".plx") Then
-            System.Diagnostics.Process.Start(tDoc.filename)
+            ShellOpen(tDoc.filename)
         ElseIf tExtChk.EndsWith(".cgi") Then
-            System.Diagnostics.Process.Start(tDoc.filename)
+            ShellOpen(tDoc.filename)
         ElseIf tExtChk.EndsWith(".perl") Then
-            System.Diagnostics.Process.Start(tDoc.filename)
+            ShellOpen(tDoc.filename)
         ElseIf tExtChk.EndsWith(".pm") Then
-            System.Diagnostics.Process.Start(tDoc.filename)
+            ShellOpen(tDoc.filename)
         Else
             ' An unrecognised extension is reported with its actual value, for example ".txt", and
             ' nothing is started.
@@ -399,7 +399,7 @@ Partial Public Class MainForm
     ''' <summary>
     ''' Handles the .NET scripting toolbar. For each button, the active document's text is written
     ''' to a temporary file whose extension matches the language chosen in ComboBoxScriptType, and a
-    ''' per-language target is started. Every click, whichever button, ends with ClearTemp.
+    ''' per-language target is started. Each run first empties the temporary folder (ClearTemp).
     ''' </summary>
     Private Sub ToolBarNetScripts_ButtonClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ToolBarButtonClickEventArgs) Handles ToolBarNetScripts.ButtonClick
         If e.Button Is ToolBarButtonEldator Then
@@ -407,8 +407,11 @@ Partial Public Class MainForm
                 Exit Sub
             End If
             ' As in the COM script handler, errors from here on are skipped. A failure to write
-            ' the temporary file does not stop the start or the final ClearTemp.
+            ' the temporary file does not stop the start.
             On Error Resume Next
+            ' The last run's scripts are cleared before this one is written: cleared right after the
+            ' start, the script was gone before its host read it.
+            ClearTemp()
             ActiveDoc = ActiveMdiChild
 
 
@@ -425,7 +428,7 @@ Partial Public Class MainForm
                     tmyStreamWriter.Write(ActiveDoc.SyntaxBoxControl1.Document.Text)
                     tmyStreamWriter.Close()
 
-                    System.Diagnostics.Process.Start(MY_VBX)
+                    ShellOpen(MY_VBX)
 
 
                 ElseIf ComboBoxScriptType.SelectedItem Is "C#Sharp" Then
@@ -436,7 +439,7 @@ Partial Public Class MainForm
                     tmyStreamWriter.Write(ActiveDoc.SyntaxBoxControl1.Document.Text)
                     tmyStreamWriter.Close()
 
-                    System.Diagnostics.Process.Start(MY_CSX)
+                    ShellOpen(MY_CSX)
 
 
                 ElseIf ComboBoxScriptType.SelectedItem Is "J#Sharp" Then
@@ -449,7 +452,7 @@ Partial Public Class MainForm
                     tmyStreamWriter.Write(ActiveDoc.SyntaxBoxControl1.Document.Text)
                     tmyStreamWriter.Close()
 
-                    System.Diagnostics.Process.Start(MY_JSX)
+                    ShellOpen(MY_JSX)
 
 
                 ElseIf ComboBoxScriptType.SelectedItem Is "Java" Then
@@ -460,7 +463,7 @@ Partial Public Class MainForm
                     tmyStreamWriter.Write(ActiveDoc.SyntaxBoxControl1.Document.Text)
                     tmyStreamWriter.Close()
 
-                    System.Diagnostics.Process.Start(MY_VJX)
+                    ShellOpen(MY_VJX)
 
                 ElseIf ComboBoxScriptType.SelectedItem Is "PSF" Then
                     Dim tmyScriptFile As String = Appath + ".\bin\Temp\" + "test.psf"
@@ -470,7 +473,7 @@ Partial Public Class MainForm
                     tmyStreamWriter.Write(ActiveDoc.SyntaxBoxControl1.Document.Text)
                     tmyStreamWriter.Close()
 
-                    System.Diagnostics.Process.Start(MY_PSF)
+                    ShellOpen(MY_PSF)
 
                 Else : MsgBox("You must select a ""Script Type"" before execution")
 
@@ -483,6 +486,7 @@ Partial Public Class MainForm
                 Exit Sub
             End If
             On Error Resume Next
+            ClearTemp()
             ActiveDoc = ActiveMdiChild
 
 
@@ -499,7 +503,7 @@ Partial Public Class MainForm
                     tmyStreamWriter.Write(ActiveDoc.SyntaxBoxControl1.Document.Text)
                     tmyStreamWriter.Close()
 
-                    System.Diagnostics.Process.Start(MY_NVB)
+                    ShellOpen(MY_NVB)
 
                 ElseIf ComboBoxScriptType.SelectedItem Is "J#Sharp" Then
                     Dim tmyScriptFile As String = Appath + ".\bin\Temp\" + "test.njs"
@@ -509,7 +513,7 @@ Partial Public Class MainForm
                     tmyStreamWriter.Write(ActiveDoc.SyntaxBoxControl1.Document.Text)
                     tmyStreamWriter.Close()
 
-                    System.Diagnostics.Process.Start(MY_NJS)
+                    ShellOpen(MY_NJS)
 
                 ElseIf ComboBoxScriptType.SelectedItem Is "C#Sharp" Then
                     Dim tmyScriptFile As String = Appath + ".\bin\Temp\" + "test.ncs"
@@ -519,7 +523,7 @@ Partial Public Class MainForm
                     tmyStreamWriter.Write(ActiveDoc.SyntaxBoxControl1.Document.Text)
                     tmyStreamWriter.Close()
 
-                    System.Diagnostics.Process.Start(MY_NCS)
+                    ShellOpen(MY_NCS)
                 ElseIf ComboBoxScriptType.SelectedItem Is "Java" Then
                     ' Java and PSF selections are refused here with a specific message, and no
                     ' file is written for them.
@@ -531,9 +535,6 @@ Partial Public Class MainForm
             Else
             End If
         End If
-        ' Process.Start does not wait for the launched program to finish. This cleanup therefore
-        ' runs as soon as the launch call returns, and also after clicks that launched nothing.
-        ClearTemp()
     End Sub
 
 #End Region

@@ -252,7 +252,7 @@ Partial Public Class MainForm
 
             ' Starts whatever path MY_BAT holds, not the temp file itself. The text is written and
             ' the file closed first, so test.bat is complete before that program starts.
-            System.Diagnostics.Process.Start(MY_BAT)
+            ShellOpen(MY_BAT)
         End If
     End Sub
 
@@ -275,7 +275,7 @@ Partial Public Class MainForm
 
             ' Starts the program whose path is in MY_KIX. As with the batch command, the file is
             ' already closed at this point, so its contents are complete.
-            System.Diagnostics.Process.Start(MY_KIX)
+            ShellOpen(MY_KIX)
 
         End If
     End Sub
