@@ -541,6 +541,36 @@ Partial Public Class MainForm
 
 #End Region
 
+#Region " Regular Expressions "
+
+    ''' <summary>
+    ''' Tests the pattern of TextBox1 on the text of TextBox2 with the options checked (ignore case,
+    ''' multiline, singleline) and lists the matches in TextBox3. A pattern that does not parse is
+    ''' reported there instead.
+    ''' </summary>
+    Private Sub TestRegExButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TestRegExButton.Click
+        Dim options As RegexOptions = RegexOptions.None
+        If CheckBox1.Checked Then options = options Or RegexOptions.IgnoreCase
+        If CheckBox2.Checked Then options = options Or RegexOptions.Multiline
+        If CheckBox3.Checked Then options = options Or RegexOptions.Singleline
+        Dim re As Regex
+        Try
+            re = New Regex(TextBox1.Text, options)
+        Catch ex As ArgumentException
+            TextBox3.Text = "ERROR: " & ex.Message
+            Exit Sub
+        End Try
+        Dim found As MatchCollection = re.Matches(TextBox2.Text)
+        Dim result As String = found.Count & " match(es)" & vbCrLf
+        Dim m As Match
+        For Each m In found
+            result = result & m.Index & ": " & m.Value & vbCrLf
+        Next
+        TextBox3.Text = result
+    End Sub
+
+#End Region
+
 End Class
 
 ''' <summary>

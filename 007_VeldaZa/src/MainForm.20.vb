@@ -45,6 +45,23 @@ Partial Public Class MainForm
         FrmEd.SyntaxBoxControl1.Focus()
     End Sub
 
+    ''' <summary>
+    ''' Open, on the file list's context menu: the same as a double-click on the chosen file.
+    ''' </summary>
+    Private Sub MenuItem171_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem171.Click
+        FileListBox1_DoubleClick(sender, e)
+    End Sub
+
+    ''' <summary>
+    ''' Run with Associated Program: ProcessExecute starts the chosen file with UseShellExecute, so
+    ''' the program registered for its type opens it.
+    ''' </summary>
+    Private Sub MenuItem172_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem172.Click
+        On Error Resume Next
+        ProcessExecute.StartInfo.FileName = FileListBox1.Folder.ToString() & "/" & FileListBox1.FileName
+        ProcessExecute.Start()
+    End Sub
+
     Private Sub ToolBarNet_ButtonClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ToolBarButtonClickEventArgs) Handles ToolBarNet.ButtonClick
         If e.Button Is ToolBarButtonExecute Then
             On Error Resume Next
@@ -391,6 +408,55 @@ Partial Public Class MainForm
         ElseIf e.Button Is Me.ToolBarButtonDHTML Then
         End If
 
+    End Sub
+
+    ''' <summary>
+    ''' Acts on the active document for each button of the editor-tools toolbar. A click while no
+    ''' EditDocument is active does nothing.
+    ''' </summary>
+    Private Sub ToolBarEditorTools_ButtonClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ToolBarButtonClickEventArgs) Handles ToolBarEditorTools.ButtonClick
+        On Error Resume Next
+        ActiveDoc = CType(Me.ActiveMdiChild, EditDocument) 'Assigns Active document
+        If ActiveDoc Is Nothing Or Not Me.ActiveMdiChild Is ActiveDoc Then
+            Exit Sub
+        End If
+        Dim i As Integer
+        With ActiveDoc.SyntaxBoxControl1
+            If e.Button Is Me.ToolBarButtonToolsBookmark Then
+                .ToggleBookmark()
+            ElseIf e.Button Is Me.ToolBarButtonToolsNextBookMark Then
+                .GotoNextBookmark()
+            ElseIf e.Button Is Me.ToolBarButtonToolsPrevBookmark Then
+                .GotoPreviousBookmark()
+            ElseIf e.Button Is Me.ToolBarButtonToolsRemoveBookmarks Then
+                For i = 0 To .Document.Count - 1
+                    .Document(i).Bookmarked = False
+                Next
+            ElseIf e.Button Is Me.ToolBarButtonToolsViewWhiteSpace Then
+                .ShowWhitespace = Not .ShowWhitespace
+            ElseIf e.Button Is Me.ToolBarButtonToolsOutlining Then
+                .Document.Folding = Not .Document.Folding
+            ElseIf e.Button Is Me.ToolBarButtonToolsGoto Then
+                .ShowGotoLine()
+            ElseIf e.Button Is Me.ToolBarButtonToolsBrace Then
+                .BracketMatching = Not .BracketMatching
+            ElseIf e.Button Is Me.ToolBarButtonToolsPageUp Then
+                ' A page is as many rows as the editor shows at its font's height.
+                .Caret.MoveUp(.ClientSize.Height \ .Font.Height, False)
+            ElseIf e.Button Is Me.ToolBarButtonToolsPageDown Then
+                .Caret.MoveDown(.ClientSize.Height \ .Font.Height, False)
+            ElseIf e.Button Is Me.ToolBarSmartIndentScope Then
+                .Indent = Compona.Windows.Forms.SyntaxBox.IndentStyle.Scope
+            ElseIf e.Button Is Me.ToolBarButtonSmartIndentOff Then
+                .Indent = Compona.Windows.Forms.SyntaxBox.IndentStyle.None
+            ElseIf e.Button Is Me.ToolBarButtonSmartIndentOn Then
+                .Indent = Compona.Windows.Forms.SyntaxBox.IndentStyle.Smart
+            ElseIf e.Button Is Me.ToolBarButtonSort Then
+                MySortX()
+            ElseIf e.Button Is Me.ToolBarButtonNormalize Then
+                AutoCaseParser()
+            End If
+        End With
     End Sub
 
 #Region "Main Menu Items"

@@ -673,4 +673,114 @@ Partial Public Class MainForm
         txtReplace.Clear()
     End Sub
 
+#Region " Task Manager "
+    ''' <summary>
+    ''' Lists the running processes, then Timer2 lists them again at each tick.
+    ''' </summary>
+    Private Sub StartTskMgrButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StartTskMgrButton.Click
+        ListProcesses()
+        Timer2.Start()
+    End Sub
+
+    Private Sub StopTskMgrButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StopTskMgrButton.Click
+        Timer2.Stop()
+    End Sub
+
+    Private Sub Timer2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer2.Tick
+        ListProcesses()
+    End Sub
+
+    ''' <summary>
+    ''' Ends the process of the selected row, found again by its id.
+    ''' </summary>
+    Private Sub cmdEndProc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdEndProc.Click
+        If lvwProcesses.SelectedItems.Count = 0 Then
+            Exit Sub
+        End If
+        Try
+            Dim proc As Process = Process.GetProcessById(CInt(lvwProcesses.SelectedItems(0).SubItems(1).Text))
+            proc.Kill()
+            proc.WaitForExit(5000)
+        Catch ex As System.Exception
+            MsgBox("ERROR: " & ex.Message & "  The process was not ended.")
+        End Try
+        ListProcesses()
+    End Sub
+
+    ''' <summary>
+    ''' Fills lvwProcesses with image name, id, user and window title, keeping the selected process
+    ''' and the scrolled position. The user name needs WMI (Win32_Process.GetOwner), which .NET's
+    ''' Process does not give, so that column stays empty.
+    ''' </summary>
+    Private Function ListProcesses()
+        On Error Resume Next
+        Dim selected As String = ""
+        Dim top As Integer = 0
+        If lvwProcesses.SelectedItems.Count > 0 Then selected = lvwProcesses.SelectedItems(0).SubItems(1).Text
+        If Not lvwProcesses.TopItem Is Nothing Then top = lvwProcesses.TopItem.Index
+        lvwProcesses.BeginUpdate()
+        lvwProcesses.Items.Clear()
+        Dim proc As Process
+        For Each proc In Process.GetProcesses()
+            ' A process that ends while the list is filled fails on its own row, which is left out.
+            ' One without a main window has no title (Mono's MainWindowTitle gives "null" for it).
+            Dim title As String = ""
+            If Not proc.MainWindowHandle.Equals(IntPtr.Zero) Then title = proc.MainWindowTitle
+            Dim item As New ListViewItem(New String() {proc.ProcessName, proc.Id.ToString(), "", title})
+            lvwProcesses.Items.Add(item)
+            item.Selected = (item.SubItems(1).Text = selected)
+        Next
+        lvwProcesses.EndUpdate()
+        lvwProcesses.TopItem = lvwProcesses.Items(Math.Min(top, lvwProcesses.Items.Count - 1))
+    End Function
+#End Region
+
+#Region " Services "
+    ''' <summary>
+    ''' Lists the services of the machine named in txtMachine ("." is this machine). Where the
+    ''' service manager cannot be reached the list stays empty and the error is shown.
+    ''' </summary>
+    Private Sub cmdRefresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdRefresh.Click
+        lvwServices.Items.Clear()
+        Try
+            Dim svc As ServiceController
+            For Each svc In ServiceController.GetServices(txtMachine.Text)
+                lvwServices.Items.Add(New ListViewItem(New String() {svc.ServiceName, svc.DisplayName, svc.Status.ToString()}))
+            Next
+        Catch ex As System.Exception
+            MsgBox("ERROR: " & ex.Message & "  The services of """ & txtMachine.Text & """ could not be listed.")
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Enables Start for a stopped service and Stop for a running one, by the state of the clicked row.
+    ''' </summary>
+    Private Sub lvwServices_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lvwServices.Click
+        If lvwServices.SelectedItems.Count = 0 Then
+            Exit Sub
+        End If
+        Dim state As String = lvwServices.SelectedItems(0).SubItems(2).Text
+        cmdStart.Enabled = (state = ServiceControllerStatus.Stopped.ToString())
+        cmdStop.Enabled = (state = ServiceControllerStatus.Running.ToString())
+    End Sub
+
+    ''' <summary>
+    ''' Stops the selected service, waits for it to stop and lists the services again.
+    ''' </summary>
+    Private Sub cmdStop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdStop.Click
+        If lvwServices.SelectedItems.Count = 0 Then
+            Exit Sub
+        End If
+        Try
+            Dim svc As New ServiceController(lvwServices.SelectedItems(0).Text, txtMachine.Text)
+            svc.Stop()
+            svc.WaitForStatus(ServiceControllerStatus.Stopped, TimeSpan.FromSeconds(30))
+        Catch ex As System.Exception
+            MsgBox("ERROR: " & ex.Message & "  The service was not stopped.")
+            Exit Sub
+        End Try
+        cmdRefresh_Click(sender, e)
+    End Sub
+#End Region
+
 End Class

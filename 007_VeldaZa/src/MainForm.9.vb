@@ -131,6 +131,29 @@ Partial Public Class MainForm
         GetSyntaxType()
     End Sub
 
+    'Start System Tool > used on the System Tools page
+    Private Sub UltraTreeSystemTools_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UltraTreeSystemTools.DoubleClick
+        ' A tool that cannot be started (not on this system) leaves the click without effect.
+        On Error Resume Next
+        Select Case UltraTreeSystemTools.ActiveNode.Tag
+            Case "Notepad" : ProcessNotepad.Start()
+            Case "WordPad" : ProcessWordpad.Start()
+            Case "Paint" : ProcessPaint.Start()
+            Case "Calculator" : ProcessCalc.Start()
+            Case "Character Map" : ProcessCharMap.Start()
+            Case "Private Character Editor" : ProcessCharEdit.Start()
+            Case "On-Screen Keyboard" : ProcessKeyboard.Start()
+            Case "Command Prompt" : ProcessCmd.Start()
+            Case "Telnet" : ProcessTelnet.Start()
+            Case "Internet Explorer" : ProcessIE.Start()
+            Case "Registry Editor" : ProcessRegedit.Start()
+            Case "System Configuration Editor" : ProcessSysEdit.Start()
+            Case "Microsoft Management Console" : ProcessMMC.Start()
+            Case "ODBC Data Sources" : ProcessODBC.Start()
+            Case "Object Packager" : ProcessPackager.Start()
+        End Select
+    End Sub
+
 #Region " Menu Item Click Events "
 
     'File Menu

@@ -1,7 +1,7 @@
 // Stand-in for the Compona SyntaxBox editor control (Compona.Windows.Forms.SyntaxBoxControl and the
 // Compona.Windows.Forms.SyntaxBox types), built on a WinForms TextBox bound to a SyntaxDocument: caret,
-// selection, clipboard, undo, find, go-to-line, bookmarks, the AutoList pop-up, the InfoTip and keyboard
-// actions. Colouring, the gutter, line numbers, folding and split views are the original's renderer:
+// selection, clipboard, undo, find, go-to-line, bookmarks, a new line's indent, the AutoList pop-up, the InfoTip and keyboard
+// actions. Colouring, the gutter, line numbers, white space, folding and split views are the original's renderer:
 // their settings are kept as plain properties and not drawn.
 using System;
 using System.Collections.Generic;
@@ -304,6 +304,13 @@ namespace Compona.Windows.Forms
                 }
             }
             if (keyData == Keys.Escape && infoTip.Visible) { InfoTipVisible = false; return true; }
+            if (keyData == Keys.Enter && Indent != IndentStyle.None && !ReadOnly)
+            {
+                // a new line starts at the indent of the caret's row (Scope and Smart alike: the scopes are the renderer's)
+                string row = Caret.CurrentRow.Text;
+                SelectedText = "\r\n" + row.Substring(0, row.Length - row.TrimStart(' ', '\t').Length);
+                return true;
+            }
             Keys key = keyData & Keys.KeyCode;
             bool shift = (keyData & Keys.Shift) != 0, control = (keyData & Keys.Control) != 0, alt = (keyData & Keys.Alt) != 0;
             foreach (var action in KeyboardActions.ToArray())
@@ -485,6 +492,7 @@ namespace Compona.Windows.Forms
         public bool ShowGutterMargin { get; set; } = true;
         public bool ShowLineNumbers { get; set; } = true;
         public bool ShowTabGuides { get; set; }
+        public bool ShowWhitespace { get; set; }
         public bool SmoothScroll { get; set; }
         public int SmoothScrollSpeed { get; set; }
         public int GutterMarginWidth { get; set; }
@@ -505,7 +513,7 @@ namespace Compona.Windows.Forms
 namespace Compona.Windows.Forms.SyntaxBox
 {
     public enum ActiveView { BottomRight }
-    public enum IndentStyle { None }
+    public enum IndentStyle { None, Scope, Smart }
 
     public delegate void ActionDelegate();
 
