@@ -1,11 +1,14 @@
 // Stand-in for the Compona SyntaxBox document model (namespace Compona.SourceCode): the text held as
 // rows, with insert, undo/redo, the modified flag, bookmarks and printing. Syntax parsing and colouring
-// belong to the original's renderer and are left out: SyntaxFile is only kept, ParseAll only reports.
+// belong to the original's renderer and are left out: of SyntaxFile only the keywords whose case is
+// normalized are read (see SyntaxFile), ParseAll only reports.
 using System;
 using System.Collections.Generic;
 using System.ComponentModel;
 using System.Drawing;
 using System.Drawing.Printing;
+using System.IO;
+using System.Xml;
 using System.Text.RegularExpressions;
 
 namespace Compona.SourceCode
@@ -58,8 +61,39 @@ namespace Compona.SourceCode
         public event EventHandler Parsing;
         public event EventHandler ParsingCompleted;
 
-        /// <summary>Name of the syntax file for the document's language.</summary>
-        public string SyntaxFile { get; set; } = "";
+        /// <summary>
+        /// Name of the syntax file for the document's language. The words of its Keywords elements marked
+        /// NormalizeCase="true" are written in their listed case, whatever the case they are typed in
+        /// (outside "quoted strings"): in the text when the file is set and in text loaded afterwards,
+        /// not as one types.
+        /// </summary>
+        public string SyntaxFile
+        {
+            get { return syntaxFile; }
+            set
+            {
+                syntaxFile = value ?? "";
+                keywordCase = new Dictionary<string, string>(StringComparer.OrdinalIgnoreCase);
+                var syntax = new XmlDocument();
+                if (File.Exists(syntaxFile)) syntax.Load(syntaxFile);
+                foreach (XmlElement keywords in syntax.GetElementsByTagName("Keywords"))
+                    if (keywords.GetAttribute("NormalizeCase") == "true")
+                        foreach (string word in keywords.InnerText.Split((char[])null, StringSplitOptions.RemoveEmptyEntries))
+                            keywordCase[word] = word;
+                for (int y = 0; y < Rows.Count; y++)
+                {
+                    string row = NormalizeCase(Rows[y].Text);
+                    if (row != Rows[y].Text) Replace(new TextPoint(0, y), new TextPoint(Rows[y].Text.Length, y), row, true);
+                }
+            }
+        }
+        string syntaxFile = "";
+        Dictionary<string, string> keywordCase = new Dictionary<string, string>();
+
+        string NormalizeCase(string text)
+        {
+            return keywordCase.Count == 0 ? text : Regex.Replace(text, "\"[^\"]*\"|\\w+", m => keywordCase.TryGetValue(m.Value, out string word) ? word : m.Value);
+        }
         public bool Folding { get; set; }
         public bool Modified { get; set; }
         public int MaxUndoBufferSize { get; set; } = 1000;
@@ -80,7 +114,7 @@ namespace Compona.SourceCode
             get { return string.Join("\r\n", Lines); }
             set
             {
-                Replace(new TextPoint(0, 0), End, value ?? "", false, new TextPoint(0, 0));
+                Replace(new TextPoint(0, 0), End, NormalizeCase(value ?? ""), false, new TextPoint(0, 0));
                 undo.Clear(); undoStep = 0; Modified = false;
             }
         }

@@ -325,3 +325,42 @@ Public Class ScriptsTests
     End Sub
 
 End Class
+
+Public Class EditorToolsTests16
+
+    <Fact>
+    Public Sub SortButton_ShowsTheDocumentsLinesSorted()
+        Using w As New Scripts16
+            w.Document(Nothing, "pear" & vbCrLf & "apple" & vbCrLf & "fig")
+            w.Press("ToolBarEditorTools", "ToolBarButtonSort")
+
+            Assert.StartsWith("Results ", w.Form.ActiveMdiChild.Text)
+            Assert.Equal("apple" & vbCrLf & "fig" & vbCrLf & "pear" & vbCrLf, Scripts16.Editor(w.Form.ActiveMdiChild).Document.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub NormalizeButton_WritesTheKeywordsInTheirCase_AndTurnsItOffAgain()
+        Using w As New Scripts16
+            Dim doc As Form = w.Document(Nothing, "public module hello" & vbCrLf & "  dim DIM_X as string = ""end if""" & vbCrLf & "end module")
+            Dim view As TreeView = CType(Scripts16.Get(w.Form, "UltraTreeSyntax"), Control).Controls.OfType(Of TreeView)().First()
+            view.SelectedNode = Nodes(view.Nodes).First(Function(n) "VB.Net".Equals(n.Tag))
+            w.Press("ToolBarEditorTools", "ToolBarButtonNormalize")
+
+            Assert.EndsWith("AC\VBNet.syn", Scripts16.Editor(doc).Document.SyntaxFile)
+            Assert.Equal("Public Module hello" & vbCrLf & "  Dim DIM_X As String = ""end if""" & vbCrLf & "End Module", Scripts16.Editor(doc).Document.Text)
+            w.Press("ToolBarEditorTools", "ToolBarButtonNormalize")
+            Assert.EndsWith("Syntax\VBNet.syn", Scripts16.Editor(doc).Document.SyntaxFile)
+        End Using
+    End Sub
+
+    Private Shared Iterator Function Nodes(ByVal list As TreeNodeCollection) As IEnumerable(Of TreeNode)
+        For Each n As TreeNode In list
+            Yield n
+            For Each c As TreeNode In Nodes(n.Nodes)
+                Yield c
+            Next
+        Next
+    End Function
+
+End Class
