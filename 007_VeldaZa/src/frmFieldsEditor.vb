@@ -94,8 +94,8 @@ Public Class frmFieldsEditor
         ListBoxItem = ChangedProperty.Modifier.ToString.Substring(1) & " Property " & _
                                                   ChangedProperty.Name & "() As " & ChangedProperty.DataType.ToString.Substring(1)
 
-        ' Writes at EditIndex, the row of the edited field, not at the property's own index.
-        aList.Items.Item(EditIndex) = ListBoxItem
+        ' Writes at the property's own row, which PropertiesListBox keeps parallel to PropertiesList.
+        aList.Items.Item(PropertiesList.IndexOf(ChangedProperty)) = ListBoxItem
     End Sub
 
     Friend Sub AddItemToPropertyListBox(ByRef PropertyObj As aProperty)

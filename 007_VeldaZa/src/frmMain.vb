@@ -232,7 +232,7 @@ Public Class frmMain
                     ElseIf iLastMode = 0 Then
 
                         ' Add the last bit data to the bit difference array list
-                        cArlBitDifMap.Add(New clsBitDif(True, iChangeIndex))
+                        cArlBitDifMap.Add(New clsBitDif(False, iChangeIndex))
 
                         ' Reset the change index
                         iChangeIndex = 1
@@ -266,7 +266,7 @@ Public Class frmMain
                     ElseIf iLastMode = 1 Then
 
                         ' Add the last bit data to the bit difference array list
-                        cArlBitDifMap.Add(New clsBitDif(False, iChangeIndex))
+                        cArlBitDifMap.Add(New clsBitDif(True, iChangeIndex))
 
                         ' Reset the change index
                         iChangeIndex = 1

@@ -19,7 +19,7 @@ Friend NotInheritable Class Window17
     Public ReadOnly Messages As New List(Of String)
     Private ReadOnly answers As New Queue(Of Object)
     Private WithEvents timer As New Timer With {.Interval = 40}
-    Private answered As Form
+    Private ReadOnly answered As New List(Of Form)
     Private dialogError As Exception
 
     Public Sub New()
@@ -35,12 +35,18 @@ Friend NotInheritable Class Window17
     End Sub
 
     Private Sub timer_Tick(sender As Object, e As EventArgs) Handles timer.Tick
-        Dim dialog As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal AndAlso f.Visible)
-        If dialog Is Nothing OrElse dialog Is answered Then Return
-        answered = dialog
+        answered.RemoveAll(Function(f) Not f.Visible)
+        Dim dialog As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal AndAlso f.Visible AndAlso Not answered.Contains(f))
+        If dialog Is Nothing Then Return
+        answered.Add(dialog)
         Dim text As FieldInfo = dialog.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
         If text IsNot Nothing Then Messages.Add(CStr(text.GetValue(dialog)))
         Dim reply As Object = If(answers.Count > 0, answers.Dequeue(), Nothing)
+        ' Answered from the dialog's own loop, so that a dialog the answer opens is answered in turn.
+        dialog.BeginInvoke(New MethodInvoker(Sub() Respond(dialog, reply)))
+    End Sub
+
+    Private Sub Respond(dialog As Form, reply As Object)
         Try
             If TypeOf reply Is Action(Of Form) Then
                 CType(reply, Action(Of Form))(dialog)
@@ -60,7 +66,7 @@ Friend NotInheritable Class Window17
 
     ''' <summary>Presses the first button of the form with one of these captions.</summary>
     Public Shared Sub Click(form As Control, ParamArray captions() As String)
-        Controls(form).OfType(Of Button)().First(Function(b) captions.Contains(b.Text.Replace("&", ""))).PerformClick()
+        Controls(form).OfType(Of Button)().First(Function(b) captions.Contains(b.Text.Replace("&", "").Trim(), StringComparer.OrdinalIgnoreCase)).PerformClick()
     End Sub
 
     Public Shared Iterator Function Controls(parent As Control) As IEnumerable(Of Control)
@@ -223,4 +229,149 @@ Friend NotInheritable Class LocalWeb
     Public Sub Dispose() Implements IDisposable.Dispose
         listener.Stop()
     End Sub
+End Class
+
+''' <summary>
+''' Issue 17: the tool windows the main window opens (binary compare, class generator, MessageBox
+''' wizard, XML editor), each from its command.
+''' </summary>
+Public Class ToolWindowsTests
+
+    Private Shared Sub Settings(ui As Window17, bytes As Integer, noMap As Boolean)
+        ui.Answer(New Action(Of Form)(Sub(f)
+                                          CType(Window17.Get(f, "mnuBytes"), MenuItem).PerformClick()
+                                          CType(Window17.Get(f, "numBufferSize"), NumericUpDown).Value = bytes
+                                          CType(Window17.Get(f, "chkDispBitMap"), CheckBox).Checked = noMap
+                                          Window17.Click(f, "OK")
+                                      End Sub))
+    End Sub
+
+    <Fact>
+    Public Sub FileCompareFindsTheDifferenceAndMapsItWithItsSettingsKeptInTheRegistry()
+        Using ui As New Window17
+            Dim a As String = Path.Combine(ui.Dir, "a.bin"), b As String = Path.Combine(ui.Dir, "b.bin")
+            File.WriteAllText(a, "ABCDEFGH")
+            File.WriteAllText(b, "ABXDEFGH")
+            ui.Tool(ui.Form, "ToolBarToolBox", "ToolBarButtonFileCompare")
+            Dim compare As VeldaZa.frmMain = ui.Child(Of VeldaZa.frmMain)()
+            Try
+                Settings(ui, 4, False)
+                ui.Press(compare, "ButtonSettings")
+                Assert.Equal(4, Application.UserAppDataRegistry.GetValue("gIntBufferSize"))
+                Assert.Equal(1, Application.UserAppDataRegistry.GetValue("gBumBufferMulti"))
+                ui.Answer(a, b, "OK", "Yes")
+                ui.Press(compare, "butFileABrowse")
+                ui.Press(compare, "butFileBBrowse")
+                Assert.Equal("b.bin", Window17.Get(compare, "txtFileBPath").Text)
+
+                ui.Press(compare, "ButtonStart")
+                Assert.Equal("The files do not match", ui.Messages.Last())
+                ui.Press(compare, "ButtonDiffer")
+                Assert.StartsWith("The difference map contains 8 bytes", ui.Messages.Last())
+                Dim map As String = Window17.Get(Application.OpenForms.OfType(Of VeldaZa.frmBitDifMap)().Single(), "txtBitDifmap").Text
+                Assert.Equal(2, map.IndexOf("0"))
+                Assert.Equal(1, map.Count(Function(c) c = "0"c))
+            Finally
+                For Each name As String In {"gIntBufferSize", "gBumBufferMulti", "gBlnStopOnDif", "gBlnDispBitDifMap"}
+                    Application.UserAppDataRegistry.DeleteValue(name, False)
+                Next
+            End Try
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub FileCompareByMd5PerBufferTellsMatchFromMismatchAndKeepsTheFileOnACancelledBrowse()
+        Using ui As New Window17
+            Dim a As String = Path.Combine(ui.Dir, "a.bin"), b As String = Path.Combine(ui.Dir, "b.bin"), c As String = Path.Combine(ui.Dir, "c.bin")
+            File.WriteAllText(a, "ABCDEFGH")
+            File.WriteAllText(b, "ABCDEFGH")
+            File.WriteAllText(c, "ABCDEFGX")
+            ui.Menu(ui.Form, "MenuItem146")
+            Dim compare As VeldaZa.frmMain = ui.Child(Of VeldaZa.frmMain)()
+            Try
+                Settings(ui, 4, True)
+                ui.Press(compare, "ButtonSettings")
+                Assert.Equal("True", Application.UserAppDataRegistry.GetValue("gBlnDispBitDifMap"))
+                ui.Answer(a, b, "OK", "Cancel", c, "OK")
+                ui.Press(compare, "butFileABrowse")
+                ui.Press(compare, "butFileBBrowse")
+                ui.Press(compare, "ButtonStart")
+                Assert.Equal("The files match", ui.Messages.Last())
+                ui.Press(compare, "butFileBBrowse")
+                Assert.Equal("b.bin", Window17.Get(compare, "txtFileBPath").Text)
+                ui.Press(compare, "butFileBBrowse")
+                ui.Press(compare, "ButtonStart")
+                Assert.Equal("The files do not match", ui.Messages.Last())
+
+                ui.Press(compare, "ButtonDiffer")
+                Assert.Equal(2, ui.Messages.Count)
+                Assert.Empty(Application.OpenForms.OfType(Of VeldaZa.frmBitDifMap)())
+            Finally
+                For Each name As String In {"gIntBufferSize", "gBumBufferMulti", "gBlnStopOnDif", "gBlnDispBitDifMap"}
+                    Application.UserAppDataRegistry.DeleteValue(name, False)
+                Next
+            End Try
+        End Using
+    End Sub
+
+    Private Shared Function Field(name As String, type As Integer, withProperty As Boolean, button As String) As Action(Of Form)
+        Return Sub(f)
+                   Window17.Get(f, "txtName").Text = name
+                   Window17.Get(f, "cbTypes").SelectedIndex = type
+                   Window17.Get(f, If(withProperty, "RbYesProperty", "RbNoProperty")).Checked = True
+                   Window17.Click(f, button)
+               End Sub
+    End Function
+
+    <Fact>
+    Public Sub ClassGeneratorAddsAndEditsFieldsAndSavesTheClass()
+        Using ui As New Window17
+            ui.Menu(ui.Form, "MenuItem163")
+            Dim gen As VeldaZa.ClassGen = ui.Child(Of VeldaZa.ClassGen)()
+            Dim fields As ListBox = Window17.Get(gen, "lbFields"), props As ListBox = Window17.Get(gen, "lbProperties")
+            Window17.Get(gen, "txtClassName").Text = "Customer"
+            ui.Answer(New Action(Of Form)(Sub(f)
+                                              Field("mName", 11, False, "Apply")(f)
+                                              Field("mAge", 6, True, "OK")(f)
+                                          End Sub))
+            ui.Press(gen, "btnNewField")
+            Assert.Equal({"Private mName As String", "Private mAge As Integer"}, fields.Items.Cast(Of String)())
+            Assert.Equal({"Public Property Age() As Integer"}, props.Items.Cast(Of String)())
+
+            fields.SelectedIndex = 1
+            ui.Answer(Field("mYears", 6, True, "OK"))
+            ui.Press(gen, "btnEditField")
+            fields.SelectedIndex = 0
+            ui.Answer(Field("mTitle", 11, True, "OK"))
+            ui.Press(gen, "btnEditField")
+            Assert.Equal({"Private mTitle As String", "Private mYears As Integer"}, fields.Items.Cast(Of String)())
+            Assert.Equal({"Public Property Years() As Integer", "Public Property Title() As String"}, props.Items.Cast(Of String)())
+
+            Dim saved As String = Path.Combine(ui.Dir, "Customer.vb")
+            ui.Answer(saved)
+            ui.Press(gen, "btnSaveFile")
+            Assert.Equal("Public Class Customer|Private mTitle As String|Private mYears As Integer||" &
+                         vbTab & "Public Property Years As Integer|" & vbTab & vbTab & "Get|" & vbTab & vbTab & vbTab & "Return mYears|" & vbTab & vbTab & "End Get|" &
+                         vbTab & vbTab & "Set(ByVal Value as Integer)|" & vbTab & vbTab & vbTab & "mYears=Value|" & vbTab & vbTab & "End Set|" & vbTab & "End Property|",
+                         String.Join("|", File.ReadAllLines(saved).Take(13)))
+            Assert.Equal({vbTab & "Public Property Title As String", "End Class"}, {File.ReadAllLines(saved)(13), File.ReadAllLines(saved).Last()})
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ClassGeneratorRefusesASecondFieldOfOneNameAndASaveWithoutAClassName()
+        Using ui As New Window17
+            ui.Menu(ui.Form, "MenuItem163")
+            Dim gen As VeldaZa.ClassGen = ui.Child(Of VeldaZa.ClassGen)()
+            ui.Answer(New Action(Of Form)(Sub(f)
+                                              Field("mName", 11, False, "Apply")(f)
+                                              Field("mName", 6, False, "OK")(f)
+                                          End Sub), "OK", "OK")
+            ui.Press(gen, "btnNewField")
+            Assert.Equal({"Private mName As String"}, CType(Window17.Get(gen, "lbFields"), ListBox).Items.Cast(Of String)())
+            ui.Press(gen, "btnSaveFile")
+            Assert.Equal({"The field is already present in the Class, please try another name", "Please enter a name for your class"}, ui.Messages)
+        End Using
+    End Sub
+
 End Class
