@@ -314,6 +314,24 @@ Public Class ScriptsTests
     End Sub
 
     <Fact>
+    Public Sub CompareAndXmlZip_StartTheirParts_AndTheOtherXmlToolsTheirStandIns()
+        Dim before As Integer = Scripts16.Lines(Scripts16.HostLog).Length
+        Using w As New Scripts16
+            w.Press("ToolBarToolBox", "ToolBarButtonDirFileCompare")
+            w.Press("ToolBarXML", "ToolBarButtonXMLZip")
+            w.Press("ToolBarXML", "ToolBarButtonXMLQuery")
+
+            Dim parts As Integer() = {}
+            Assert.True(Scripts16.WaitFor(Function()
+                                              parts = Scripts16.Running("bin/Utilities/FileDirCom.exe").Concat(Scripts16.Running("bin/Utilities/XMLZip.exe")).ToArray()
+                                              Return parts.Length = 2
+                                          End Function))
+            Array.ForEach(parts, Sub(id) Process.GetProcessById(id).Kill())
+            Assert.StartsWith("XMLQuery.exe is a Windows program", Scripts16.HostsStarted(before, 1).Single())
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub NetScript_RunsInTorvaTo_BeforeItsTemporaryFileIsCleared()
         Using w As New Scripts16
             w.Document(Nothing, "public class Script : TorvaTo.ScriptBase { public static void Main() { System.IO.File.WriteAllText(""" & Path.Combine(w.Dir, "torvato.txt") & """, ""TorvaTo ran""); } }")
