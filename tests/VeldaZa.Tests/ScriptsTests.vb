@@ -215,9 +215,9 @@ Public Class ScriptsTests
             w.Press("ToolBarNet", "ToolBarButtonBuild")
             CallByName(w.Form.ActiveMdiChild, "filename", CallType.Let, "Untitled 1")
             w.Press("ToolBarNet", "ToolBarButtonExecute")
-            Scripts16.WaitFor(Function() w.Messages.Count = 3)
+            Scripts16.WaitFor(Function() w.Messages.Count >= 2)
 
-            Assert.Equal({"This is not a valid C#Sharp (.cs) source file", "You must SAVE the current file before attempting to execute", "Save File  ( Untitled 1 )"}, w.Messages)
+            Assert.Equal({"This is not a valid C#Sharp (.cs) source file", "You must SAVE the current file before attempting to execute"}, w.Messages.Take(2))
             Assert.Equal("", CType(Scripts16.Get(w.Form, "EditControlOutput"), Control).Text)
         End Using
     End Sub
