@@ -17,9 +17,9 @@ Partial Public Class EditDocument
 	''' Single save dialog shared by SFDlg, SAFDlg and SavePerlDlg, so any property one of them sets
 	''' (DefaultExt, Filter, FileName) is still in place when another runs unless it is overwritten.
 	''' </summary>
-	Dim SFD As SaveFileDialog
-	Dim PrintDlg As PrintDialog
-	Dim PrintPrevDlg As PrintPreviewDialog
+	Dim SFD As New SaveFileDialog
+	Dim PrintDlg As New PrintDialog
+	Dim PrintPrevDlg As New PrintPreviewDialog
 
 	''' <summary>
 	''' Prefix joined to the spell-check dictionary path in MenuItem26_Click.

@@ -89,7 +89,7 @@ Partial Public Class EditDocument
                                 JScriptCodeComplete()
                             End If
                         Else
-                            If SyntaxBoxControl1.Document.SyntaxFile.EndsWith("WML.syn") Then
+                            If SyntaxBoxControl1.Document.SyntaxFile.EndsWith("WAP.syn") Then
                                 WMLCC()
                             Else
                                 If SyntaxBoxControl1.Document.SyntaxFile.EndsWith("PHP.syn") Then

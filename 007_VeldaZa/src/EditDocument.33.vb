@@ -260,7 +260,7 @@ Partial Public Class EditDocument
         ElseIf strExtension.EndsWith(".doc") = True Then 'MSWord Extension Support
             SyntaxDocument1.SyntaxFile = Appath & SynPath & "Text.syn"
         ElseIf strExtension.EndsWith(".kix") = True Then 'Kixtart Support
-            SyntaxDocument1.SyntaxFile = Appath & SynPath & "kixtart.syn"
+            SyntaxDocument1.SyntaxFile = Appath & SynPath & "Kixtart.syn"
         ElseIf strExtension.EndsWith(".wml") = True Then 'Wapa Support
             SyntaxDocument1.SyntaxFile = Appath & SynPath & "WAP.syn"
         ElseIf strExtension.EndsWith(".wbmp") = True Then 'Wapa Support

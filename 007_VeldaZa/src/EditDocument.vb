@@ -625,10 +625,8 @@ Partial Public Class EditDocument
             If Trim(strfileName) = "" Then
                 Me.Text = "untitled" & 1
             Else
-                ' The caption is the text after the last backslash: for "C:\scripts\a.vbs",
-                ' InStrRev returns 11, so Mid starts at 12 and gives "a.vbs". With no backslash,
-                ' InStrRev returns 0 and the whole path is shown.
-                Me.Text = Mid(strfileName, InStrRev(strfileName, "\") + 1)
+                ' The caption is the file's name without its folder: "C:\scripts\a.vbs" gives "a.vbs".
+                Me.Text = System.IO.Path.GetFileName(strfileName)
             End If
         End Set
     End Property

@@ -37,9 +37,9 @@ Partial Public Class MainForm
         FrmEd.SyntaxDocument1.Text = fi.ReadToEnd()
         fi.Close()
         fi = Nothing
-        ' Only the bare file name is stored, not the folder; compile and execute later derive the
-        ' exe name from this value.
-        FrmEd.filename = FileListBox1.FileName
+        ' The whole path is stored, so saving writes back to the file; compile and execute later
+        ' derive the exe name from this value.
+        FrmEd.filename = strfileName
         FrmEd.Show()
         OFX2()
         FrmEd.SyntaxBoxControl1.Focus()
@@ -245,7 +245,7 @@ Partial Public Class MainForm
 
             ElseIf e.Button Is Me.ToolBarButtonStanCopy Then
                 On Error Resume Next
-                ActiveDoc.SyntaxBoxControl1.Document.StartUndoCapture()
+                ActiveDoc = CType(Me.ActiveMdiChild, EditDocument) 'Assigns Active document
                 ActiveDoc.SyntaxBoxControl1.Copy()
 
             ElseIf e.Button Is Me.ToolBarButtonStanPaste Then

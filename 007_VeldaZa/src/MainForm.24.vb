@@ -345,12 +345,10 @@ Partial Public Class MainForm
 #Region "function executes by clicking on create javascrpt code button"
 
     ''' <summary>
-    ''' Uses the ActiveDoc field rather than ActiveMdiChild, so the generated JavaScript goes to the
-    ''' document last stored in that field. That document can differ from the focused window if the
-    ''' user has switched documents since the field was set.
+    ''' Opens the whole JavaScript list in the active document.
     ''' </summary>
     Private Sub JavaScriptButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles JavaScriptButton.Click
-
+        ActiveDoc = ActiveMdiChild
         ActiveDoc.JavaScriptAll()
     End Sub
 

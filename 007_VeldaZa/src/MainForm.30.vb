@@ -40,7 +40,7 @@ Partial Public Class MainForm
             Me.SyntaxDocument1.SyntaxFile = Appath + SynPath + "CSS.syn"
 
         ElseIf ComboBoxSyntax.SelectedItem Is "C# Sharp" Then
-            Me.SyntaxDocument1.SyntaxFile = Appath + SynPath + "CSS.syn"
+            Me.SyntaxDocument1.SyntaxFile = Appath + SynPath + "CSharp.syn"
 
 
         ElseIf ComboBoxSyntax.SelectedItem Is "C/C++" Then
@@ -77,11 +77,11 @@ Partial Public Class MainForm
             Me.SyntaxDocument1.SyntaxFile = Appath + SynPath + "JavaScript.syn"
 
         ElseIf ComboBoxSyntax.SelectedItem Is "JScript" Then
-            Me.SyntaxDocument1.SyntaxFile = Appath + SynPath + "JSP.syn"
+            Me.SyntaxDocument1.SyntaxFile = Appath + SynPath + "JScript.syn"
 
 
         ElseIf ComboBoxSyntax.SelectedItem Is "J# Sharp" Then
-            Me.SyntaxDocument1.SyntaxFile = Appath + SynPath + "JSP.syn"
+            Me.SyntaxDocument1.SyntaxFile = Appath + SynPath + "JSharp.syn"
 
         ElseIf ComboBoxSyntax.SelectedItem Is "LotusScript" Then
             Me.SyntaxDocument1.SyntaxFile = Appath + SynPath + "LotusScript.syn"
@@ -150,7 +150,7 @@ Partial Public Class MainForm
             Me.SyntaxDocument1.SyntaxFile = Appath + SynPath + "SmallTalk.syn"
 
         ElseIf ComboBoxSyntax.SelectedItem Is "Kixtart" Then
-            Me.SyntaxDocument1.SyntaxFile = Appath + SynPath + "kixtart.syn"
+            Me.SyntaxDocument1.SyntaxFile = Appath + SynPath + "Kixtart.syn"
 
         Else
             Me.SyntaxDocument1.SyntaxFile = Appath + SynPath + "Text.syn"
@@ -462,7 +462,7 @@ Partial Public Class MainForm
             ElseIf ActiveDoc.SyntaxDocument1.SyntaxFile.EndsWith("LotusScript.syn") Then
                 LabelStatus.Text = "Syntax: LotusScript" + AutoStatus
 
-            ElseIf ActiveDoc.SyntaxDocument1.SyntaxFile.EndsWith("kixtart.syn") Then
+            ElseIf ActiveDoc.SyntaxDocument1.SyntaxFile.EndsWith("Kixtart.syn") Then
                 LabelStatus.Text = "Syntax: KiXtart" + AutoStatus
 
 
@@ -535,7 +535,7 @@ Partial Public Class MainForm
             ElseIf ActiveDoc.SyntaxDocument1.SyntaxFile.EndsWith("Delphi.syn") Then
                 LabelStatus.Text = "Syntax: Delphi" + AutoStatus
 
-            ElseIf ActiveDoc.SyntaxDocument1.SyntaxFile.EndsWith("WML.syn") Then
+            ElseIf ActiveDoc.SyntaxDocument1.SyntaxFile.EndsWith("WAP.syn") Then
                 LabelStatus.Text = "Syntax: WAP/WML" + AutoStatus
 
             End If

@@ -35,6 +35,7 @@ Partial Public Class MainForm
     Private Sub FontDecreaseButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles FontDecreaseButton.Click
         ' Reads the current size and writes it back less one, e.g. 10 becomes 9. No lower bound is
         ' enforced here, so repeated clicks keep decreasing the value passed to the control.
+        ActiveDoc = ActiveMdiChild
         ActiveDoc.SyntaxBoxControl1.FontSize = ActiveDoc.SyntaxBoxControl1.FontSize - 1
     End Sub
 
@@ -43,6 +44,7 @@ Partial Public Class MainForm
     ''' update ComboCodeSize.
     ''' </summary>
     Private Sub FontIncreaseButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles FontIncreaseButton.Click
+        ActiveDoc = ActiveMdiChild
         ActiveDoc.SyntaxBoxControl1.FontSize = ActiveDoc.SyntaxBoxControl1.FontSize + 1
     End Sub
 #End Region
@@ -283,11 +285,11 @@ Partial Public Class MainForm
         Else : If ActiveDoc.SyntaxDocument1.SyntaxFile = Appath + SynPathAC + "VRML97.syn" Then
             ActiveDoc.SyntaxDocument1.SyntaxFile = Appath + SynPath + "VRML97.syn"
             AutoStatus = "   AutoCase: Off"
-        Else : If ActiveDoc.SyntaxDocument1.SyntaxFile = Appath + SynPath + "WML.syn" Then
-            ActiveDoc.SyntaxDocument1.SyntaxFile = Appath + SynPathAC + "WML.syn"
+        Else : If ActiveDoc.SyntaxDocument1.SyntaxFile = Appath + SynPath + "WAP.syn" Then
+            ActiveDoc.SyntaxDocument1.SyntaxFile = Appath + SynPathAC + "WAP.syn"
             AutoStatus = "   AutoCase: On"
-        Else : If ActiveDoc.SyntaxDocument1.SyntaxFile = Appath + SynPathAC + "WML.syn" Then
-            ActiveDoc.SyntaxDocument1.SyntaxFile = Appath + SynPath + "WML.syn"
+        Else : If ActiveDoc.SyntaxDocument1.SyntaxFile = Appath + SynPathAC + "WAP.syn" Then
+            ActiveDoc.SyntaxDocument1.SyntaxFile = Appath + SynPath + "WAP.syn"
             AutoStatus = "   AutoCase: Off"
         Else : If ActiveDoc.SyntaxDocument1.SyntaxFile = Appath + SynPath + "XML.syn" Then
             ActiveDoc.SyntaxDocument1.SyntaxFile = Appath + SynPathAC + "XML.syn"

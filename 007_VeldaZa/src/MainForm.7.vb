@@ -727,18 +727,16 @@ Partial Public Class MainForm
     End Function
 
     ''' <summary>
-    ''' Sends a saved file to a new WYSIWYG child. The file name comes from ActiveDoc as it stood
-    ''' before this call, because ActiveDoc is reassigned to the current child only afterwards.
-    ''' Errors are skipped by On Error Resume Next.
+    ''' Sends the active document's saved file to a new WYSIWYG child. Errors are skipped by On
+    ''' Error Resume Next.
     ''' </summary>
     Function PushDHTML()
         On Error Resume Next
         Dim filenametemp As String
 
         Dim RCode As Integer
-        filenametemp = ActiveDoc.filename
-
         ActiveDoc = CType(ActiveMdiChild, EditDocument)
+        filenametemp = ActiveDoc.filename
 
         If ActiveMdiChild Is ActiveDoc Then
 

@@ -107,21 +107,20 @@ Partial Public Class MainForm
 #Region "Save Code Files"
 
     ''' <summary>
-    ''' Writes this form's SyntaxDocument1 text to strfileName, tells the user, then refreshes the
-    ''' folder listing. It is declared as a Function with no As clause and no return assignment, so
-    ''' it returns Nothing.
+    ''' Writes this form's SyntaxDocument1 text to the snippet file selected in the browser, tells
+    ''' the user, then refreshes the folder listing. It is declared as a Function with no As clause
+    ''' and no return assignment, so it returns Nothing.
     ''' </summary>
     Function SaveCodeFile()
         ' Any failing statement below is skipped and the next one runs. With nothing selected in
-        ' lvwBrowser, Item(0) fails and fileNamee stays Nothing, yet the write and the message
-        ' still happen, and the message then shows no name.
+        ' lvwBrowser, Item(0) fails and fileNamee stays Nothing, so nothing is written, yet the
+        ' message still shows, with no name.
         On Error Resume Next
-        ' The name shown to the user comes from the browser's first selected item, while the data
-        ' goes to strfileName; the two can name different files.
+        ' The snippet saved is the browser's first selected item, the name shown to the user.
         Dim fileNamee As String = lvwBrowser.SelectedItems.Item(0).Text
-        ' StreamWriter creates the file or truncates an existing one, so the previous content at
-        ' strfileName is replaced entirely by the editor text.
-        Dim objWriter As New StreamWriter(strfileName)
+        ' StreamWriter creates the file or truncates an existing one, so the previous content of
+        ' the file is replaced entirely by the editor text.
+        Dim objWriter As New StreamWriter(currentDirectory & "\" & fileNamee)
         objWriter.Write(SyntaxDocument1.Text)
 
         ' Close stream
@@ -289,7 +288,7 @@ Partial Public Class MainForm
         ElseIf LP = 13 Then
             EditDoc.SyntaxDocument1.SyntaxFile = Appath & SynPath & "rtf.syn"
         ElseIf LP = 14 Then
-            EditDoc.SyntaxDocument1.SyntaxFile = Appath & SynPath & "kixtart.syn"
+            EditDoc.SyntaxDocument1.SyntaxFile = Appath & SynPath & "Kixtart.syn"
         ElseIf LP = 15 Then
             EditDoc.SyntaxDocument1.SyntaxFile = Appath & SynPath & "Text.syn"
         ElseIf LP = 16 Then
@@ -460,7 +459,7 @@ Partial Public Class MainForm
             Case extension.EndsWith(".doc") 'EndsWith 
                 EditDoc.SyntaxDocument1.SyntaxFile = Appath & SynPath & "Text.syn"
             Case extension.EndsWith(".kix") 'EndsWith 
-                EditDoc.SyntaxDocument1.SyntaxFile = Appath & SynPath & "kixtart.syn"
+                EditDoc.SyntaxDocument1.SyntaxFile = Appath & SynPath & "Kixtart.syn"
             Case extension.EndsWith(".wml") 'EndsWith
                 EditDoc.SyntaxDocument1.SyntaxFile = Appath & SynPath & "WAP.syn"
             Case extension.EndsWith(".wbmp") 'EndsWith
@@ -648,7 +647,7 @@ Partial Public Class MainForm
             Case extension.EndsWith(".doc") 'EndsWith 
                 EditDoc.SyntaxDocument1.SyntaxFile = Appath & SynPath & "Text.syn"
             Case extension.EndsWith(".kix") 'EndsWith 
-                EditDoc.SyntaxDocument1.SyntaxFile = Appath & SynPath & "kixtart.syn"
+                EditDoc.SyntaxDocument1.SyntaxFile = Appath & SynPath & "Kixtart.syn"
             Case extension.EndsWith(".wml") 'EndsWith
                 EditDoc.SyntaxDocument1.SyntaxFile = Appath & SynPath & "WAP.syn"
             Case extension.EndsWith(".wbmp") 'EndsWith
