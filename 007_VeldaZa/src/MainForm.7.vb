@@ -837,7 +837,7 @@ Partial Public Class MainForm
     Function ShowXMLEdit()
         Dim childform As New XMLEdit
         childform.MdiParent = Me
-        childform.filename = "XML Editor" + Nwindow.ToString
+        childform.Text = "XML Editor" + Nwindow.ToString
         Nwindow = Nwindow + 1
         childform.Show()
         TabbedMDIOn = 0

@@ -82,8 +82,8 @@ Public Class XMLEdit
         dg1.DataSource = ds
         dg1.Refresh()
         ' Passing -1 collapses the child-relation links of every row, so the grid opens
-        ' showing only top-level rows.
-        dg1.Collapse(-1)
+        ' showing only top-level rows. Mono's grid takes no -1; a new source starts collapsed there.
+        If Type.GetType("Mono.Runtime") Is Nothing Then dg1.Collapse(-1)
         mds.Dispose()
     End Sub
 
@@ -184,7 +184,7 @@ Public Class XMLEdit
             ds = mds.Copy()
             dg1.DataSource = ds
             dg1.Refresh()
-            dg1.Collapse(-1)
+            If Type.GetType("Mono.Runtime") Is Nothing Then dg1.Collapse(-1)
             mds.Dispose()
         ElseIf e.Button Is ToolBarButtonReadXSD Then
             Dim s As New StringWriter

@@ -53,7 +53,11 @@ Friend NotInheritable Class Window17
             ElseIf reply Is Nothing Then
                 dialog.Close()
             ElseIf CStr(reply).Contains("/") Then
-                Controls(dialog).OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = CStr(reply)
+                ' The dialog first goes to the file's folder, as it may look in one that is gone.
+                Dim name As ComboBox = Controls(dialog).OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
+                name.Text = Path.GetDirectoryName(CStr(reply))
+                Click(dialog, "Open", "Save")
+                name.Text = CStr(reply)
                 Click(dialog, "Open", "Save")
             Else
                 Click(dialog, CStr(reply))
@@ -371,6 +375,101 @@ Public Class ToolWindowsTests
             Assert.Equal({"Private mName As String"}, CType(Window17.Get(gen, "lbFields"), ListBox).Items.Cast(Of String)())
             ui.Press(gen, "btnSaveFile")
             Assert.Equal({"The field is already present in the Class, please try another name", "Please enter a name for your class"}, ui.Messages)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub MessageBoxWizardPreviewsGeneratesAndCopiesTheCodeAndResets()
+        Using ui As New Window17
+            ui.Tool(ui.Form, "ToolBarToolBox", "ToolBarButtonMsgWiz")
+            Dim wiz As VeldaZa.MBox = ui.Child(Of VeldaZa.MBox)()
+            Window17.Get(wiz, "txtTitle").Text = "save changes"
+            Window17.Get(wiz, "txtMessage").Text = vbCrLf & "Hello" & vbCrLf & "World" & vbCrLf
+            Window17.Get(wiz, "rdoYesNo").Checked = True
+            Window17.Get(wiz, "rdoQuestion").Checked = True
+            Dim preview As String = ""
+            ui.Answer(New Action(Of Form)(Sub(f)
+                                              preview = f.Text & ": " & String.Join(",", Window17.Controls(f).OfType(Of Button)().Select(Function(b) b.Text))
+                                              Window17.Click(f, "No")
+                                          End Sub))
+            ui.Press(wiz, "btnPreview")
+            Assert.Equal("Hello" & vbCrLf & "World", ui.Messages.Single())
+            Assert.Equal("Save Changes: Yes,No", preview)
+
+            ui.Press(wiz, "btnCopy")
+            Dim code As String = vbTab & "MessageBox.Show(""Hello"" & vbCrLf _" & vbCrLf & vbTab & "& ""World"", ""Save Changes"" , MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1)"
+            Assert.Equal(code, Window17.Get(wiz, "txtCode").Document.Text)
+            Assert.Equal(code, Clipboard.GetText())
+            Window17.Get(wiz, "rdoSelectCase").Checked = True
+            ui.Answer("Yes")
+            ui.Press(wiz, "btnCopy")
+            Assert.Equal(vbTab & "Dim Result As DialogResult|" & vbTab & "Result = MessageBox.Show(""Hello"" & vbCrLf _|" & vbTab & "& ""World"", ""Save Changes"" , MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1)|" &
+                         vbTab & "Select Case Result|" & vbTab & vbTab & "Case DialogResult.Yes|" & vbTab & vbTab & "Case DialogResult.No|" & vbTab & vbTab & "Case Else|" & vbTab & "End Select",
+                         Clipboard.GetText().Replace(vbCrLf & vbCrLf, "|").Replace(vbCrLf, "|"))
+
+            Window17.Get(wiz, "txtInputTitle").Text = "your name"
+            Window17.Get(wiz, "txtInputMessage").Text = "Who are you?"
+            Window17.Get(wiz, "txtReturnValue").Text = "s"
+            Window17.Get(wiz, "txtDefaultValue").Text = "Ann"
+            ui.Answer("No")
+            ui.Press(wiz, "btnInputCopy")
+            Assert.Equal("s = InputBox(""Who are you?"", ""Your Name"", ""Ann"")", Clipboard.GetText())
+            Assert.Equal("Do you want to add a Select Case Cancel statement", ui.Messages.Last())
+
+            ui.Press(wiz, "btnReset")
+            ui.Press(wiz, "btnInputReset")
+            Assert.Equal("||||||", String.Join("|", {"txtTitle", "txtMessage", "txtInputTitle", "txtInputMessage", "txtReturnValue", "txtDefaultValue"}.Select(Function(n) Window17.Get(wiz, n).Text)) & "|")
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub MessageBoxWizardWantsAMessageForEitherBox()
+        Using ui As New Window17
+            ui.Menu(ui.Form, "MenuItem149")
+            Dim wiz As VeldaZa.MBox = ui.Child(Of VeldaZa.MBox)()
+            Window17.Get(wiz, "txtCode").Document.Text = "kept"
+            ui.Answer("OK", "OK")
+            ui.Press(wiz, "btnCopy")
+            ui.Press(wiz, "btnInputCopy")
+            Assert.Equal({"Must have a message to continue", "Must have a message to continue"}, ui.Messages)
+            Assert.Equal("kept", Window17.Get(wiz, "txtCode").Document.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub XmlEditorReadsAFileIntoTheGridShowsItsSchemaAndSavesIt()
+        Using ui As New Window17
+            Dim books As String = Path.Combine(ui.Dir, "books.xml"), saved As String = Path.Combine(ui.Dir, "saved.xml")
+            File.WriteAllText(books, "<books><book><title>Emma</title><price>5</price></book><book><title>Ulysses</title><price>9</price></book></books>")
+            ui.Tool(ui.Form, "ToolBarXML", "ToolBarButtonXMLEditor")
+            Dim editor As VeldaZa.XMLEdit = ui.Child(Of VeldaZa.XMLEdit)()
+            Assert.StartsWith("XML Editor", editor.Text)
+
+            ui.Answer(books)
+            ui.Menu(editor, "MenuItem4")
+            Dim data As Object = Window17.Get(editor, "ds")
+            Assert.Equal("Emma|Ulysses", data.Tables("book").Rows(0)("title") & "|" & data.Tables("book").Rows(1)("title"))
+            Assert.Same(data, Window17.Get(editor, "dg1").DataSource)
+            ui.Menu(editor, "MenuItem5")
+            Assert.Contains("<xs:element name=""title""", Window17.Get(editor, "txtSchema").Document.Text)
+
+            data.Tables("book").Rows(0)("price") = "6"
+            ui.Answer(saved)
+            ui.Menu(editor, "MenuItem6")
+            Assert.Contains("<book><title>Emma</title><price>6</price></book>", RegularExpressions.Regex.Replace(File.ReadAllText(saved), "\s", ""))
+            Assert.Empty(ui.Messages)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub XmlEditorsCancelledOpenReadsNoFileNamedAfterItsCaption()
+        Using ui As New Window17
+            ui.Menu(ui.Form, "MenuItem150")
+            Dim editor As VeldaZa.XMLEdit = ui.Child(Of VeldaZa.XMLEdit)()
+            ui.Answer("Cancel", "OK")
+            ui.Menu(editor, "MenuItem4")
+            Assert.DoesNotContain("XML Editor", ui.Messages.Single())
+            Assert.Equal(0, Window17.Get(editor, "ds").Tables.Count)
         End Using
     End Sub
 
