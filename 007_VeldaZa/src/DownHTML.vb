@@ -46,7 +46,7 @@ Public Class DownHTML
         ' editor text.
         txtHTML.Document.Text = GetHTMLPage(txtAddress.Text, chkUseProxy.Checked, _
          txtProxyAddress.Text, IIf(IsNumeric(txtProxyPort.Text), txtProxyPort.Text, 0), txtUserName.Text, _
-              txtPassword.Text)
+              txtPassword.Text, txtDomain.Text)
     End Sub
 
     ' Gets the HTML page from the specified URL
@@ -80,9 +80,9 @@ Public Class DownHTML
             Request.Timeout = 120000
 
             Dim Response As System.Net.WebResponse = Request.GetResponse
-            ' The whole response body is read into memory in one call and decoded as UTF-7
+            ' The whole response body is read into memory in one call and decoded as UTF-8
             ' before it is returned.
-            Dim Stream As New System.IO.StreamReader(Response.GetResponseStream, System.Text.Encoding.UTF7)
+            Dim Stream As New System.IO.StreamReader(Response.GetResponseStream, System.Text.Encoding.UTF8)
 
             Dim sHTML As String = Stream.ReadToEnd
             ' Closing the reader also closes the response stream beneath it.
@@ -131,7 +131,7 @@ Public Class DownHTML
                 ' Opened read-only from the current user's hive. ProxyServer holds either
                 ' "host:port" or per-protocol entries such as "http=host:8080;ftp=host:21".
                 Dim RegKey0 As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(Key, False)
-                Proxy = CType(RegKey0.GetValue("ProxyServer"), String)
+                Proxy = CType(RegKey0?.GetValue("ProxyServer"), String)
 
                 ' A missing value comes back as Nothing, which compares equal to "" here, so
                 ' it is reported as not detected.

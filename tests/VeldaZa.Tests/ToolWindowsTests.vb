@@ -473,4 +473,80 @@ Public Class ToolWindowsTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub HtmlDownloadFetchesAPageDirectlyAndThroughTheProxyAndSavesIt()
+        Using ui As New Window17, web As New LocalWeb
+            ui.Tool(ui.Form, "ToolBarToolBox", "ToolBarButtonHTML")
+            Dim down As VeldaZa.DownHTML = ui.Child(Of VeldaZa.DownHTML)()
+            Window17.Get(down, "txtAddress").Text = web.Url & "news.html"
+            ui.Press(down, "btnGo")
+            Dim page As String = Window17.Get(down, "SyntaxDocument1").Text
+            Assert.Contains("<p>Page /news.html</p><p>C++ is a+b=c</p>", page)
+
+            Dim saved As String = Path.Combine(ui.Dir, "news.html")
+            ui.Answer(saved)
+            ui.Press(down, "ButtonSaveHTML")
+            Assert.Equal(page, File.ReadAllText(saved))
+
+            Window17.Get(down, "txtProxyAddress").Text = "127.0.0.1"
+            Window17.Get(down, "chkUseProxy").Checked = True
+            Window17.Get(down, "txtProxyPort").Text = web.Port.ToString()
+            Window17.Get(down, "txtUserName").Text = "ann"
+            Window17.Get(down, "txtPassword").Text = "secret"
+            Window17.Get(down, "txtDomain").Text = "CORP"
+            Window17.Get(down, "txtAddress").Text = "http://www.product-site.example/login"
+            ui.Press(down, "btnGo")
+            Assert.Contains("<p>Page http://www.product-site.example/login</p><p>C++ is a+b=c</p><p>CORP\ann:secret</p>", Window17.Get(down, "SyntaxDocument1").Text)
+            Assert.Empty(ui.Messages)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub HtmlDownloadTakesTheProxyFromTheInternetSettingsSaysWhenThereIsNoneAndWhenAPageCannotBeRead()
+        Const settings As String = "Software\Microsoft\Windows\CurrentVersion\Internet Settings"
+        Dim existed As Boolean = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(settings) IsNot Nothing
+        Using ui As New Window17, web As New LocalWeb
+            ui.Menu(ui.Form, "MenuItem148")
+            Dim down As VeldaZa.DownHTML = ui.Child(Of VeldaZa.DownHTML)()
+            Dim useProxy As CheckBox = Window17.Get(down, "chkUseProxy")
+            Try
+                If existed Then Microsoft.Win32.Registry.CurrentUser.OpenSubKey(settings, True).DeleteValue("ProxyServer", False)
+                ui.Answer("OK")
+                useProxy.Checked = True
+                Assert.Equal("Proxy server not detected!", ui.Messages.Single())
+
+                useProxy.Checked = False
+                Microsoft.Win32.Registry.CurrentUser.CreateSubKey(settings).SetValue("ProxyServer", "ftp=files.example:21;http=127.0.0.1:" & web.Port)
+                useProxy.Checked = True
+                Assert.Equal("127.0.0.1:" & web.Port, Window17.Get(down, "txtProxyAddress").Text & ":" & Window17.Get(down, "txtProxyPort").Text)
+                Assert.True(Window17.Get(down, "txtDomain").Enabled)
+            Finally
+                If existed Then
+                    Microsoft.Win32.Registry.CurrentUser.OpenSubKey(settings, True).DeleteValue("ProxyServer", False)
+                Else
+                    Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree(settings, False)
+                End If
+            End Try
+
+            useProxy.Checked = False
+            web.Dispose()
+            Window17.Get(down, "txtAddress").Text = web.Url & "gone"
+            ui.Answer("OK")
+            ui.Press(down, "btnGo")
+            Assert.Equal("Could not read html page. Please check the URL is valid!", ui.Messages.Last())
+            Assert.Equal("", Window17.Get(down, "SyntaxDocument1").Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheDownloadedPageOpensInAnEditor()
+        Using ui As New Window17
+            Window17.Get(Window17.Get(ui.Form, "DChild"), "SyntaxDocument1").Text = "<html><body>fetched</body></html>"
+            ui.Form.DownChild()
+            Dim doc As VeldaZa.EditDocument = ui.Form.ActiveMdiChild
+            Assert.Equal("<html><body>fetched</body></html>", Window17.Get(doc, "SyntaxDocument1").Text)
+            Assert.EndsWith("HTML.syn", Window17.Get(doc, "SyntaxDocument1").SyntaxFile)
+        End Using
+    End Sub
+
 End Class
