@@ -549,4 +549,112 @@ Public Class ToolWindowsTests
         End Using
     End Sub
 
+    Private Shared Function Typed(text As String) As Action(Of Form)
+        Return Sub(f)
+                   Window17.Controls(f).OfType(Of TextBox)().First().Text = text
+                   Window17.Click(f, "OK")
+               End Sub
+    End Function
+
+    <Fact>
+    Public Sub WysiwygEditorMakesAPageFormatsAndEditsItThroughItsToolbarsAndMenusSavesAndOpensIt()
+        Using ui As New Window17
+            ui.Menu(ui.Form, "MenuItem197")
+            Dim page As VeldaZa.DHTML = ui.Child(Of VeldaZa.DHTML)()
+            Dim editor As Object = Window17.Get(page, "AxDHTMLEdit1")
+            Dim box As TextBox = CType(editor, Control).Controls(0)
+            Assert.Equal("WYSIWYG", page.Text)
+            Assert.Equal("<html>" & vbCrLf & "<body>" & vbCrLf & "</body>" & vbCrLf & "</html>" & vbCrLf, box.Text)
+
+            Window17.Get(page, "ColorDropDownControl1").SelectedIndex = 3
+            Dim colour As String = Window17.Get(page, "ColorDropDownControl1").SelectedItem.Color.ToKnownColor().ToString()
+            Window17.Get(page, "FontComboBox1").SelectedIndex = -1
+            Dim applied As New List(Of String)
+            Dim apply = Sub(text As String, command As Action)
+                            box.Text = text
+                            box.SelectAll()
+                            command()
+                            applied.Add(box.Text)
+                        End Sub
+            For Each button As String In {"Bold", "Italic", "Underline", "Left", "Center", "Right", "ORDERLIST", "UNORDERLIST", "Color", "TextBackColor", "Delete"}
+                apply("Hi", Sub() ui.Tool(page, "ToolBarDHTML", "ToolBarButton" & button))
+            Next
+            ui.Answer(Typed("pic.png"), Typed("http://example.test/"))
+            apply("Hi", Sub() ui.Tool(page, "ToolBarDHTML", "ToolBarButtonPicture"))
+            apply("Hi", Sub() ui.Tool(page, "ToolBar2", "ToolBarButtonLink"))
+            For Each button As String In {"Foward", "Backward", "FontSizeUp", "FontSizeDown"}
+                apply("<p>Hi</p>", Sub() ui.Tool(page, "ToolBar2", "ToolBarButton" & button))
+            Next
+            apply("<a href=""x"">Hi</a>", Sub() ui.Tool(page, "ToolBar2", "ToolBarButtonUnLink"))
+            apply("Hi", Sub() Window17.Get(page, "FontComboBox1").SelectedItem = "Verdana")
+            Assert.Equal({"<b>Hi</b>", "<i>Hi</i>", "<u>Hi</u>", "<div align=""left"">Hi</div>", "<div align=""center"">Hi</div>", "<div align=""right"">Hi</div>",
+                          "<ol>" & vbCrLf & "<li>Hi</li>" & vbCrLf & "</ol>", "<ul>" & vbCrLf & "<li>Hi</li>" & vbCrLf & "</ul>",
+                          "<font color=""" & colour & """>Hi</font>", "<span style=""background-color:" & colour & """>Hi</span>", "",
+                          "<img src=""pic.png"">", "<a href=""http://example.test/"">Hi</a>",
+                          "<p style=""z-index:1"">Hi</p>", "<p style=""z-index:-1"">Hi</p>", "<font size=""4""><p>Hi</p></font>", "<font size=""2""><p>Hi</p></font>",
+                          "Hi", "<font face=""Verdana"">Hi</font>"}, applied)
+
+            box.Text = "one two"
+            box.SelectAll()
+            ui.Tool(page, "ToolBarDHTML", "ToolBarButtonCopy")
+            ui.Menu(page, "MenuItem18")
+            Assert.Equal("", box.Text)
+            ui.Menu(page, "MenuItem17")
+            Assert.Equal("one two", box.Text)
+            ui.Tool(page, "ToolBarDHTML", "ToolBarButtonUndo")
+            Assert.Equal("", box.Text)
+            ui.Menu(page, "MenuItem13")
+            Assert.Equal("one two", box.Text)
+            ui.Menu(page, "MenuItem21")
+            ui.Menu(page, "MenuItem1")
+            Assert.Equal("", box.Text)
+            ui.Menu(page, "MenuItem12")
+            box.Select(0, 0)
+            ui.Answer(Typed("two"))
+            ui.Tool(page, "ToolBar2", "ToolBarButtonFind")
+            Assert.Equal("two", box.SelectedText)
+            ui.Tool(page, "ToolBarDHTML", "ToolBarButtonPreview")
+            Assert.True(editor.BrowseMode)
+            ui.Tool(page, "ToolBarDHTML", "ToolBarButtonPreview")
+            Assert.False(editor.BrowseMode)
+
+            Dim first As String = Path.Combine(ui.Dir, "first.htm"), second As String = Path.Combine(ui.Dir, "second.htm")
+            ui.Answer(first)
+            ui.Tool(page, "ToolBarDHTML", "ToolBarButtonHTMLSave")
+            Assert.Equal("one two", File.ReadAllText(first))
+            box.Text = "changed"
+            ui.Menu(page, "MenuItem9")
+            Assert.Equal("changed", File.ReadAllText(first))
+            ui.Answer(second)
+            ui.Menu(page, "MenuItem10")
+            Assert.Equal("changed", File.ReadAllText(second))
+            ui.Tool(page, "ToolBarDHTML", "ToolBarButtonHTMLNew")
+            Assert.Equal("", editor.CurrentDocumentPath)
+            ui.Answer(first)
+            ui.Tool(page, "ToolBarDHTML", "ToolBarButtonHTMLOpen")
+            Assert.Equal("changed", box.Text)
+            Assert.Empty(ui.Messages)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheActiveDocumentGoesToTheWysiwygEditorAndWithoutOneAnEmptyPageIsOffered()
+        Using ui As New Window17
+            Dim saved As String = Path.Combine(ui.Dir, "page.html")
+            File.WriteAllText(saved, "<p>from the code view</p>")
+            Dim doc As VeldaZa.EditDocument = ui.Form.ActiveMdiChild
+            doc.filename = saved
+            ui.Tool(ui.Form, "ToolBarToolBox", "ToolBarButtonPush")
+            Dim page As VeldaZa.DHTML = ui.Child(Of VeldaZa.DHTML)()
+            Assert.Equal("<p>from the code view</p>", CType(Window17.Get(page, "AxDHTMLEdit1"), Control).Controls(0).Text)
+            Assert.Equal(saved, Window17.Get(page, "AxDHTMLEdit1").CurrentDocumentPath)
+
+            ui.Answer("Yes")
+            ui.Menu(ui.Form, "MenuItem198")
+            Assert.StartsWith("You must first have file open", ui.Messages.Single())
+            Assert.Equal(2, ui.Form.MdiChildren.OfType(Of VeldaZa.DHTML)().Count())
+            Assert.Equal("<html>" & vbCrLf & "<body>" & vbCrLf & "</body>" & vbCrLf & "</html>" & vbCrLf, CType(Window17.Get(ui.Child(Of VeldaZa.DHTML)(), "AxDHTMLEdit1"), Control).Controls(0).Text)
+        End Using
+    End Sub
+
 End Class
