@@ -78,9 +78,8 @@ Partial Public Class MainForm
         'All constructors are added under this node
         '----------------------------------------------------------------------------------------------------
         addCategory("Constructors")
-        ' With NonPublic and Static but no FlattenHierarchy, only statics declared on this type
-        ' itself are returned, private ones included.
-        Dim coConstructor() As System.Reflection.ConstructorInfo = tType.GetConstructors(BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Static)
+        ' The instance constructors, private ones included; the static one has its own category.
+        Dim coConstructor() As System.Reflection.ConstructorInfo = tType.GetConstructors(BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance)
         printElements(coConstructor)
         '----------------------------------------------------------------------------------------------------
 

@@ -657,4 +657,137 @@ Public Class ToolWindowsTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub AssemblyBrowserListsTheTypesShowsTheMembersAndInfoAndClears()
+        Using ui As New Window17
+            ui.ShowToolsPage("Assembly Browser")
+            Dim assembly As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "licX.dll")
+            ui.Answer(assembly)
+            ui.Press(ui.Form, "ButtonOpenAssembles")
+            Dim types As ListBox = Window17.Get(ui.Form, "lbNamespaces")
+            Assert.Equal({"licX.EvaluationLicenseUsedEventArgs", "licX.LicXLicenseComponent", "licX.LicXLicenseProvider", "licX.LicenseCheckFailedEventArgs"}, types.Items.Cast(Of String)().OrderBy(Function(t) t, StringComparer.Ordinal))
+            Assert.True(Window17.Get(ui.Form, "MenuItem3").Enabled)
+
+            types.SelectedItem = "licX.LicXLicenseComponent"
+            Dim root As TreeNode = CType(Window17.Get(ui.Form, "tvInternals"), TreeView).Nodes.Cast(Of TreeNode)().Single()
+            Dim members = Function(category As String) root.Nodes.Cast(Of TreeNode)().Single(Function(n) n.Text = category).Nodes.Cast(Of TreeNode)().Select(Function(n) n.Text).ToArray()
+            Assert.Equal("Class: LicXLicenseComponent", root.Text)
+            Assert.Equal({".ctor", ".ctor"}, members("Constructors"))
+            Assert.Empty(members("Static Constructors"))
+            Assert.Contains("LicenseCheckFailed", members("Instance Events"))
+            Assert.Contains("OnLicenseCheckFailed", members("Instance Methods"))
+
+            ui.Press(ui.Form, "ButtonAssemblyInfo")
+            Dim output As Control = Window17.Get(ui.Form, "PanelOutput")
+            Assert.True(Window17.Get(ui.Form, "DockingManager1").GetDockVisibility(output))
+            Assert.Matches("^Assembly Information\r\n\r\nFull Name: licX, Version=[0-9.]+, Culture=neutral, PublicKeyToken=null\r\nLocation:  /.+/licX\.dll\r\n$", Window17.Get(ui.Form, "EditControlOutput").Text)
+
+            ui.Press(ui.Form, "ButtonAssemblyClear")
+            Assert.False(Window17.Get(ui.Form, "DockingManager1").GetDockVisibility(output))
+            Assert.Empty(types.Items)
+            Assert.Equal(0, CType(Window17.Get(ui.Form, "tvInternals"), TreeView).Nodes.Count)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AssemblyBrowserSaysWhenAFileIsNotAnAssembly()
+        Using ui As New Window17
+            ui.ShowToolsPage("Assembly Browser")
+            Dim notes As String = Path.Combine(ui.Dir, "notes.dll")
+            File.WriteAllText(notes, "not an assembly")
+            ui.Answer(notes, "OK")
+            ui.Press(ui.Form, "ButtonOpenAssembles")
+            Assert.Equal(notes & " is not an assembly. ", ui.Messages.Single())
+            Assert.False(Window17.Get(ui.Form, "MenuItem3").Enabled)
+            Assert.Empty(CType(Window17.Get(ui.Form, "lbNamespaces"), ListBox).Items)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub FindAndReplaceInFilesRewritesTheFolderShowingEachFileAndHonoursCaseAndSubfolders()
+        Using ui As New Window17
+            Dim top As String = Directory.CreateDirectory(Path.Combine(ui.Dir, "top")).FullName
+            Dim a As String = Path.Combine(top, "a.txt"), b As String = Path.Combine(Directory.CreateDirectory(Path.Combine(top, "sub")).FullName, "b.txt")
+            File.WriteAllText(a, "Hello hello HELLO")
+            File.WriteAllText(b, "hello")
+            ui.ShowToolsPage("Find and Replace in Files")
+            Window17.Get(ui.Form, "buttonEdit2").TextBox.Text = top
+            Window17.Get(ui.Form, "txtSearch").Text = "hello"
+            Window17.Get(ui.Form, "txtReplace").Text = "bye"
+            Dim progress As String = ""
+            ui.Answer("Yes", New Action(Of Form)(Sub(f)
+                                                     progress = Window17.Get(ui.Form, "Label33").Visible & " " & Window17.Get(ui.Form, "LblFilename").Text
+                                                     Window17.Click(f, "OK")
+                                                 End Sub))
+            ui.Press(ui.Form, "btnReplace")
+            Assert.Equal("bye bye bye", File.ReadAllText(a))
+            Assert.Equal("hello", File.ReadAllText(b))
+            Assert.Equal("True " & a, progress)
+            Assert.Equal("File replace complete.", ui.Messages.Last())
+            Assert.False(Window17.Get(ui.Form, "Label33").Visible)
+
+            File.WriteAllText(a, "Hello hello HELLO")
+            Window17.Get(ui.Form, "chkCase").Checked = True
+            Window17.Get(ui.Form, "chkSubdirectories").Checked = True
+            ui.Answer("Yes", "OK")
+            ui.Press(ui.Form, "btnReplace")
+            Assert.Equal("Hello bye HELLO", File.ReadAllText(a))
+            Assert.Equal("bye", File.ReadAllText(b))
+
+            ui.Press(ui.Form, "Push3DButtonClearAll")
+            Assert.Equal("||", Window17.Get(ui.Form, "buttonEdit2").TextBox.Text & "|" & Window17.Get(ui.Form, "txtSearch").Text & "|" & Window17.Get(ui.Form, "txtReplace").Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub FindAndReplaceInFilesWantsAllThreeEntriesAnExistingPathAndConsent()
+        Using ui As New Window17
+            Dim a As String = Path.Combine(ui.Dir, "a.txt")
+            File.WriteAllText(a, "hello")
+            ui.ShowToolsPage("Find and Replace in Files")
+            ui.Answer("Yes", "OK")
+            ui.Press(ui.Form, "btnReplace")
+            Window17.Get(ui.Form, "buttonEdit2").TextBox.Text = Path.Combine(ui.Dir, "missing")
+            Window17.Get(ui.Form, "txtSearch").Text = "hello"
+            ui.Answer("Yes", "OK")
+            ui.Press(ui.Form, "btnReplace")
+            Window17.Get(ui.Form, "txtReplace").Text = "bye"
+            ui.Answer("Yes", "OK")
+            ui.Press(ui.Form, "btnReplace")
+            Window17.Get(ui.Form, "buttonEdit2").TextBox.Text = a
+            ui.Answer("No")
+            ui.Press(ui.Form, "btnReplace")
+            Assert.Equal({"You must select a valid file or folder path.", "You must enter a replace string.", "The file or folder path you have entered is not valid."},
+                         ui.Messages.Where(Function(m) Not m.StartsWith("Warning!")))
+            Assert.Equal("hello", File.ReadAllText(a))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub RenameExtensionsGivesEveryFileOfTheFolderTheNewOne()
+        Using ui As New Window17
+            For Each name As String In {"a.txt", "b.txt", "c.log"}
+                File.WriteAllText(Path.Combine(ui.Dir, name), name)
+            Next
+            Directory.CreateDirectory(Path.Combine(ui.Dir, "sub"))
+            File.WriteAllText(Path.Combine(ui.Dir, "sub", "d.txt"), "d")
+            ui.ShowToolsPage("Find and Replace in Files")
+            Window17.Get(ui.Form, "buttonEdit2").TextBox.Text = ui.Dir
+            ui.ShowToolsPage("Rename Extensions")
+            Window17.Get(ui.Form, "ExtTextBox").Text = "log"
+            ui.Answer("OK")
+            ui.Press(ui.Form, "ButtonRenameExt")
+            Assert.Equal({"a.log", "b.log", "c.log"}, Directory.GetFiles(ui.Dir).Select(Function(f) Path.GetFileName(f)).OrderBy(Function(f) f))
+            Assert.Equal("a.txt", File.ReadAllText(Path.Combine(ui.Dir, "a.log")))
+            Assert.True(File.Exists(Path.Combine(ui.Dir, "sub", "d.txt")))
+            Assert.Equal("All file extensions have been successfully renamed tolog", ui.Messages.Single())
+
+            Window17.Get(ui.Form, "ExtTextBox").Text = ".bak"
+            ui.Answer("OK")
+            ui.Press(ui.Form, "ButtonRenameExt")
+            Assert.StartsWith("Remove the period", ui.Messages.Last())
+            Assert.True(File.Exists(Path.Combine(ui.Dir, "a.log")))
+        End Using
+    End Sub
+
 End Class
