@@ -348,8 +348,9 @@ Partial Public Class MainForm
     ''' Opens the whole JavaScript list in the active document.
     ''' </summary>
     Private Sub JavaScriptButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles JavaScriptButton.Click
+        On Error Resume Next
         ActiveDoc = ActiveMdiChild
-        ActiveDoc.JavaScriptAll()
+        If ActiveMdiChild Is ActiveDoc Then ActiveDoc.JavaScriptAll()
     End Sub
 
 #End Region

@@ -35,8 +35,9 @@ Partial Public Class MainForm
     Private Sub FontDecreaseButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles FontDecreaseButton.Click
         ' Reads the current size and writes it back less one, e.g. 10 becomes 9. No lower bound is
         ' enforced here, so repeated clicks keep decreasing the value passed to the control.
+        On Error Resume Next
         ActiveDoc = ActiveMdiChild
-        ActiveDoc.SyntaxBoxControl1.FontSize = ActiveDoc.SyntaxBoxControl1.FontSize - 1
+        If ActiveMdiChild Is ActiveDoc Then ActiveDoc.SyntaxBoxControl1.FontSize = ActiveDoc.SyntaxBoxControl1.FontSize - 1
     End Sub
 
     ''' <summary>
@@ -44,8 +45,9 @@ Partial Public Class MainForm
     ''' update ComboCodeSize.
     ''' </summary>
     Private Sub FontIncreaseButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles FontIncreaseButton.Click
+        On Error Resume Next
         ActiveDoc = ActiveMdiChild
-        ActiveDoc.SyntaxBoxControl1.FontSize = ActiveDoc.SyntaxBoxControl1.FontSize + 1
+        If ActiveMdiChild Is ActiveDoc Then ActiveDoc.SyntaxBoxControl1.FontSize = ActiveDoc.SyntaxBoxControl1.FontSize + 1
     End Sub
 #End Region
 

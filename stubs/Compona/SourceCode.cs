@@ -28,6 +28,8 @@ namespace Compona.SourceCode
         internal string Text = "";
         public bool Bookmarked { get; set; }
         public Color BackColor { get; set; } = Color.Empty;
+        /// <summary>The words of the row that carry an error mark (HasError, ErrorColor), by their column.</summary>
+        internal readonly Dictionary<int, Word> Words = new Dictionary<int, Word>();
     }
 
     /// <summary>The word at the caret.</summary>

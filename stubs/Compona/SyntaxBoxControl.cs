@@ -568,7 +568,10 @@ namespace Compona.Windows.Forms.SyntaxBox
                 while (a > 0 && SyntaxBoxControl.IsWordChar(s[a - 1])) a--;
                 while (b < s.Length && SyntaxBoxControl.IsWordChar(s[b])) b++;
                 if (a > 0 && (s[a - 1] == '<' || s[a - 1] == '$')) a--;
-                return new Word(s.Substring(a, b - a));
+                Word word;
+                if (!CurrentRow.Words.TryGetValue(a, out word) || word.Text != s.Substring(a, b - a))
+                    CurrentRow.Words[a] = word = new Word(s.Substring(a, b - a));
+                return word;
             }
         }
 
