@@ -19,10 +19,13 @@ Friend NotInheritable Class Window17
     Public ReadOnly Messages As New List(Of String)
     Private ReadOnly answers As New Queue(Of Object)
     Private WithEvents timer As New Timer With {.Interval = 40}
-    Private ReadOnly answered As New List(Of Form)
+    Private ReadOnly answered As New Dictionary(Of Form, Date)
     Private dialogError As Exception
 
     Public Sub New()
+        ' Mono's file dialogs fall back to the desktop folder when the one they last showed is gone,
+        ' and then refuse every name while that folder is missing.
+        Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory))
         Form.Show()
         Application.DoEvents()
         timer.Start()
@@ -35,10 +38,19 @@ Friend NotInheritable Class Window17
     End Sub
 
     Private Sub timer_Tick(sender As Object, e As EventArgs) Handles timer.Tick
-        answered.RemoveAll(Function(f) Not f.Visible)
-        Dim dialog As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal AndAlso f.Visible AndAlso Not answered.Contains(f))
+        For Each f As Form In answered.Keys.ToArray()
+            If Not f.Visible Then
+                answered.Remove(f)
+            ElseIf Now > answered(f).AddSeconds(5) Then
+                ' An answer that did not close its dialog fails the test instead of blocking it.
+                If dialogError Is Nothing Then dialogError = New Exception("still open: " & f.Text)
+                answered.Remove(f)
+                f.Close()
+            End If
+        Next
+        Dim dialog As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal AndAlso f.Visible AndAlso Not answered.ContainsKey(f))
         If dialog Is Nothing Then Return
-        answered.Add(dialog)
+        answered(dialog) = Now
         Dim text As FieldInfo = dialog.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
         If text IsNot Nothing Then Messages.Add(CStr(text.GetValue(dialog)))
         Dim reply As Object = If(answers.Count > 0, answers.Dequeue(), Nothing)
@@ -53,10 +65,7 @@ Friend NotInheritable Class Window17
             ElseIf reply Is Nothing Then
                 dialog.Close()
             ElseIf CStr(reply).Contains("/") Then
-                ' The dialog first goes to the file's folder, as it may look in one that is gone.
                 Dim name As ComboBox = Controls(dialog).OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
-                name.Text = Path.GetDirectoryName(CStr(reply))
-                Click(dialog, "Open", "Save")
                 name.Text = CStr(reply)
                 Click(dialog, "Open", "Save")
             Else

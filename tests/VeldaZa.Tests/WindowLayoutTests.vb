@@ -17,6 +17,12 @@ Public Class WindowLayoutTests
     <Fact>
     Public Sub WindowMenuTilesCascadesArrangesAndTabsTheDocuments()
         Using ui As New Window17
+            ui.Menu(ui.Form, "MenuItem146")
+            Application.DoEvents()
+            Dim compare As Form = ui.Child(Of VeldaZa.frmMain)()
+            Assert.Same(compare, ui.Form.ActiveMdiChild)
+            Assert.True(compare.Width > ui.Form.Controls.OfType(Of MdiClient)().Single().ClientSize.Width)
+            compare.Close()
             ui.Menu(ui.Form, "MenuItem90")
             ui.Menu(ui.Form, "MenuItem90")
             Dim docs As Form() = ui.Form.MdiChildren

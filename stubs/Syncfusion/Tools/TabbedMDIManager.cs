@@ -13,6 +13,7 @@ namespace Syncfusion.Windows.Forms.Tools
         private TabControl tabs;
         private MenuItem mdiListMenuItem;
         private bool syncing;
+        private Form detachedActive;
 
         public bool ThemesEnabled { get; set; }
         public bool AllowTabGroupCustomizing { get; set; }
@@ -48,7 +49,14 @@ namespace Syncfusion.Windows.Forms.Tools
             MdiClient client = form.Controls.OfType<MdiClient>().FirstOrDefault();
             form.Controls.SetChildIndex(tabs, client != null && form.Controls.GetChildIndex(client) == 0 ? 1 : 0);
             form.MdiChildActivate += ChildActivated;
-            foreach (Form child in form.MdiChildren) child.WindowState = FormWindowState.Maximized;
+            // The active child fills the area; Mono keeps only the last child maximized, so not each in turn.
+            Form front = detachedActive != null && detachedActive.MdiParent == form && !detachedActive.IsDisposed ? detachedActive : form.ActiveMdiChild;
+            detachedActive = null;
+            if (front != null)
+            {
+                front.WindowState = FormWindowState.Maximized;
+                front.BringToFront();
+            }
             Sync();
         }
 
@@ -56,12 +64,15 @@ namespace Syncfusion.Windows.Forms.Tools
         public void DetachFromMdiContainer(Form form, bool keepMaximized)
         {
             if (tabs == null || form != container) return;
+            // Mono activates another child as the tabs go and the maximized one is restored, so the
+            // next attach takes the child that was active here.
+            detachedActive = form.ActiveMdiChild;
             form.MdiChildActivate -= ChildActivated;
             form.Controls.Remove(tabs);
             tabs.Dispose();
             tabs = null;
-            if (!keepMaximized)
-                foreach (Form child in form.MdiChildren) child.WindowState = FormWindowState.Normal;
+            if (keepMaximized) return;
+            foreach (Form child in form.MdiChildren) child.WindowState = FormWindowState.Normal;
         }
 
         private void ChildActivated(object sender, EventArgs e)
@@ -93,7 +104,17 @@ namespace Syncfusion.Windows.Forms.Tools
                 page.Text = children[i].Text;
             }
             int active = Array.IndexOf(children, container.ActiveMdiChild);
-            if (active >= 0) tabs.SelectedIndex = active;
+            // Selected once the pending layout is done: selecting at once undoes Mono's maximizing.
+            if (active >= 0 && active != tabs.SelectedIndex)
+            {
+                TabControl t = tabs;
+                container.BeginInvoke((MethodInvoker)delegate
+                {
+                    syncing = true;
+                    if (!t.IsDisposed && active < t.TabCount) t.SelectedIndex = active;
+                    syncing = false;
+                });
+            }
             tabs.Visible = children.Length > 0;
             syncing = false;
         }
