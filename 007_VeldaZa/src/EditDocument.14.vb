@@ -916,7 +916,8 @@ Partial Public Class EditDocument
     End Function
     ''' <summary>
     ''' The System sibling of FrameworkTipMicrosoft: the same list, one line per namespace and public
-    ''' type below "System", read from the framework assemblies this program runs on.
+    ''' type below "System" (a generic type once, by its name), read from the framework assemblies this
+    ''' program runs on.
     ''' </summary>
     Public Function FrameworkTipSystem()
         On Error Resume Next
@@ -931,7 +932,7 @@ Partial Public Class EditDocument
             For Each t In asm.GetExportedTypes()
                 If Not t.IsNested AndAlso t.FullName.StartsWith("System.") AndAlso t.Namespace.StartsWith("System") Then
                     If t.Namespace.Length > 6 Then names(t.Namespace.Substring(6)) = 0
-                    names(t.FullName.Substring(6)) = IIf(t.IsEnum, 3, IIf(t.IsInterface, 5, IIf(t.IsValueType, 2, 1)))
+                    names(t.FullName.Split("`"c)(0).Substring(6)) = IIf(t.IsEnum, 3, IIf(t.IsInterface, 5, IIf(t.IsValueType, 2, 1)))
                 End If
             Next
         Next

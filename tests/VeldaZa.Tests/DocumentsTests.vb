@@ -191,7 +191,7 @@ Public Class DocumentsTests
 
     <Fact>
     Public Sub ExitKeepsTheRecentFilesAndTheDockLayoutForTheNextStart()
-        Dim docking As String = "Software\" & Application.ProductName & "\DockingManager"
+        Dim layout As String = "Software\" & Application.ProductName
         Dim kix As String = Save("logon.kix", "? ""hello""")
         Try
             Answering(Sub() Member(form, "MenuItem8").PerformClick(), kix)
@@ -216,7 +216,8 @@ Public Class DocumentsTests
             Assert.Contains(kix, said.Single())
             Assert.Equal(2, form.MdiChildren.Length)
         Finally
-            Registry.CurrentUser.DeleteSubKeyTree(docking, False)
+            Registry.CurrentUser.DeleteSubKeyTree(layout & "\DockingManager", False)
+            Registry.CurrentUser.DeleteSubKeyTree(layout & "\CommandBars", False)
             For Each name As String In Registry.CurrentUser.GetValueNames().Where(Function(n) n.StartsWith("File"))
                 Registry.CurrentUser.DeleteValue(name)
             Next
