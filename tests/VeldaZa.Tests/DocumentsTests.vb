@@ -50,21 +50,24 @@ Public MustInherit Class EditorWindowTest
 
     ''' <summary>
     ''' Runs the action while a timer answers each dialog it opens with the next reply: a reply that is
-    ''' a button's caption presses it, "Close" closes a dialog without such a button, another is typed into the dialog's name or text box and confirmed
-    ''' (after the tick, so that a dialog the reply opens is answered too). A dialog still open at the
-    ''' next tick is closed. Returns the dialogs' texts.
+    ''' a button's caption presses it, "Close" closes a dialog without such a button, another is typed
+    ''' into the dialog's name or text box and confirmed (after the tick, so that a dialog the reply
+    ''' opens is answered too). A dialog still open half a second later is closed. Returns the dialogs'
+    ''' texts.
     ''' </summary>
     Protected Shared Function Answering(ByVal action As Action, ByVal ParamArray replies() As String) As List(Of String)
         Dim shown As New List(Of String)
         Dim pending As New Queue(Of String)(replies)
-        Dim seen As New HashSet(Of Form)
+        Dim seen As New Dictionary(Of Form, Integer)
         Using timer As New Timer With {.Interval = 100}
             AddHandler timer.Tick, Sub()
                                        For Each dialog As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToArray()
-                                           If Not seen.Add(dialog) Then
-                                               dialog.Close()
+                                           If seen.ContainsKey(dialog) Then
+                                               seen(dialog) += 1
+                                               If seen(dialog) > 5 Then dialog.Close()
                                                Continue For
                                            End If
+                                           seen(dialog) = 0
                                            Dim text As FieldInfo = dialog.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
                                            shown.Add(If(text Is Nothing, dialog.Text, CStr(text.GetValue(dialog))))
                                            Dim answer As String = If(pending.Count > 0, pending.Dequeue(), "Cancel")
