@@ -222,7 +222,7 @@ Partial Class XMLEdit
         Me.ToolBarXML.Appearance = System.Windows.Forms.ToolBarAppearance.Flat
         Me.ToolBarXML.BackColor = System.Drawing.Color.LightSteelBlue
         Me.ToolBarXML.Buttons.AddRange(New System.Windows.Forms.ToolBarButton() {Me.ToolBarButtonReadXML, Me.ToolBarButtonReadXSD, Me.ToolBarButton1, Me.ToolBarButtonSaveXML, Me.ToolBarButtonXMLExit})
-        Me.ToolBarXML.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.ToolBarXML.Dock = System.Windows.Forms.DockStyle.Top
         Me.ToolBarXML.DropDownArrows = True
         Me.ToolBarXML.ImageList = Me.ImageList1
         Me.ToolBarXML.Name = "ToolBarXML"
