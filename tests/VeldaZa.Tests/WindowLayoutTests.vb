@@ -57,6 +57,11 @@ Public Class WindowLayoutTests
             ui.Tool(ui.Form, "ToolBarWindows", "ToolBarButtonViewTileVertically")
             Assert.False(ui.Form.TabbedMDIOn Or tabbed.Checked)
             Assert.Equal(3, docs.Select(Function(d) d.Left).Distinct().Count())
+            Application.DoEvents()
+            ui.Menu(ui.Form, "MenuItem163")
+            Application.DoEvents()
+            Assert.Same(ui.Child(Of VeldaZa.ClassGen)(), ui.Form.ActiveMdiChild)
+            Assert.True(ui.Form.ActiveMdiChild.Width > ui.Form.Controls.OfType(Of MdiClient)().Single().ClientSize.Width)
         End Using
     End Sub
 

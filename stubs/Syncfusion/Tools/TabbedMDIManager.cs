@@ -64,9 +64,10 @@ namespace Syncfusion.Windows.Forms.Tools
         public void DetachFromMdiContainer(Form form, bool keepMaximized)
         {
             if (tabs == null || form != container) return;
-            // Mono activates another child as the tabs go and the maximized one is restored, so the
-            // next attach takes the child that was active here.
+            // Mono activates another child as the tabs go and the maximized one is restored, so an
+            // attach in the same turn (detach and attach again) takes the child that was active here.
             detachedActive = form.ActiveMdiChild;
+            form.BeginInvoke((MethodInvoker)delegate { detachedActive = null; });
             form.MdiChildActivate -= ChildActivated;
             form.Controls.Remove(tabs);
             tabs.Dispose();
