@@ -17,6 +17,8 @@ namespace SelfExtracting.Tests
 
 		public frmMainTests()
 		{
+			// Mono's file dialogs fall back to the desktop folder and refuse every name while it is missing.
+			Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory));
 			Directory.CreateDirectory(dir);
 			new Random(3).NextBytes(big);
 			File.WriteAllText(Path.Combine(dir, "a.txt"), "first file");
@@ -150,12 +152,15 @@ namespace SelfExtracting.Tests
 		/// file name into a file dialog and presses Save/Open, and presses OK on a message box.</summary>
 		private static void Answer(frmMain form, string fileName, Action action)
 		{
+			int ticks = 0;
 			using (Timer timer = new Timer { Interval = 100 })
 			{
 				timer.Tick += delegate
 				{
 					foreach (Form dialog in Application.OpenForms.Cast<Form>().Where(f => f != form).ToArray())
 					{
+						// A dialog that an answer did not close is closed after 5 seconds, so the test fails instead of hanging.
+						if (++ticks > 50) { dialog.Close(); continue; }
 						ComboBox name = All(dialog).OfType<ComboBox>().FirstOrDefault(c => c.GetType() == typeof(ComboBox) && c.DropDownStyle == ComboBoxStyle.DropDown);
 						if (name != null) name.Text = fileName;
 						Button ok = All(dialog).OfType<Button>().FirstOrDefault(b => b.Text == "Save" || b.Text == "Open" || b.Text == "OK");
