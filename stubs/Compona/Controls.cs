@@ -31,7 +31,7 @@ namespace Compona.Windows.Forms
             }
         }
 
-        public new ColorItem SelectedItem { get { return (ColorItem)base.SelectedItem; } set { base.SelectedItem = value; } }
+        public new ColorItem SelectedItem { get { return (ColorItem)base.SelectedItem; } }
 
         public int MaxItems { get { return MaxDropDownItems; } set { MaxDropDownItems = Math.Max(1, value); } }
 

@@ -16,10 +16,9 @@ namespace Compona.SourceCode
     /// <summary>A place in a document: X is the column, Y the row (both from 0).</summary>
     public class TextPoint
     {
-        public TextPoint() { }
         public TextPoint(int x, int y) { X = x; Y = y; }
-        public int X { get; set; }
-        public int Y { get; set; }
+        public int X { get; internal set; }
+        public int Y { get; internal set; }
     }
 
     /// <summary>One line of a document, with the marks a view sets on it.</summary>
@@ -57,7 +56,7 @@ namespace Compona.SourceCode
         internal TextPoint ChangeStart, ChangeOldEnd, Hint;
         internal string ChangeText;
 
-        public SyntaxDocument() { }
+        internal SyntaxDocument() { }
         public SyntaxDocument(IContainer container) { container.Add(this); }
 
         public event EventHandler Parsing;
