@@ -14,7 +14,7 @@ namespace Syncfusion.Windows.Forms
 
     public class FolderBrowserCallbackEventArgs : EventArgs
     {
-        public FolderBrowserCallbackEventArgs(string path) { Path = path; }
+        internal FolderBrowserCallbackEventArgs(string path) { Path = path; }
         public string Path { get; private set; }
     }
 

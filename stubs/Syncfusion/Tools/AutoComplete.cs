@@ -8,13 +8,9 @@ namespace Syncfusion.Windows.Forms.Tools
 	using System.IO;
 	using System.Windows.Forms;
 
-	/// <summary>How the remembered entries are offered (the values of WinForms' AutoCompleteMode).</summary>
+	/// <summary>How the remembered entries are offered: the designer gives the values of WinForms' AutoCompleteMode.</summary>
 	public enum AutoCompleteModes
 	{
-		None = 0,
-		Suggest = 1,
-		Append = 2,
-		SuggestAppend = 3
 	}
 
 	public class AutoComplete : Component, ISupportInitialize
@@ -65,12 +61,12 @@ namespace Syncfusion.Windows.Forms.Tools
 			return Path.Combine(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "AutoComplete"), sOwner + "." + box.Name + ".txt");
 		}
 
-		public void BeginInit()
+		void ISupportInitialize.BeginInit()
 		{
 		}
 
 		/// <summary>Reads back the kept entries once the designer has set AutoSerialize.</summary>
-		public void EndInit()
+		void ISupportInitialize.EndInit()
 		{
 			if (!AutoSerialize) return;
 			foreach (KeyValuePair<TextBox, AutoCompleteStringCollection> pair in entries)

@@ -13,16 +13,12 @@ namespace Syncfusion.Windows.Forms.Tools
 {
     public enum CommandBarDockState
     {
-        Left = 0,
-        Top = 1,
-        Right = 2,
-        Bottom = 3
+        Top = 1
     }
 
     public class CommandBar : Panel
     {
         private readonly Button closeButton;
-        private CommandBarDockState dockState = CommandBarDockState.Top;
         private int minHeight = 26;
 
         public CommandBar()
@@ -42,16 +38,8 @@ namespace Syncfusion.Windows.Forms.Tools
         /// <summary>Raised when the user closes the bar with its close button.</summary>
         public event EventHandler CommandBarUserClosed;
 
-        public CommandBarDockState DockState
-        {
-            get { return dockState; }
-            set
-            {
-                dockState = value;
-                Dock = value == CommandBarDockState.Left ? DockStyle.Left : value == CommandBarDockState.Right ? DockStyle.Right
-                    : value == CommandBarDockState.Bottom ? DockStyle.Bottom : DockStyle.Top;
-            }
-        }
+        /// <summary>Every bar is docked at the top of its form.</summary>
+        public CommandBarDockState DockState { get; set; } = CommandBarDockState.Top;
 
         public int MinHeight
         {
@@ -79,7 +67,6 @@ namespace Syncfusion.Windows.Forms.Tools
         private bool initializing;
         private bool persistState;
 
-        public CommandBarController() { }
         public CommandBarController(IContainer container) { container.Add(this); }
 
         public List<CommandBar> CommandBars { get; } = new List<CommandBar>();
@@ -101,9 +88,9 @@ namespace Syncfusion.Windows.Forms.Tools
             }
         }
 
-        public void BeginInit() { initializing = true; }
+        void ISupportInitialize.BeginInit() { initializing = true; }
 
-        public void EndInit()
+        void ISupportInitialize.EndInit()
         {
             initializing = false;
             Place();

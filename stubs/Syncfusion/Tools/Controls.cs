@@ -96,17 +96,12 @@ namespace Syncfusion.Windows.Forms.Tools
         public Color TubeStartColor { get; set; }
         public int WaitingGradientWidth { get; set; }
 
-        public void BeginInit() { }
-        public void EndInit() { }
+        void ISupportInitialize.BeginInit() { }
+        void ISupportInitialize.EndInit() { }
     }
 
     public class StatusBarAdvPanel : Label
     {
-        public StatusBarAdvPanel()
-        {
-            BorderStyle = BorderStyle.Fixed3D;
-            TextAlign = ContentAlignment.MiddleLeft;
-        }
     }
 
     public class WizardContainer : Panel

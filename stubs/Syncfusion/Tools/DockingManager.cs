@@ -13,8 +13,6 @@ namespace Syncfusion.Windows.Forms.Tools
 {
     public class DockVisibilityChangedEventArgs : EventArgs
     {
-        public DockVisibilityChangedEventArgs(Control control) { Control = control; }
-        public Control Control { get; private set; }
     }
 
     public class DockingManager : Component
@@ -32,7 +30,6 @@ namespace Syncfusion.Windows.Forms.Tools
         private readonly List<Control> order = new List<Control>();
         private Control host;
 
-        public DockingManager() { }
         public DockingManager(IContainer container) { container.Add(this); }
 
         public event EventHandler<DockVisibilityChangedEventArgs> DockVisibilityChanged;
@@ -121,7 +118,7 @@ namespace Syncfusion.Windows.Forms.Tools
             Docked d = docked[control];
             bool was = d.Visible;
             Apply(d, visible, size);
-            if (was != visible) DockVisibilityChanged?.Invoke(this, new DockVisibilityChangedEventArgs(control));
+            if (was != visible) DockVisibilityChanged?.Invoke(this, new DockVisibilityChangedEventArgs());
         }
 
         private static void Apply(Docked d, bool visible, int size)

@@ -12,9 +12,6 @@ namespace Syncfusion.Windows.Forms.Tools
 {
     public class GroupBarItem : Component
     {
-        public GroupBarItem() { }
-        public GroupBarItem(string text, Control client) { Text = text; Client = client; }
-
         public string Text { get; set; } = "";
         /// <summary>The control shown when the item is selected.</summary>
         public Control Client { get; set; }
@@ -31,12 +28,6 @@ namespace Syncfusion.Windows.Forms.Tools
         }
 
         public GroupBarItemCollection GroupBarItems { get; private set; }
-
-        public int SelectedItem
-        {
-            get { return selectedItem; }
-            set { selectedItem = value; Rebuild(); }
-        }
 
         public class GroupBarItemCollection : Collection<GroupBarItem>
         {
@@ -67,7 +58,7 @@ namespace Syncfusion.Windows.Forms.Tools
             {
                 int index = i;
                 var header = new Button { Text = GroupBarItems[i].Text, Height = 24, Dock = i <= selectedItem ? DockStyle.Top : DockStyle.Bottom, FlatStyle = FlatStyle.Flat };
-                header.Click += delegate { SelectedItem = index; };
+                header.Click += delegate { selectedItem = index; Rebuild(); };
                 headers.Add(header);
                 Control client = GroupBarItems[i].Client;
                 if (client != null && i == selectedItem)
@@ -88,10 +79,10 @@ namespace Syncfusion.Windows.Forms.Tools
 
     public class GroupViewItem
     {
-        public GroupViewItem(string text, int imageIndex) { Text = text; ImageIndex = imageIndex; }
-        public string Text { get; set; }
-        public int ImageIndex { get; set; }
-        public override string ToString() { return Text; }
+        private readonly string text;
+        /// <summary>The list shows no images, so the image index is not kept.</summary>
+        public GroupViewItem(string text, int imageIndex) { this.text = text; }
+        public override string ToString() { return text; }
     }
 
     public class GroupView : Control
