@@ -7,15 +7,10 @@ namespace Infragistics.Win.UltraWinTree
 {
     public class UltraTreeNode : TreeNode
     {
-        public UltraTreeNode() { }
-        public UltraTreeNode(string key, string text) : base(text) { Name = key; }
-        public UltraTreeNode(string key, string text, object tag) : this(key, text) { Tag = tag; }
     }
 
     public class SelectEventArgs : EventArgs
     {
-        public SelectEventArgs(UltraTreeNode node) { Node = node; }
-        public UltraTreeNode Node { get; private set; }
     }
 
     public class UltraTree : Control
@@ -25,7 +20,7 @@ namespace Infragistics.Win.UltraWinTree
         public UltraTree()
         {
             Controls.Add(tree);
-            tree.AfterSelect += delegate { AfterSelect?.Invoke(this, new SelectEventArgs(ActiveNode)); };
+            tree.AfterSelect += delegate { AfterSelect?.Invoke(this, new SelectEventArgs()); };
             tree.DoubleClick += delegate { OnDoubleClick(EventArgs.Empty); };
         }
 

@@ -116,7 +116,7 @@ namespace NineRays.Windows.Forms.Alvas.FileControls
         }
 
         /// <summary>File-name patterns, several parted by ';'.</summary>
-        public string Filter
+        internal string Filter
         {
             get { return filter; }
             set { filter = value; Fill(); }

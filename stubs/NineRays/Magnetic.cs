@@ -15,26 +15,14 @@ namespace NineRays.Windows.Forms.Magnetic
 
     public enum BevelStyles
     {
-        None = 0,
-        Raised = 1,
-        Lowered = 2
     }
 
-    /// <summary>How a button's caption is drawn in relief.</summary>
+    /// <summary>How a button's caption is drawn in relief (a plain button draws none, so nothing is kept).</summary>
     public class Text3D
     {
         public Text3D(bool enabled, bool raised, Color darkColor, Color lightColor)
         {
-            Enabled = enabled;
-            Raised = raised;
-            DarkColor = darkColor;
-            LightColor = lightColor;
         }
-
-        public bool Enabled { get; private set; }
-        public bool Raised { get; private set; }
-        public Color DarkColor { get; private set; }
-        public Color LightColor { get; private set; }
     }
 
     public class Shape3DButton : Button
