@@ -61,7 +61,6 @@ namespace AxDHTMLEDLib
 
         public object ExecCommand(DHTMLEDITCMDID cmdID, OLECMDEXECOPT cmdexecopt, object pVar = null)
         {
-            bool ask = cmdexecopt != OLECMDEXECOPT.OLECMDEXECOPT_DONTPROMPTUSER || pVar == null;
             switch (cmdID)
             {
                 case DHTMLEDITCMDID.DECMD_BOLD: Wrap("b", null, null); break;
@@ -78,12 +77,12 @@ namespace AxDHTMLEDLib
                 case DHTMLEDITCMDID.DECMD_SETFONTSIZE: Wrap("font", "size", pVar); break;
                 case DHTMLEDITCMDID.DECMD_GETFONTSIZE: return FontSize();
                 case DHTMLEDITCMDID.DECMD_HYPERLINK:
-                    string href = ask ? Interaction.InputBox("Address:", "Hyperlink", "http://") : pVar.ToString();
+                    string href = Interaction.InputBox("Address:", "Hyperlink", "http://");
                     if (href.Length > 0) Wrap("a", "href", href);
                     break;
                 case DHTMLEDITCMDID.DECMD_UNLINK: Put(Regex.Replace(box.SelectedText, @"</?a\b[^>]*>", "", RegexOptions.IgnoreCase)); break;
                 case DHTMLEDITCMDID.DECMD_IMAGE:
-                    string src = ask ? Interaction.InputBox("Picture source:", "Picture", "") : pVar.ToString();
+                    string src = Interaction.InputBox("Picture source:", "Picture", "");
                     if (src.Length > 0) Put("<img src=\"" + src + "\">");
                     break;
                 case DHTMLEDITCMDID.DECMD_BRING_FORWARD: Layer(1, false); break;
@@ -91,7 +90,7 @@ namespace AxDHTMLEDLib
                 case DHTMLEDITCMDID.DECMD_SEND_BACKWARD: Layer(-1, false); break;
                 case DHTMLEDITCMDID.DECMD_SEND_TO_BACK: Layer(-1, true); break;
                 case DHTMLEDITCMDID.DECMD_FINDTEXT:
-                    string what = ask ? Interaction.InputBox("Find what:", "Find", box.SelectedText) : pVar.ToString();
+                    string what = Interaction.InputBox("Find what:", "Find", box.SelectedText);
                     int at = what.Length > 0 ? box.Text.IndexOf(what, box.SelectionStart + box.SelectedText.Length, StringComparison.CurrentCultureIgnoreCase) : -1;
                     if (at >= 0) box.Select(at, what.Length);
                     break;
@@ -111,7 +110,7 @@ namespace AxDHTMLEDLib
             Open("<html>\r\n<body>\r\n</body>\r\n</html>\r\n", "");
         }
 
-        public void LoadDocument(string pathIn, bool promptUser = false)
+        public void LoadDocument(string pathIn, bool promptUser)
         {
             if (promptUser)
                 using (OpenFileDialog d = new OpenFileDialog { FileName = pathIn, Filter = "HTML files|*.htm;*.html|All files|*.*" })

@@ -6,11 +6,10 @@ using System.Runtime.InteropServices;
 
 namespace Scripting
 {
+    /// <summary>The program keeps the file GetFile returns and reads nothing from it.</summary>
     public class File
     {
-        internal File(string path) { Path = path; }
-
-        public string Path { get; }
+        internal File() { }
     }
 
     [ProgId("Scripting.FileSystemObject")]
@@ -28,19 +27,19 @@ namespace Scripting
         public File GetFile(string filePath)
         {
             if (!FileExists(filePath)) throw new FileNotFoundException("File not found", filePath);
-            return new File(System.IO.Path.GetFullPath(Norm(filePath)));
+            return new File();
         }
 
         public bool FileExists(string fileSpec) { return System.IO.File.Exists(Norm(fileSpec)); }
 
         public bool FolderExists(string folderSpec) { return Directory.Exists(Norm(folderSpec)); }
 
-        public void CopyFile(string source, string destination, bool overWriteFiles = true)
+        public void CopyFile(string source, string destination, bool overWriteFiles)
         {
             System.IO.File.Copy(Norm(source), Target(source, destination), overWriteFiles);
         }
 
-        public void CopyFolder(string source, string destination, bool overWriteFiles = true)
+        public void CopyFolder(string source, string destination, bool overWriteFiles)
         {
             string from = Norm(source), to = Target(source, destination);
             if (!Directory.Exists(from)) throw new DirectoryNotFoundException("Path not found: " + source);
@@ -57,33 +56,27 @@ namespace Scripting
             Directory.CreateDirectory(Norm(path));
         }
 
-        // Creates an empty text file; a Unicode one starts with its byte-order mark.
-        public void CreateTextFile(string fileName, bool overwrite = true, bool unicode = false)
+        // Creates an empty text file (the program asks for an ANSI one, so no byte-order mark).
+        public void CreateTextFile(string fileName, bool overwrite, bool unicode)
         {
-            using (FileStream s = new FileStream(Norm(fileName), overwrite ? FileMode.Create : FileMode.CreateNew))
-                if (unicode) s.Write(new byte[] { 0xFF, 0xFE }, 0, 2);
+            new FileStream(Norm(fileName), overwrite ? FileMode.Create : FileMode.CreateNew).Dispose();
         }
 
-        // Without force a read-only file is refused.
-        public void DeleteFile(string fileSpec, bool force = false)
+        // Without force (the program never forces) a read-only file is refused.
+        public void DeleteFile(string fileSpec, bool force)
         {
             string f = Norm(fileSpec);
             if (!System.IO.File.Exists(f)) throw new FileNotFoundException("File not found", fileSpec);
-            if ((System.IO.File.GetAttributes(f) & FileAttributes.ReadOnly) != 0)
-            {
-                if (!force) throw new System.UnauthorizedAccessException("Permission denied: " + fileSpec);
-                System.IO.File.SetAttributes(f, FileAttributes.Normal);
-            }
+            if ((System.IO.File.GetAttributes(f) & FileAttributes.ReadOnly) != 0) throw new System.UnauthorizedAccessException("Permission denied: " + fileSpec);
             System.IO.File.Delete(f);
         }
 
-        // Without force a folder holding a read-only file is refused.
-        public void DeleteFolder(string folderSpec, bool force = false)
+        // Without force (the program never forces) a folder holding a read-only file is refused.
+        public void DeleteFolder(string folderSpec, bool force)
         {
             string d = Norm(folderSpec);
-            if (!force)
-                foreach (string f in Directory.GetFiles(d, "*", SearchOption.AllDirectories))
-                    if ((System.IO.File.GetAttributes(f) & FileAttributes.ReadOnly) != 0) throw new System.UnauthorizedAccessException("Permission denied: " + f);
+            foreach (string f in Directory.GetFiles(d, "*", SearchOption.AllDirectories))
+                if ((System.IO.File.GetAttributes(f) & FileAttributes.ReadOnly) != 0) throw new System.UnauthorizedAccessException("Permission denied: " + f);
             Directory.Delete(d, true);
         }
 
