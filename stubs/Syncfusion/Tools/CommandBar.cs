@@ -1,5 +1,5 @@
 // Stand-in for Syncfusion's CommandBar and CommandBarController (Syncfusion.Windows.Forms.Tools): a bar
-// docked at an edge of its form that hosts a ToolBar (or a panel holding one), with a close button that
+// docked at the top of its form that hosts a ToolBar (or a panel holding one), with a close button that
 // hides it and raises CommandBarUserClosed. The controller puts its bars on the host form in row order
 // and, with PersistState, keeps which bars are shown in the current user's registry between runs.
 using System;
