@@ -603,8 +603,8 @@ Public Module FxCommands
 #Region "FilePicker"
 
     ''' <summary>
-    ''' Derives from FolderNameEditor, whose nested FolderBrowser Mono lacks, so the folder is
-    ''' picked with the FolderBrowserDialog of Windows Forms.
+    ''' Derives from FolderNameEditor, whose nested FolderBrowser Mono does not implement (its
+    ''' ShowDialog throws), so the folder is picked with the FolderBrowserDialog of Windows Forms.
     ''' </summary>
     Private Class GetDirBrowser
         Inherits FolderNameEditor

@@ -1,8 +1,7 @@
 /*
- * Wraps shell and file APIs for the comparison tool. DeleteViaRecycler and RenameViaSHFileOp
- * delete and rename through File/Directory, SHBrowseForFolder with SHGetPathFromIDList gives an
- * unused Windows-only folder picker, and GetDriveType classifies drive roots for the folder
- * tree. CopyFiles first runs
+ * Wraps Windows shell and file APIs for the comparison tool. File and Directory do the plain
+ * deletes and renames, SHBrowseForFolder with SHGetPathFromIDList gives a folder picker, and
+ * GetDriveType classifies drive roots for the folder tree. CopyFiles first runs
  * DoFileReplaceOption to move aside target files that would be overwritten, then copies each
  * source and restores its creation time. Target directories get a trailing separator before names
  * are joined, and GetFileNameFromPath supplies the bare name for both the copy and the backup
@@ -339,12 +338,14 @@ namespace FileCompareNetC
 		}
 
 		/// <summary>
-		/// Returns the text after the last directory separator, so C:\dir\f.txt gives f.txt. With no
-		/// separator the whole string is returned.
+		/// Returns the text after the last separator, so C:\dir\f.txt gives f.txt. With no
+		/// separator, LastIndexOf gives -1, Substring starts at 0, and the whole string is
+		/// returned.
 		/// </summary>
 		private static string GetFileNameFromPath(string path)
 		{
-			return Path.GetFileName(path);
+			int iLastSlash = path.LastIndexOf(Path.DirectorySeparatorChar);
+			return path.Substring(iLastSlash+1);
 		}
 		/// <summary>
 		/// Flips only the Archive flag and writes the attributes back. Subtracting clears the bit

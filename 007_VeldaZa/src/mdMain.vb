@@ -12,6 +12,14 @@ Module mdMain
     ''' </summary>
     Public Const EWX_LOGOFF = 0
 
+    Public Declare Function GetWindowsDirectory Lib "kernel32" _
+    Alias "GetWindowsDirectoryA" (ByVal lpBuffer As String, _
+    ByVal nSize As Long) As Long
+
+    Public Declare Function GetSystemDirectory Lib "kernel32" _
+    Alias "GetSystemDirectoryA" (ByVal lpBuffer As String, _
+    ByVal nSize As Long) As Long
+
     Public Declare Function ExitWindowsEx Lib "user32" _
       (ByVal uFlags As Long, ByVal dwReserved As Long) As Long
 
