@@ -20,6 +20,7 @@ namespace FileCompareNetC.Tests
 		public readonly Form1 Form = new Form1();
 		public readonly UserOptions Options;
 		Exception dialogError;
+		readonly System.Collections.Generic.List<Timer> timers = new System.Collections.Generic.List<Timer>();
 
 		public Ui()
 		{
@@ -33,8 +34,31 @@ namespace FileCompareNetC.Tests
 			foreach (UserOptions.ConfirmOption c in Enum.GetValues(typeof(UserOptions.ConfirmOption)))
 				Options.SetConfirmOption(c, false);
 			Options.BackupReplacedOption = UserOptions.eBackupReplaced.eAddBakExtension;
+			Options.SetMaxCRCFileSize(1, 2);                                    // 1 MB, whatever the registry holds
+			Field<FileListManager>(Form, "fileListManager").Options = Options;
 			Form.Show();
 			Application.DoEvents();
+			// A modal dialog still open after 10 seconds is closed, so the test fails instead of hanging.
+			var opened = new System.Collections.Generic.Dictionary<Form, DateTime>();
+			Every(200, () =>
+			{
+				foreach (Form f in Application.OpenForms.Cast<Form>().Where(x => x.Modal && x.Visible).ToArray())
+					if (!opened.ContainsKey(f))
+						opened[f] = DateTime.Now;
+					else if (DateTime.Now > opened[f].AddSeconds(10))
+					{
+						dialogError = dialogError ?? new Exception("left open: " + f.Text);
+						f.Close();
+					}
+			});
+		}
+
+		void Every(int ms, Action tick)
+		{
+			var timer = new Timer { Interval = ms };
+			timer.Tick += (s, e) => tick();
+			timers.Add(timer);
+			timer.Start();
 		}
 
 		public static void Write(string dir, string name, string text) { File.WriteAllText(Path.Combine(dir, name), text); }
@@ -78,16 +102,15 @@ namespace FileCompareNetC.Tests
 		/// </summary>
 		public void WhenShown(Func<Form, bool> which, Action<Form> act)
 		{
-			var timer = new Timer { Interval = 50 };
-			timer.Tick += (s, e) =>
+			bool done = false;
+			Every(50, () =>
 			{
-				Form f = Application.OpenForms.Cast<Form>().FirstOrDefault(x => x.Visible && which(x));
+				Form f = done ? null : Application.OpenForms.Cast<Form>().FirstOrDefault(x => x.Visible && which(x));
 				if (f == null) return;
-				timer.Stop();
+				done = true;
 				try { act(f); }
 				catch (Exception ex) { dialogError = ex; f.Close(); }
-			};
-			timer.Start();
+			});
 		}
 		public void Check() { if (dialogError != null) throw new Exception("in the dialog", dialogError); }
 
@@ -119,10 +142,12 @@ namespace FileCompareNetC.Tests
 
 		public void Dispose()
 		{
+			timers.ForEach(t => t.Dispose());
 			foreach (Form f in Application.OpenForms.Cast<Form>().ToArray())
 				f.Dispose();
 			Form.Dispose();
 			Directory.Delete(Root, true);
+			Check();
 		}
 	}
 }

@@ -4,7 +4,7 @@ Public Class FxCommandsTests
 
     <Fact>
     Public Sub DirArrayListsTheFilesThatMatchTheWildcard()
-        Dim dir As String = Path.Combine(Path.GetTempPath(), "fxlib-dir")
+        Dim dir As String = Path.Combine(Path.GetTempPath(), "fxlib-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(dir)
         File.WriteAllText(Path.Combine(dir, "a.txt"), "a")
         File.WriteAllText(Path.Combine(dir, "b.log"), "b")
@@ -48,8 +48,10 @@ Public Class FxCommandsTests
         Dim size As Long = DiskSpace(Path.GetTempPath(), 1)
         Assert.True(size > 0)
         Assert.InRange(DiskSpace(Path.GetTempPath()), 0, size)
-        Assert.True(DiskSpace() >= 0)
-        Assert.Equal(3, DriveType(Path.GetTempPath()))
+        ' With no drive named, the first fixed disk is asked; a machine may have none (-1).
+        Assert.Equal(DriveInfo.GetDrives().Any(Function(d) d.DriveType = System.IO.DriveType.Fixed), DiskSpace() >= 0)
+        ' A System.IO.DriveType (which one depends on this machine's disks), not -1 for no disk.
+        Assert.InRange(DriveType(Path.GetTempPath()), 0, 6)
     End Sub
 
     <Fact>
@@ -84,7 +86,7 @@ Public Class FxCommandsTests
 
     <Fact>
     Public Sub StringsWriteReadAndShapeText()
-        Dim name As String = Path.Combine(Path.GetTempPath(), "fxlib-str.txt")
+        Dim name As String = Path.Combine(Path.GetTempPath(), "fxlib-" & Guid.NewGuid().ToString("N") & ".txt")
         StringToFile("one", name)
         StringToFile(" two", name, True)
         Assert.Equal("one two", FileToString(name))

@@ -73,12 +73,13 @@ namespace SelfExtracting.Tests
 		}
 
 		[Fact]
-		public void AnArchiveWithACommandCanBeReadBack()
+		public void AnArchiveWithACommandIsExtractedIntoTheExtractedFolderBesideIt()
 		{
-			string archive = Path.Combine(dir, "command.xml");
+			string archive = Path.Combine(dir, "out", "pack.xml");
+			Directory.CreateDirectory(Path.GetDirectoryName(archive));
 			using (frmMain form = Open())
 			{
-				Pick(form, "a.txt");
+				Pick(form, "a.txt", "big.bin");
 				Get<TextBox>(form, "txtCommand").Text = "setup.exe /quiet";
 				Answer(form, archive, () => Get<Button>(form, "button1").PerformClick());
 				Answer(form, archive, () => Get<Button>(form, "cmdExtract").PerformClick());
@@ -86,20 +87,6 @@ namespace SelfExtracting.Tests
 			XmlDocument doc = new XmlDocument();
 			doc.Load(archive);
 			Assert.Equal("setup.exe /quiet", doc.DocumentElement.LastChild.InnerText);
-			Assert.Equal("first file", File.ReadAllText(Path.Combine(dir, "extracted", "a.txt")));
-		}
-
-		[Fact]
-		public void AnArchiveIsExtractedIntoTheExtractedFolderBesideIt()
-		{
-			string archive = Path.Combine(dir, "out", "pack.xml");
-			Directory.CreateDirectory(Path.GetDirectoryName(archive));
-			using (frmMain form = Open())
-			{
-				Pick(form, "a.txt", "big.bin");
-				Answer(form, archive, () => Get<Button>(form, "button1").PerformClick());
-				Answer(form, archive, () => Get<Button>(form, "cmdExtract").PerformClick());
-			}
 			Assert.Equal("first file", File.ReadAllText(Path.Combine(dir, "out", "extracted", "a.txt")));
 			Assert.Equal(big, File.ReadAllBytes(Path.Combine(dir, "out", "extracted", "big.bin")));
 		}

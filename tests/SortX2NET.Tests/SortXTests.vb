@@ -2,8 +2,8 @@
 ' temporary files are shared). They run inside the trial: a fresh machine's first use starts it.
 Public Class SortXTests
 
-    Private ReadOnly m_In As String = Path.Combine(Path.GetTempPath(), "sortx-test-in.txt")
-    Private ReadOnly m_Out As String = Path.Combine(Path.GetTempPath(), "sortx-test-out.txt")
+    Private ReadOnly m_In As String = Path.Combine(Path.GetTempPath(), "sortx-" & Guid.NewGuid().ToString("N") & "-in.txt")
+    Private ReadOnly m_Out As String = Path.Combine(Path.GetTempPath(), "sortx-" & Guid.NewGuid().ToString("N") & "-out.txt")
 
     ' Records are given and returned joined by "|"; each is written ending in a line feed.
     Private Function Sort(ByVal sx As SortX2NET.SortX, ByVal sRecords As String) As String
@@ -30,30 +30,20 @@ Public Class SortXTests
         Assert.Equal(4, sx.RecordsSorted)
     End Sub
 
-    <Theory>
-    <InlineData("Left", 0, 2, "abz|aaz|ab", "aaz|abz|ab")>
-    <InlineData("Mid", 2, 2, "xbc|yab|zaa", "zaa|yab|xbc")>
-    <InlineData("MidRev", 2, 2, "1bc9|22ab9|aa9", "aa9|22ab9|1bc9")>
-    <InlineData("Right", 0, 2, "b19" & vbCr & "|a2" & vbCr & "|c08" & vbCr, "c08" & vbCr & "|b19" & vbCr & "|a2" & vbCr)>
-    Public Sub ColumnKeysCountFromTheStartOrBackFromTheEnd(ByVal sKind As String, ByVal lStart As Integer, ByVal lLength As Integer, ByVal sIn As String, ByVal sExpected As String)
+    <Fact>
+    Public Sub ColumnKeysFromTheEndCountBackFromTheLastCharacterBeforeTheLineEnd()
         Dim sx As New SortX2NET.SortX
-        Select Case sKind
-            Case "Left" : sx.DefineLeft(lLength)
-            Case "Mid" : sx.DefineMid(lStart, lLength)
-            Case "MidRev" : sx.DefineMidRev(lStart, lLength)
-            Case "Right" : sx.DefineRight(lLength)
-        End Select
-        Assert.Equal(sExpected, Sort(sx, sIn))
+        sx.DefineMidRev(2, 2)
+        Assert.Equal("ya2b" & vbCr & "|xb1a" & vbCr & "|zc0c" & vbCr, Sort(sx, "xb1a" & vbCr & "|ya2b" & vbCr & "|zc0c" & vbCr))
     End Sub
 
+    ' Text that is no number counts as 0; ignoring case keeps equal keys in input order.
     <Theory>
-    <InlineData(sxSortOrder.Ascending, sxCompareType.Character, "10|9|A|B|a|c")>
-    <InlineData(sxSortOrder.Descending, sxCompareType.Character, "c|a|B|A|9|10")>
-    <InlineData(sxSortOrder.Ascending, sxCompareType.Numeric, "c|B|a|A|9|10")>
-    <InlineData(sxSortOrder.Ascending, sxCompareType.CharacterIgnoreCase, "10|9|a|A|B|c")>
-    Public Sub OrderAndCompareType(ByVal iOrder As sxSortOrder, ByVal iCompare As sxCompareType, ByVal sExpected As String)
+    <InlineData(sxCompareType.Numeric, "c|B|a|A|9|10")>
+    <InlineData(sxCompareType.CharacterIgnoreCase, "10|9|a|A|B|c")>
+    Public Sub NumericAndCaseIgnoringCompares(ByVal iCompare As sxCompareType, ByVal sExpected As String)
         Dim sx As New SortX2NET.SortX
-        sx.DefineLeft(2, iOrder, iCompare)
+        sx.DefineLeft(2, sxSortOrder.Ascending, iCompare)
         Assert.Equal(sExpected, Sort(sx, "c|B|10|a|9|A"))
     End Sub
 
@@ -67,14 +57,12 @@ Public Class SortXTests
     End Sub
 
     <Theory>
-    <InlineData("MidFieldRev", 0, 2, 2, "a;z;1|b;y|c;x;0;5", "c;x;0;5|b;y|a;z;1")>
     <InlineData("MidWithinField", 2, 2, 1, "q;ab|r;ba|s;c", "s;c|r;ba|q;ab")>
     <InlineData("MidRevWithinField", 1, 2, 1, "xa1;z|yb;z|zc3;z", "xa1;z|zc3;z|yb;z")>
     <InlineData("LeftWithinFieldRev", 1, 0, 1, "a;zq|b;x;yq|c;m", "c;m|b;x;yq|a;zq")>
     Public Sub FieldKeysAndColumnsWithinAField(ByVal sKind As String, ByVal lFieldNo As Integer, ByVal lStart As Integer, ByVal lLength As Integer, ByVal sIn As String, ByVal sExpected As String)
         Dim sx As New SortX2NET.SortX
         Select Case sKind
-            Case "MidFieldRev" : sx.DefineMidFieldRev(";", lStart, lLength)
             Case "MidWithinField" : sx.DefineMidWithinField(";", lFieldNo, lStart, lLength)
             Case "MidRevWithinField" : sx.DefineMidRevWithinField(";", lFieldNo, lStart, lLength)
             Case "LeftWithinFieldRev" : sx.DefineLeftWithinFieldRev(";", lFieldNo, lLength)

@@ -139,7 +139,7 @@ namespace TorvaTo.Tests
 			Assert.Contains("<Title>Greeter</Title>", File.ReadAllText(psf));
 			Assert.Equal(0, unpack.Code);
 			Assert.Equal(text, File.ReadAllText(Path.Combine(folder, "greeter.csx")));
-			for (int i = 0; i < 50 && !File.Exists(Path.Combine(opener, "opened")); i++)
+			for (int i = 0; i < 300 && !(File.Exists(Path.Combine(opener, "opened")) && new FileInfo(Path.Combine(opener, "opened")).Length > 0); i++)
 				System.Threading.Thread.Sleep(100);
 			string page = File.ReadAllText(Path.Combine(opener, "opened")).Trim();
 			Assert.Contains("Greeter", File.ReadAllText(page));

@@ -9,26 +9,22 @@ Imports System.Net
 Public Class BrowserHelpTests
 
     Private Shared Function Page(browser As VeldaZa.Browser) As String
-        Return CType(Window17.Get(browser, "AxWebBrowser"), Control).Controls(0).Text
-    End Function
-
-    Private Shared Function Nodes(tree As TreeNodeCollection) As IEnumerable(Of TreeNode)
-        Return tree.Cast(Of TreeNode)().SelectMany(Function(n) {n}.Concat(Nodes(n.Nodes)))
+        Return CType(Member(browser, "AxWebBrowser"), Control).Controls(0).Text
     End Function
 
     <Fact>
     Public Sub PreviewShowsTheDocumentInTheInternalBrowserAndHandsItToTheExternalOne()
         Using ui As New Window17
             Dim opened As String = ui.FakeOpener()
-            Window17.Get(ui.Form.ActiveMdiChild, "SyntaxDocument1").Text = "<html><body><h1>Preview me</h1></body></html>"
+            Member(ui.Form.ActiveMdiChild, "SyntaxDocument1").Text = "<html><body><h1>Preview me</h1></body></html>"
 
             ui.Menu(ui.Form, "MenuItem92")
             Dim browser As VeldaZa.Browser = ui.Form.ActiveMdiChild
-            Assert.True(Window17.WaitFor(Function() Page(browser) = "Preview me"))
+            Assert.True(WaitFor(Function() Page(browser) = "Preview me"))
 
             ui.Form.MdiChildren.OfType(Of VeldaZa.EditDocument)().First().Activate()
             ui.Menu(ui.Form, "MenuItem88")
-            Assert.True(Window17.WaitFor(Function() File.Exists(opened)))
+            Assert.True(WaitFor(Function() File.Exists(opened) AndAlso New FileInfo(opened).Length > 0))
             Dim shown As String = File.ReadAllText(opened).Trim()
             Assert.Equal(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "bin", "Temp", "test.html"), Path.GetFullPath(shown))
             Assert.Contains("<h1>Preview me</h1>", File.ReadAllText(shown))
@@ -38,26 +34,26 @@ Public Class BrowserHelpTests
     <Fact>
     Public Sub BrowserToolbarGoesBackForwardHomeRefreshesAndStops()
         Using ui As New Window17, web As New LocalWeb
-            Dim address As ComboBox = Window17.Get(ui.Form, "ComboBoxNav")
+            Dim address As ComboBox = Member(ui.Form, "ComboBoxNav")
             ui.Menu(ui.Form, "MenuItem140")
             address.Text = web.Url & "one"
             ui.Tool(ui.Form, "ToolBarBrowse", "ToolBarButtonGo")
             Dim browser As VeldaZa.Browser = ui.Child(Of VeldaZa.Browser)()
-            Assert.True(Window17.WaitFor(Function() Page(browser).Contains("Page /one")))
+            Assert.True(WaitFor(Function() Page(browser).Contains("Page /one")))
             address.Text = web.Url & "two"
             ui.Tool(ui.Form, "ToolBarBrowse", "ToolBarButtonGo")
-            Assert.True(Window17.WaitFor(Function() Page(browser).Contains("Page /two")))
+            Assert.True(WaitFor(Function() Page(browser).Contains("Page /two")))
             Assert.Equal({web.Url & "one", web.Url & "two"}, address.Items.Cast(Of String)().ToArray())
 
             ui.Tool(ui.Form, "ToolBarBrowse", "ToolBarButtonBack")
-            Assert.True(Window17.WaitFor(Function() Page(browser).Contains("Page /one")))
+            Assert.True(WaitFor(Function() Page(browser).Contains("Page /one")))
             ui.Tool(ui.Form, "ToolBarBrowse", "ToolBarButtonForward")
-            Assert.True(Window17.WaitFor(Function() Page(browser).Contains("Page /two")))
+            Assert.True(WaitFor(Function() Page(browser).Contains("Page /two")))
             ui.Tool(ui.Form, "ToolBarBrowse", "ToolBarButtonHome")
-            Assert.True(Window17.WaitFor(Function() Page(browser).Contains("Page /one")))
+            Assert.True(WaitFor(Function() Page(browser).Contains("Page /one")))
             Dim asked As Integer = web.Requests.Count
             ui.Tool(ui.Form, "ToolBarBrowse", "ToolBarButtonRefresh")
-            Assert.True(Window17.WaitFor(Function() web.Requests.Count = asked + 1))
+            Assert.True(WaitFor(Function() web.Requests.Count = asked + 1))
 
             address.Text = web.Url & "slow"
             ui.Tool(ui.Form, "ToolBarBrowse", "ToolBarButtonGo")
@@ -72,7 +68,7 @@ Public Class BrowserHelpTests
     Public Sub AnAddressTooShortToBeAUrlIsRefused()
         Using ui As New Window17
             ui.Menu(ui.Form, "MenuItem92")
-            Dim address As ComboBox = Window17.Get(ui.Form, "ComboBoxNav")
+            Dim address As ComboBox = Member(ui.Form, "ComboBoxNav")
             address.Text = "localhost/a"
             ui.Answer("OK")
             ui.Tool(ui.Form, "ToolBarBrowse", "ToolBarButtonGo")
@@ -87,14 +83,14 @@ Public Class BrowserHelpTests
         Using ui As New Window17, web As New LocalWeb
             WebRequest.DefaultWebProxy = New WebProxy(web.Url)
             Try
-                Dim tree As TreeView = CType(Window17.Get(ui.Form, "UltraTreeHelp"), Control).Controls(0)
+                Dim tree As TreeView = CType(Member(ui.Form, "UltraTreeHelp"), Control).Controls(0)
                 ui.Menu(ui.Form, "MenuItem23")
                 tree.SelectedNode = Nodes(tree.Nodes).First(Function(n) CStr(n.Tag) = "Quick Start Guide")
-                Assert.True(Window17.WaitFor(Function() Page(ui.Child(Of VeldaZa.Browser)()).StartsWith("VeldaZa Quick Start Guide")))
+                Assert.True(WaitFor(Function() Page(ui.Child(Of VeldaZa.Browser)()).StartsWith("VeldaZa Quick Start Guide")))
 
                 tree.SelectedNode = Nodes(tree.Nodes).First(Function(n) CStr(n.Tag) = "Purchase VeldaZa")
-                Assert.True(Window17.WaitFor(Function() Page(ui.Child(Of VeldaZa.Browser)()).Contains("Page http://www.product-site.example/purchase.html")))
-                Assert.Equal("http://www.product-site.example/purchase.html", Window17.Get(ui.Form, "ComboBoxNav").Text)
+                Assert.True(WaitFor(Function() Page(ui.Child(Of VeldaZa.Browser)()).Contains("Page http://www.product-site.example/purchase.html")))
+                Assert.Equal("http://www.product-site.example/purchase.html", Member(ui.Form, "ComboBoxNav").Text)
                 Assert.Equal(2, ui.Form.MdiChildren.OfType(Of VeldaZa.Browser)().Count())
             Finally
                 WebRequest.DefaultWebProxy = proxy
@@ -109,7 +105,7 @@ Public Class BrowserHelpTests
             Dim opened As String = ui.FakeOpener()
             ui.Menu(ui.Form, "MenuItem32")
             ui.Menu(ui.Form, "MenuItem33")
-            Assert.True(Window17.WaitFor(Function() File.Exists(opened) AndAlso File.ReadAllLines(opened).Length = 2))
+            Assert.True(WaitFor(Function() File.Exists(opened) AndAlso File.ReadAllLines(opened).Length = 2))
             Assert.Equal({"http://www.product.example", "http://www.product.example/purchase.html"}, File.ReadAllLines(opened).OrderBy(Function(s) s.Length).ToArray())
 
             ui.Answer("OK")
@@ -119,7 +115,7 @@ Public Class BrowserHelpTests
             Try
                 ui.Menu(ui.Form, "MenuItem195")
                 Dim wizard As VeldaZa.RegWiz = Application.OpenForms.OfType(Of VeldaZa.RegWiz)().Single()
-                Window17.Get(wizard, "TextBoxReg").Text = "VZ-1234-5678"
+                Member(wizard, "TextBoxReg").Text = "VZ-1234-5678"
                 ui.Answer("OK")
                 ui.Press(wizard, "Shape3DButton1")
                 Assert.Equal("License Number Successfully Installed", ui.Messages.Last())

@@ -1,27 +1,39 @@
 Imports System.Linq
-Imports System.Reflection
 Imports Microsoft.Win32
 
 ''' <summary>
-''' The main window as the tests of issue 15 reach it, with a folder of their own, and what a user does
-''' there: the members of the window's parts, their protected On* raisers, and a timer that answers the
-''' dialogs a job opens.
+''' The main window for one test, with a folder of its own, and what a user does there. A dialog that
+''' no answer closes is closed after 10 seconds and fails the test instead of blocking it.
 ''' </summary>
 Public MustInherit Class EditorWindowTest
     Implements IDisposable
 
-    Protected form As New TestMainForm
+    Protected form As TestMainForm = NewWindow()
     Protected ReadOnly dir As String = Path.Combine(Path.GetTempPath(), "veldaza-docs-" & Guid.NewGuid().ToString("N"))
+    Private WithEvents guard As New Timer With {.Interval = 500, .Enabled = True}
+    Private ReadOnly opened As New Dictionary(Of Form, Date)
+    Private leftOpen As String
 
     Protected Sub New()
         Directory.CreateDirectory(dir)
-        form.Show()
-        Application.DoEvents()
     End Sub
 
-    Public Sub Dispose() Implements IDisposable.Dispose
+    Private Sub guard_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles guard.Tick
+        For Each dialog As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal AndAlso f.Visible).ToArray()
+            If Not opened.ContainsKey(dialog) Then
+                opened(dialog) = Now
+            ElseIf Now > opened(dialog).AddSeconds(10) Then
+                leftOpen = "left open: " & dialog.Text
+                dialog.Close()
+            End If
+        Next
+    End Sub
+
+    Public Overridable Sub Dispose() Implements IDisposable.Dispose
+        guard.Dispose()
         form.Dispose()
         Directory.Delete(dir, True)
+        If leftOpen IsNot Nothing Then Throw New Exception(leftOpen)
     End Sub
 
     ''' <summary>A file of the test folder holding the text.</summary>
@@ -47,90 +59,6 @@ Public MustInherit Class EditorWindowTest
     Protected Sub Standard(ByVal button As String)
         Raise(Member(form, "ToolBarStandard"), "OnButtonClick", New ToolBarButtonClickEventArgs(Member(form, button)))
     End Sub
-
-    ''' <summary>
-    ''' Runs the action while a timer answers each dialog it opens with the next reply: a reply that is
-    ''' a button's caption presses it, "Close" closes a dialog without such a button, another is typed
-    ''' into the dialog's name or text box and confirmed (after the tick, so that a dialog the reply
-    ''' opens is answered too). A dialog still open half a second later is closed. Returns the dialogs'
-    ''' texts.
-    ''' </summary>
-    Protected Shared Function Answering(ByVal action As Action, ByVal ParamArray replies() As String) As List(Of String)
-        Dim shown As New List(Of String)
-        Dim pending As New Queue(Of String)(replies)
-        Dim seen As New Dictionary(Of Form, Integer)
-        Using timer As New Timer With {.Interval = 100}
-            AddHandler timer.Tick, Sub()
-                                       For Each dialog As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToArray()
-                                           If seen.ContainsKey(dialog) Then
-                                               seen(dialog) += 1
-                                               If seen(dialog) > 5 Then dialog.Close()
-                                               Continue For
-                                           End If
-                                           seen(dialog) = 0
-                                           Dim text As FieldInfo = dialog.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
-                                           shown.Add(If(text Is Nothing, dialog.Text, CStr(text.GetValue(dialog))))
-                                           Dim answer As String = If(pending.Count > 0, pending.Dequeue(), "Cancel")
-                                           dialog.BeginInvoke(New Action(Sub() Reply(dialog, answer)))
-                                       Next
-                                   End Sub
-            timer.Start()
-            action()
-        End Using
-        Return shown
-    End Function
-
-    Private Shared Sub Reply(ByVal dialog As Form, ByVal reply As String)
-        Dim all As List(Of Control) = Descendants(dialog).ToList()
-        Dim button As Button = all.OfType(Of Button)().FirstOrDefault(Function(b) b.Text.Replace("&", "") = reply)
-        If button Is Nothing AndAlso reply = "Close" Then
-            dialog.Close()
-        ElseIf button Is Nothing Then
-            button = all.OfType(Of Button)().First(Function(b) b.Text = "Open" OrElse b.Text = "Save" OrElse b.Text = "OK")
-            Dim entry As Control = all.FirstOrDefault(Function(c) c.GetType() Is GetType(ComboBox) AndAlso CType(c, ComboBox).DropDownStyle = ComboBoxStyle.DropDown)
-            If entry Is Nothing Then
-                entry = all.OfType(Of TextBox)().First(Function(t) t.Visible AndAlso Not t.ReadOnly)
-            Else
-                ' A file dialog goes to the file's folder first, as a user types it.
-                entry.Text = Path.GetDirectoryName(reply)
-                button.PerformClick()
-            End If
-            entry.Text = reply
-        End If
-        If button IsNot Nothing Then button.PerformClick()
-    End Sub
-
-    Protected Shared Iterator Function Descendants(ByVal parent As Control) As IEnumerable(Of Control)
-        For Each child As Control In parent.Controls
-            Yield child
-            For Each grandChild As Control In Descendants(child)
-                Yield grandChild
-            Next
-        Next
-    End Function
-
-    ''' <summary>A field or property of the object, whatever its access, declared on its type or a base type.</summary>
-    Protected Shared Function Member(ByVal obj As Object, ByVal name As String) As Object
-        Dim flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.DeclaredOnly
-        Dim t As Type = obj.GetType()
-        Do
-            Dim p As PropertyInfo = t.GetProperty(name, flags)
-            If p IsNot Nothing Then Return p.GetValue(obj, Nothing)
-            Dim f As FieldInfo = t.GetField(name, flags)
-            If f IsNot Nothing Then Return f.GetValue(obj)
-            t = t.BaseType
-        Loop
-    End Function
-
-    ''' <summary>Calls a method of the object, whatever its access (an On* event raiser or a private routine).</summary>
-    Protected Shared Function Raise(ByVal target As Object, ByVal method As String, ByVal ParamArray args() As Object) As Object
-        Dim flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.DeclaredOnly
-        Dim t As Type = target.GetType()
-        Do While t.GetMethod(method, flags) Is Nothing
-            t = t.BaseType
-        Loop
-        Return t.GetMethod(method, flags).Invoke(target, args)
-    End Function
 
 End Class
 
@@ -194,7 +122,6 @@ Public Class DocumentsTests
 
     <Fact>
     Public Sub ExitKeepsTheRecentFilesAndTheDockLayoutForTheNextStart()
-        Dim layout As String = "Software\" & Application.ProductName
         Dim kix As String = Save("logon.kix", "? ""hello""")
         Try
             Answering(Sub() Member(form, "MenuItem8").PerformClick(), kix)
@@ -219,8 +146,7 @@ Public Class DocumentsTests
             Assert.Contains(kix, said.Single())
             Assert.Equal(2, form.MdiChildren.Length)
         Finally
-            Registry.CurrentUser.DeleteSubKeyTree(layout & "\DockingManager", False)
-            Registry.CurrentUser.DeleteSubKeyTree(layout & "\CommandBars", False)
+            ForgetLayout()
             For Each name As String In Registry.CurrentUser.GetValueNames().Where(Function(n) n.StartsWith("File"))
                 Registry.CurrentUser.DeleteValue(name)
             Next

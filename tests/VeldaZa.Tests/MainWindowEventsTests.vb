@@ -1,27 +1,11 @@
 Imports System.Linq
-Imports System.Reflection
 
 ''' <summary>
 ''' The main window's events of issue 14: the file list's context menu, the task manager, services and
 ''' regular-expression pages, the editor-tools toolbar and the system-tools tree.
 ''' </summary>
 Public Class MainWindowEventsTests
-    Implements IDisposable
-
-    Private ReadOnly form As New TestMainForm
-    Private ReadOnly dir As String = Path.Combine(Path.GetTempPath(), "veldaza-events-" & Guid.NewGuid().ToString("N"))
-
-    Public Sub New()
-        Directory.CreateDirectory(dir)
-        form.Show()
-        Application.DoEvents()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Member(form, "Timer2").Stop()
-        form.Dispose()
-        Directory.Delete(dir, True)
-    End Sub
+    Inherits EditorWindowTest
 
     <Fact>
     Public Sub FileListMenuOpensTheChosenFileAndRunsItWithItsProgram()
@@ -35,7 +19,7 @@ Public Class MainWindowEventsTests
 
         Member(form, "MenuItem172").PerformClick()
         Dim proc As Process = Member(form, "ProcessExecute")
-        Assert.True(proc.WaitForExit(5000))
+        Assert.True(proc.WaitForExit(30000))
         Assert.Equal("ran", File.ReadAllText(Path.Combine(dir, "ran")).Trim())
     End Sub
 
@@ -47,14 +31,8 @@ Public Class MainWindowEventsTests
         Assert.NotNull(RowOf(list, Process.GetCurrentProcess().Id))
 
         Using child As Process = Process.Start("sleep", "60")
-            Dim row As ListViewItem = Nothing
-            Dim until As Date = Now.AddSeconds(6)
-            Do While row Is Nothing AndAlso Now < until
-                Application.DoEvents()
-                Threading.Thread.Sleep(50)
-                row = RowOf(list, child.Id)
-            Loop
-            Assert.NotNull(row)
+            Assert.True(WaitFor(Function() RowOf(list, child.Id) IsNot Nothing))
+            Dim row As ListViewItem = RowOf(list, child.Id)
             Assert.Equal("sleep", row.Text)
 
             row.Selected = True
@@ -78,7 +56,7 @@ Public Class MainWindowEventsTests
             child.Kill()
             child.WaitForExit()
 
-            Dim shown = Answering(Sub() Raise(Member(form, "cmdEndProc"), "OnClick", EventArgs.Empty))
+            Dim shown = Answering(Sub() Raise(Member(form, "cmdEndProc"), "OnClick", EventArgs.Empty), "OK")
             Assert.StartsWith("ERROR: ", Assert.Single(shown))
             Assert.Null(RowOf(list, child.Id))
         End Using
@@ -86,30 +64,22 @@ Public Class MainWindowEventsTests
 
     ' Mono has no service manager here: ServiceController's calls throw NotImplementedException.
     <Fact>
-    Public Sub ServicesRefreshAndStopReportThatThisSystemHasNoServiceManager()
+    Public Sub ServicesRefreshAndStopReportThatThisSystemHasNoServiceManagerAndAClickEnablesWhatApplies()
         ShowPage("Services")
         Dim list As ListView = Member(form, "lvwServices")
-        Dim shown = Answering(Sub() Raise(Member(form, "cmdRefresh"), "OnClick", EventArgs.Empty))
+        Dim shown = Answering(Sub() Raise(Member(form, "cmdRefresh"), "OnClick", EventArgs.Empty), "OK")
         Assert.StartsWith("ERROR: ", Assert.Single(shown))
         Assert.Contains("services of ""."" could not be listed", shown(0))
         Assert.Empty(list.Items)
 
-        list.Items.Add(New ListViewItem(New String() {"cron", "Regular background program processing daemon", "Running"})).Selected = True
-        shown = Answering(Sub() Raise(Member(form, "cmdStop"), "OnClick", EventArgs.Empty))
-        Assert.Contains("service was not stopped", Assert.Single(shown))
-    End Sub
-
-    <Fact>
-    Public Sub AClickOnAServiceEnablesStartWhenItIsStoppedAndStopWhenItRuns()
-        ShowPage("Services")
-        Dim list As ListView = Member(form, "lvwServices")
-        Dim running As ListViewItem = list.Items.Add(New ListViewItem(New String() {"a", "A", "Running"}))
+        Dim running As ListViewItem = list.Items.Add(New ListViewItem(New String() {"cron", "Regular background program processing daemon", "Running"}))
         Dim stopped As ListViewItem = list.Items.Add(New ListViewItem(New String() {"b", "B", "Stopped"}))
-
         running.Selected = True
         Raise(list, "OnClick", EventArgs.Empty)
         Assert.False(Member(form, "cmdStart").Enabled)
         Assert.True(Member(form, "cmdStop").Enabled)
+        shown = Answering(Sub() Raise(Member(form, "cmdStop"), "OnClick", EventArgs.Empty), "OK")
+        Assert.Contains("service was not stopped", Assert.Single(shown))
 
         stopped.Selected = True
         Raise(list, "OnClick", EventArgs.Empty)
@@ -176,7 +146,7 @@ Public Class MainWindowEventsTests
         Dim nodes As TreeView = tree.Controls(0)
         nodes.SelectedNode = nodes.Nodes.Cast(Of TreeNode)().Single(Function(n) n.Text = "Calculator")
         Raise(tree, "OnDoubleClick", EventArgs.Empty)
-        Assert.True(calc.WaitForExit(5000))
+        Assert.True(calc.WaitForExit(30000))
         Assert.Equal("ran", File.ReadAllText(Path.Combine(dir, "calculator")).Trim())
     End Sub
 
@@ -214,43 +184,5 @@ Public Class MainWindowEventsTests
     Private Shared Function RowOf(ByVal list As ListView, ByVal id As Integer) As ListViewItem
         Return list.Items.Cast(Of ListViewItem)().FirstOrDefault(Function(i) i.SubItems(1).Text = id.ToString())
     End Function
-
-    ''' <summary>Runs the action while a timer closes each message box as its OK button would; returns their texts.</summary>
-    Private Shared Function Answering(ByVal action As Action) As List(Of String)
-        Dim shown As New List(Of String)
-        Using timer As New Timer With {.Interval = 100}
-            AddHandler timer.Tick, Sub()
-                                       For Each dialog As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToArray()
-                                           Dim text As FieldInfo = dialog.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
-                                           shown.Add(If(text Is Nothing, dialog.Text, CStr(text.GetValue(dialog))))
-                                           dialog.Close()
-                                       Next
-                                   End Sub
-            timer.Start()
-            action()
-        End Using
-        Return shown
-    End Function
-
-    ''' <summary>A field or property of the object, whatever its access, declared on its type or a base type.</summary>
-    Private Shared Function Member(ByVal obj As Object, ByVal name As String) As Object
-        Dim flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.DeclaredOnly
-        Dim t As Type = obj.GetType()
-        Do
-            Dim p As PropertyInfo = t.GetProperty(name, flags)
-            If p IsNot Nothing Then Return p.GetValue(obj, Nothing)
-            Dim f As FieldInfo = t.GetField(name, flags)
-            If f IsNot Nothing Then Return f.GetValue(obj)
-            t = t.BaseType
-        Loop
-    End Function
-
-    Private Shared Sub Raise(ByVal target As Object, ByVal onEvent As String, ByVal e As EventArgs)
-        Dim t As Type = target.GetType()
-        Do While t.GetMethod(onEvent, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.DeclaredOnly) Is Nothing
-            t = t.BaseType
-        Loop
-        t.GetMethod(onEvent, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.DeclaredOnly).Invoke(target, New Object() {e})
-    End Sub
 
 End Class

@@ -1,27 +1,18 @@
 Imports System.Linq
-Imports System.Reflection
 Imports System.Threading
 
 ''' <summary>
-''' The main window for one test of issue 16, with a folder of its own and a document in it, a timer
-''' that answers the program's message boxes with the captions queued (closing any other) and keeps
-''' their texts, and what a user clicks. Once per run the machine is set up as README says: vbnc on the
-''' PATH and, in a folder of the tests' own, the file associations of stubs/hosts/associate, naming
-''' the TorvaTo host of this folder; the Windows hosts' stand-ins note each start in HostLog.
+''' The main window for one test of issue 16, as Window17 answers its dialogs, with a document to
+''' write the script in. Once per run the machine is set up as README says: vbnc on the PATH and, in a
+''' folder of the tests' own, the file associations of stubs/hosts/associate, naming the TorvaTo host
+''' of this folder; the Windows hosts' stand-ins note each start in HostLog.
 ''' </summary>
 Friend NotInheritable Class Scripts16
-    Implements IDisposable
+    Inherits Window17
 
     Public Shared ReadOnly Root As String = FindRoot(AppDomain.CurrentDomain.BaseDirectory)
     Public Shared ReadOnly Setup As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "vz16-" & Guid.NewGuid().ToString("N"))).FullName
     Public Shared ReadOnly HostLog As String = Path.Combine(Setup, "hosts.log")
-
-    Public ReadOnly Form As New TestMainForm
-    Public ReadOnly Dir As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "vz16-" & Guid.NewGuid().ToString("N"))).FullName
-    Public ReadOnly Messages As New List(Of String)
-    Private ReadOnly replies As New Queue(Of String)
-    Private WithEvents timer As New System.Windows.Forms.Timer With {.Interval = 50}
-    Private answered As Form
 
     Shared Sub New()
         Environment.SetEnvironmentVariable("PATH", Path.Combine(Root, "stubs", "vbnc") & ":" & Environment.GetEnvironmentVariable("PATH"))
@@ -40,12 +31,6 @@ Friend NotInheritable Class Scripts16
         Return folder
     End Function
 
-    Public Sub New()
-        Form.Show()
-        Application.DoEvents()
-        timer.Start()
-    End Sub
-
     ''' <summary>
     ''' The untitled document the window opens with, holding the text (as loaded: unmodified), and
     ''' named as a file of the test folder when a name is given.
@@ -58,76 +43,25 @@ Friend NotInheritable Class Scripts16
     End Function
 
     Public Shared Function Editor(ByVal doc As Form) As Compona.Windows.Forms.SyntaxBoxControl
-        Return [Get](doc, "SyntaxBoxControl1")
-    End Function
-
-    ''' <summary>A Friend member (control, field) of the window or a document.</summary>
-    Public Shared Function [Get](ByVal owner As Object, ByVal name As String) As Object
-        Dim flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic
-        Dim t As Type = owner.GetType()
-        Do
-            Dim p As PropertyInfo = t.GetProperty(name, flags Or BindingFlags.DeclaredOnly)
-            If p IsNot Nothing Then Return p.GetValue(owner, Nothing)
-            Dim f As FieldInfo = t.GetField(name, flags Or BindingFlags.DeclaredOnly)
-            If f IsNot Nothing Then Return f.GetValue(owner)
-            t = t.BaseType
-        Loop
+        Return Member(doc, "SyntaxBoxControl1")
     End Function
 
     ''' <summary>Picks the combo box's item with this text, as a user does.</summary>
     Public Sub Choose(ByVal combo As String, ByVal item As String)
-        Dim box As ComboBox = [Get](Form, combo)
+        Dim box As ComboBox = Member(Form, combo)
         box.SelectedIndex = box.Items.IndexOf(item)
     End Sub
 
-    ''' <summary>Clicks a button of one of the window's toolbars.</summary>
-    Public Sub Press(ByVal toolbar As String, ByVal button As String)
-        Dim bar As ToolBar = [Get](Form, toolbar)
-        GetType(ToolBar).GetMethod("OnButtonClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(bar, New Object() {New ToolBarButtonClickEventArgs([Get](Form, button))})
+    ''' <summary>Clicks a button of one of the window's toolbars, and lets the window run.</summary>
+    Public Overloads Sub Tool(ByVal toolbar As String, ByVal button As String)
+        Tool(Form, toolbar, button)
         Application.DoEvents()
     End Sub
 
-    Public Sub Menu(ByVal item As String)
-        CType([Get](Form, item), MenuItem).PerformClick()
+    Public Overloads Sub Menu(ByVal item As String)
+        Menu(Form, item)
         Application.DoEvents()
     End Sub
-
-    ''' <summary>The next message boxes are answered with these captions, in order.</summary>
-    Public Sub Answer(ByVal ParamArray captions() As String)
-        For Each c As String In captions
-            replies.Enqueue(c)
-        Next
-    End Sub
-
-    Private Sub timer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles timer.Tick
-        Dim dialog As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal AndAlso f.Visible)
-        If dialog Is Nothing OrElse dialog Is answered Then Return
-        answered = dialog
-        Dim text As FieldInfo = dialog.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
-        Messages.Add(If(text Is Nothing, dialog.Text, CStr(text.GetValue(dialog))))
-        Dim caption As String = If(replies.Count > 0, replies.Dequeue(), Nothing)
-        Dim button As Button = Controls(dialog).OfType(Of Button)().FirstOrDefault(Function(b) b.Text.Replace("&", "") = caption)
-        If button Is Nothing Then dialog.Close() Else button.PerformClick()
-    End Sub
-
-    Private Shared Iterator Function Controls(ByVal parent As Control) As IEnumerable(Of Control)
-        For Each c As Control In parent.Controls
-            Yield c
-            For Each d As Control In Controls(c)
-                Yield d
-            Next
-        Next
-    End Function
-
-    ''' <summary>Lets the window run until the condition holds (at most 30 s).</summary>
-    Public Shared Function WaitFor(ByVal condition As Func(Of Boolean)) As Boolean
-        Dim until As Date = Date.Now.AddSeconds(30)
-        Do Until condition() OrElse Date.Now > until
-            Application.DoEvents()
-            Thread.Sleep(50)
-        Loop
-        Return condition()
-    End Function
 
     Public Function ReadWhenWritten(ByVal name As String) As String
         Dim file As String = Path.Combine(Dir, name)
@@ -157,12 +91,6 @@ Friend NotInheritable Class Scripts16
                    End Function).Select(Function(d) CInt(d)).ToArray()
     End Function
 
-    Public Sub Dispose() Implements IDisposable.Dispose
-        timer.Stop()
-        Form.Dispose()
-        Directory.Delete(Dir, True)
-    End Sub
-
 End Class
 
 Public Class ScriptsTests
@@ -174,9 +102,9 @@ Public Class ScriptsTests
         Using w As New Scripts16
             w.Document("hello.cs", String.Format(ExeNote, Path.Combine(w.Dir, "ran.txt")))
             w.Choose("ComboBoxComType", "C#Sharp")
-            w.Press("ToolBarNet", "ToolBarButtonExecute")
+            w.Tool("ToolBarNet", "ToolBarButtonExecute")
 
-            Assert.Equal(Path.Combine(w.Dir, "hello.exe") & " was sucessfully built with no errors.", CType(Scripts16.Get(w.Form, "EditControlOutput"), Control).Text)
+            Assert.Equal(Path.Combine(w.Dir, "hello.exe") & " was sucessfully built with no errors.", CType(Member(w.Form, "EditControlOutput"), Control).Text)
             Assert.Equal("C# ran", w.ReadWhenWritten("ran.txt"))
         End Using
     End Sub
@@ -186,9 +114,9 @@ Public Class ScriptsTests
         Using w As New Scripts16
             w.Document("hello.vb", "Module Hello" & vbLf & "Sub Main()" & vbLf & "End Sub" & vbLf & "End Module" & vbLf)
             w.Choose("ComboBoxComType", "VB.Net")
-            w.Press("ToolBarNet", "ToolBarButtonBuild")
+            w.Tool("ToolBarNet", "ToolBarButtonBuild")
 
-            Assert.Equal(Path.Combine(w.Dir, "hello.exe") & " was sucessfully built with no errors.", CType(Scripts16.Get(w.Form, "EditControlOutput"), Control).Text)
+            Assert.Equal(Path.Combine(w.Dir, "hello.exe") & " was sucessfully built with no errors.", CType(Member(w.Form, "EditControlOutput"), Control).Text)
             Assert.True(File.Exists(Path.Combine(w.Dir, "hello.exe")))
         End Using
     End Sub
@@ -198,9 +126,9 @@ Public Class ScriptsTests
         Using w As New Scripts16
             w.Document("bad.cs", "class Bad { static void Main() { int x = ""text""; } }")
             w.Choose("ComboBoxComType", "C#Sharp")
-            w.Press("ToolBarNet", "ToolBarButtonExecute")
+            w.Tool("ToolBarNet", "ToolBarButtonExecute")
 
-            Dim output As String = CType(Scripts16.Get(w.Form, "EditControlOutput"), Control).Text
+            Dim output As String = CType(Member(w.Form, "EditControlOutput"), Control).Text
             Assert.StartsWith("Errors encountered while building : ", output)
             Assert.Contains("(1,42) : error CS0029:", output)
             Assert.False(File.Exists(Path.Combine(w.Dir, "bad.exe")))
@@ -212,13 +140,13 @@ Public Class ScriptsTests
         Using w As New Scripts16
             w.Document("hello.vb", "Module Hello : End Module")
             w.Choose("ComboBoxComType", "C#Sharp")
-            w.Press("ToolBarNet", "ToolBarButtonBuild")
+            w.Tool("ToolBarNet", "ToolBarButtonBuild")
             CallByName(w.Form.ActiveMdiChild, "filename", CallType.Let, "Untitled 1")
-            w.Press("ToolBarNet", "ToolBarButtonExecute")
-            Scripts16.WaitFor(Function() w.Messages.Count >= 2)
+            w.Tool("ToolBarNet", "ToolBarButtonExecute")
+            WaitFor(Function() w.Messages.Count >= 2)
 
             Assert.Equal({"This is not a valid C#Sharp (.cs) source file", "You must SAVE the current file before attempting to execute"}, w.Messages.Take(2))
-            Assert.Equal("", CType(Scripts16.Get(w.Form, "EditControlOutput"), Control).Text)
+            Assert.Equal("", CType(Member(w.Form, "EditControlOutput"), Control).Text)
         End Using
     End Sub
 
@@ -231,13 +159,13 @@ Public Class ScriptsTests
             w.Document("hello.pl", script)
             Scripts16.Editor(w.Form.ActiveMdiChild).Document.Modified = True
             w.Answer("OK", "Yes")
-            w.Press("ToolBarScripts", "ToolBarButtonRunPerl")
+            w.Tool("ToolBarScripts", "ToolBarButtonRunPerl")
             Assert.Equal("perl ran", w.ReadWhenWritten("perl.txt"))
             Assert.Equal(script, File.ReadAllText(Path.Combine(w.Dir, "hello.pl")))
             Scripts16.Editor(w.Form.ActiveMdiChild).Document.Modified = False
-            w.Press("ToolBarScripts", "ToolBarButtonRunPerl")
+            w.Tool("ToolBarScripts", "ToolBarButtonRunPerl")
 
-            Assert.True(Scripts16.WaitFor(Function() Scripts16.Lines(Path.Combine(w.Dir, "perl.txt")).Length = 2))
+            Assert.True(WaitFor(Function() Scripts16.Lines(Path.Combine(w.Dir, "perl.txt")).Length = 2))
             Assert.Equal(2, w.Messages.Count)
             Assert.StartsWith("VeldaZa will attempt to execute the current file. You must have Perl", w.Messages(0))
             Assert.Equal("Would you like to save changes before executing?", w.Messages(1))
@@ -265,12 +193,12 @@ Public Class ScriptsTests
         Next
         Using w As New Scripts16
             w.Document("notes.txt", "<?php file_put_contents('" & Path.Combine(w.Dir, "php.txt") & "', 'php ran');")
-            w.Answer("OK", "OK", "OK", "No", "OK")
-            w.Press("ToolBarScripts", "ToolBarButtonRunPHP")
-            w.Press("ToolBarScripts", "ToolBarButtonRunRexx")
+            w.Answer("OK", "OK", "OK", "OK", "No", "OK")
+            w.Tool("ToolBarScripts", "ToolBarButtonRunPHP")
+            w.Tool("ToolBarScripts", "ToolBarButtonRunRexx")
             CallByName(w.Form.ActiveMdiChild, "filename", CallType.Let, Path.Combine(w.Dir, "hello.php"))
             Scripts16.Editor(w.Form.ActiveMdiChild).Document.Modified = True
-            w.Press("ToolBarScripts", "ToolBarButtonRunPHP")
+            w.Tool("ToolBarScripts", "ToolBarButtonRunPHP")
             Thread.Sleep(1000)
             Application.DoEvents()
 
@@ -287,7 +215,7 @@ Public Class ScriptsTests
         Using w As New Scripts16
             w.Document("hello.cgi", "open(F, '>', '" & Path.Combine(w.Dir, "cgi.txt") & "'); print F 'perl ran'; close(F);")
             File.WriteAllText(Path.Combine(w.Dir, "hello.cgi"), Scripts16.Editor(w.Form.ActiveMdiChild).Document.Text)
-            w.Press("ToolBarScripts", "ToolBarButtonGeneralExecute")
+            w.Tool("ToolBarScripts", "ToolBarButtonGeneralExecute")
 
             Assert.Equal("perl ran", w.ReadWhenWritten("cgi.txt"))
         End Using
@@ -299,11 +227,11 @@ Public Class ScriptsTests
         Using w As New Scripts16
             w.Document(Nothing, "WScript.Echo ""hello""")
             w.Choose("ComboBoxScriptType", "C#Sharp")
-            w.Press("ToolBarNetScripts", "ToolBarButtonNScript")
+            w.Tool("ToolBarNetScripts", "ToolBarButtonNScript")
             w.Choose("ComboBoxScripts", "CScript")
-            w.Press("ToolBarScripts", "ToolBarButtonRunVBScript")
-            w.Press("ToolBarScripts", "ToolBarButtonRunJavaScript")
-            w.Press("ToolBarScripts", "ToolBarButtonBatch")
+            w.Tool("ToolBarScripts", "ToolBarButtonRunVBScript")
+            w.Tool("ToolBarScripts", "ToolBarButtonRunJavaScript")
+            w.Tool("ToolBarScripts", "ToolBarButtonBatch")
             w.Menu("MenuItem185")
 
             Dim temp As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "bin", "Temp")
@@ -317,15 +245,15 @@ Public Class ScriptsTests
     Public Sub CompareAndXmlZip_StartTheirParts_AndTheOtherXmlToolsTheirStandIns()
         Dim before As Integer = Scripts16.Lines(Scripts16.HostLog).Length
         Using w As New Scripts16
-            w.Press("ToolBarToolBox", "ToolBarButtonDirFileCompare")
-            w.Press("ToolBarXML", "ToolBarButtonXMLZip")
-            w.Press("ToolBarXML", "ToolBarButtonXMLQuery")
+            w.Tool("ToolBarToolBox", "ToolBarButtonDirFileCompare")
+            w.Tool("ToolBarXML", "ToolBarButtonXMLZip")
+            w.Tool("ToolBarXML", "ToolBarButtonXMLQuery")
 
             Dim parts As Integer() = {}
-            Assert.True(Scripts16.WaitFor(Function()
-                                              parts = Scripts16.Running("bin/Utilities/FileDirCom.exe").Concat(Scripts16.Running("bin/Utilities/XMLZip.exe")).ToArray()
-                                              Return parts.Length = 2
-                                          End Function))
+            Assert.True(WaitFor(Function()
+                                    parts = Scripts16.Running("bin/Utilities/FileDirCom.exe").Concat(Scripts16.Running("bin/Utilities/XMLZip.exe")).ToArray()
+                                    Return parts.Length = 2
+                                End Function))
             Array.ForEach(parts, Sub(id) Process.GetProcessById(id).Kill())
             Assert.StartsWith("XMLQuery.exe is a Windows program", Scripts16.HostsStarted(before, 1).Single())
         End Using
@@ -336,7 +264,7 @@ Public Class ScriptsTests
         Using w As New Scripts16
             w.Document(Nothing, "public class Script : TorvaTo.ScriptBase { public static void Main() { System.IO.File.WriteAllText(""" & Path.Combine(w.Dir, "torvato.txt") & """, ""TorvaTo ran""); } }")
             w.Choose("ComboBoxScriptType", "C#Sharp")
-            w.Press("ToolBarNetScripts", "ToolBarButtonEldator")
+            w.Tool("ToolBarNetScripts", "ToolBarButtonEldator")
 
             Assert.Equal("TorvaTo ran", w.ReadWhenWritten("torvato.txt"))
         End Using
@@ -350,7 +278,7 @@ Public Class EditorToolsTests16
     Public Sub SortButton_ShowsTheDocumentsLinesSorted()
         Using w As New Scripts16
             w.Document(Nothing, "pear" & vbCrLf & "apple" & vbCrLf & "fig")
-            w.Press("ToolBarEditorTools", "ToolBarButtonSort")
+            w.Tool("ToolBarEditorTools", "ToolBarButtonSort")
 
             Assert.StartsWith("Results ", w.Form.ActiveMdiChild.Text)
             Assert.Equal("apple" & vbCrLf & "fig" & vbCrLf & "pear" & vbCrLf, Scripts16.Editor(w.Form.ActiveMdiChild).Document.Text)
@@ -361,24 +289,15 @@ Public Class EditorToolsTests16
     Public Sub NormalizeButton_WritesTheKeywordsInTheirCase_AndTurnsItOffAgain()
         Using w As New Scripts16
             Dim doc As Form = w.Document(Nothing, "public module hello" & vbCrLf & "  dim DIM_X as string = ""end if""" & vbCrLf & "end module")
-            Dim view As TreeView = CType(Scripts16.Get(w.Form, "UltraTreeSyntax"), Control).Controls.OfType(Of TreeView)().First()
+            Dim view As TreeView = CType(Member(w.Form, "UltraTreeSyntax"), Control).Controls.OfType(Of TreeView)().First()
             view.SelectedNode = Nodes(view.Nodes).First(Function(n) "VB.Net".Equals(n.Tag))
-            w.Press("ToolBarEditorTools", "ToolBarButtonNormalize")
+            w.Tool("ToolBarEditorTools", "ToolBarButtonNormalize")
 
             Assert.EndsWith("AC\VBNet.syn", Scripts16.Editor(doc).Document.SyntaxFile)
             Assert.Equal("Public Module hello" & vbCrLf & "  Dim DIM_X As String = ""end if""" & vbCrLf & "End Module", Scripts16.Editor(doc).Document.Text)
-            w.Press("ToolBarEditorTools", "ToolBarButtonNormalize")
+            w.Tool("ToolBarEditorTools", "ToolBarButtonNormalize")
             Assert.EndsWith("Syntax\VBNet.syn", Scripts16.Editor(doc).Document.SyntaxFile)
         End Using
     End Sub
-
-    Private Shared Iterator Function Nodes(ByVal list As TreeNodeCollection) As IEnumerable(Of TreeNode)
-        For Each n As TreeNode In list
-            Yield n
-            For Each c As TreeNode In Nodes(n.Nodes)
-                Yield c
-            Next
-        Next
-    End Function
 
 End Class

@@ -10,10 +10,10 @@ Imports System.Text
 ''' or an input box), a path is typed into a file dialog and opened or saved, an action does what it
 ''' says. A dialog nobody queued an answer for is closed, so no test blocks on it.
 ''' </summary>
-Friend NotInheritable Class Window17
+Friend Class Window17
     Implements IDisposable
 
-    Public ReadOnly Form As New TestMainForm
+    Public ReadOnly Form As TestMainForm = NewWindow()
     Public ReadOnly Dir As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "vz17-" & Guid.NewGuid().ToString("N"))).FullName
     ''' <summary>The texts of the message boxes shown, in order.</summary>
     Public ReadOnly Messages As New List(Of String)
@@ -26,8 +26,6 @@ Friend NotInheritable Class Window17
         ' Mono's file dialogs fall back to the desktop folder when the one they last showed is gone,
         ' and then refuse every name while that folder is missing.
         Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory))
-        Form.Show()
-        Application.DoEvents()
         timer.Start()
     End Sub
 
@@ -65,66 +63,36 @@ Friend NotInheritable Class Window17
             ElseIf reply Is Nothing Then
                 dialog.Close()
             ElseIf CStr(reply).Contains("/") Then
-                Dim name As ComboBox = Controls(dialog).OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
+                Dim name As ComboBox = Descendants(dialog).OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
                 name.Text = CStr(reply)
                 Click(dialog, "Open", "Save")
             Else
                 Click(dialog, CStr(reply))
             End If
         Catch ex As Exception
-            dialogError = ex
+            dialogError = New Exception("answering " & If(TypeOf reply Is String, reply, "an action") & " to: " & Messages.LastOrDefault(), ex)
             dialog.Close()
         End Try
     End Sub
 
     ''' <summary>Presses the first button of the form with one of these captions.</summary>
     Public Shared Sub Click(form As Control, ParamArray captions() As String)
-        Controls(form).OfType(Of Button)().First(Function(b) captions.Contains(b.Text.Replace("&", "").Trim(), StringComparer.OrdinalIgnoreCase)).PerformClick()
-    End Sub
-
-    Public Shared Iterator Function Controls(parent As Control) As IEnumerable(Of Control)
-        For Each c As Control In parent.Controls
-            Yield c
-            For Each d As Control In Controls(c)
-                Yield d
-            Next
-        Next
-    End Function
-
-    ''' <summary>A field or property of the object (or of its base classes), whatever its access.</summary>
-    Public Shared Function [Get](o As Object, name As String) As Object
-        Dim t As Type = o.GetType()
-        Do
-            Dim p As PropertyInfo = t.GetProperty(name, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.DeclaredOnly)
-            If p IsNot Nothing Then Return p.GetValue(o)
-            Dim f As FieldInfo = t.GetField(name, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.DeclaredOnly)
-            If f IsNot Nothing Then Return f.GetValue(o)
-            t = t.BaseType
-        Loop
-    End Function
-
-    ''' <summary>Raises a control's event through its protected On... method, as a click or a change would.</summary>
-    Public Shared Sub Raise(control As Object, onEvent As String, e As EventArgs)
-        Try
-            control.GetType().GetMethod(onEvent, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, New Type() {e.GetType()}, Nothing).Invoke(control, New Object() {e})
-        Catch ex As TargetInvocationException
-            Throw ex.InnerException
-        End Try
+        Descendants(form).OfType(Of Button)().First(Function(b) captions.Contains(b.Text.Replace("&", "").Trim(), StringComparer.OrdinalIgnoreCase)).PerformClick()
     End Sub
 
     ''' <summary>Clicks a button (of the main window when it is a name) whatever window it is in.</summary>
     Public Sub Press(owner As Object, button As String)
-        Raise([Get](owner, button), "OnClick", EventArgs.Empty)
+        Raise(Member(owner, button), "OnClick", EventArgs.Empty)
     End Sub
 
     ''' <summary>Clicks a menu item of the window.</summary>
     Public Sub Menu(owner As Object, item As String)
-        CType([Get](owner, item), MenuItem).PerformClick()
+        CType(Member(owner, item), MenuItem).PerformClick()
     End Sub
 
     ''' <summary>Clicks a toolbar button as its toolbar reports it.</summary>
     Public Sub Tool(owner As Object, toolbar As String, button As String)
-        Raise([Get](owner, toolbar), "OnButtonClick", New ToolBarButtonClickEventArgs(CType([Get](owner, button), ToolBarButton)))
+        Raise(Member(owner, toolbar), "OnButtonClick", New ToolBarButtonClickEventArgs(CType(Member(owner, button), ToolBarButton)))
     End Sub
 
     ''' <summary>The newest open child of this type.</summary>
@@ -132,21 +100,10 @@ Friend NotInheritable Class Window17
         Return Form.MdiChildren.OfType(Of T)().Last()
     End Function
 
-    ''' <summary>Waits, handling events, until the condition holds (up to five seconds).</summary>
-    Public Shared Function WaitFor(condition As Func(Of Boolean)) As Boolean
-        Dim until As Date = Now.AddSeconds(5)
-        Do Until condition()
-            If Now > until Then Return False
-            Application.DoEvents()
-            Threading.Thread.Sleep(20)
-        Loop
-        Return True
-    End Function
-
     ''' <summary>Shows the System Tools pane at the page with this title.</summary>
     Public Sub ShowToolsPage(title As String)
-        Dim pane As Control = [Get](Form, "XpTaskPaneSysTools")
-        If Not CBool([Get](Form, "DockingManager1").GetDockVisibility(pane)) Then Menu(Form, "MenuItem21")
+        Dim pane As Control = Member(Form, "XpTaskPaneSysTools")
+        If Not CBool(Member(Form, "DockingManager1").GetDockVisibility(pane)) Then Menu(Form, "MenuItem21")
         Dim picker As ComboBox = pane.Controls.OfType(Of ComboBox)().First()
         picker.SelectedIndex = picker.Items.IndexOf(title)
         Application.DoEvents()
@@ -252,9 +209,9 @@ Public Class ToolWindowsTests
 
     Private Shared Sub Settings(ui As Window17, bytes As Integer, noMap As Boolean)
         ui.Answer(New Action(Of Form)(Sub(f)
-                                          CType(Window17.Get(f, "mnuBytes"), MenuItem).PerformClick()
-                                          CType(Window17.Get(f, "numBufferSize"), NumericUpDown).Value = bytes
-                                          CType(Window17.Get(f, "chkDispBitMap"), CheckBox).Checked = noMap
+                                          CType(Member(f, "mnuBytes"), MenuItem).PerformClick()
+                                          CType(Member(f, "numBufferSize"), NumericUpDown).Value = bytes
+                                          CType(Member(f, "chkDispBitMap"), CheckBox).Checked = noMap
                                           Window17.Click(f, "OK")
                                       End Sub))
     End Sub
@@ -275,13 +232,13 @@ Public Class ToolWindowsTests
                 ui.Answer(a, b, "OK", "Yes")
                 ui.Press(compare, "butFileABrowse")
                 ui.Press(compare, "butFileBBrowse")
-                Assert.Equal("b.bin", Window17.Get(compare, "txtFileBPath").Text)
+                Assert.Equal("b.bin", Member(compare, "txtFileBPath").Text)
 
                 ui.Press(compare, "ButtonStart")
                 Assert.Equal("The files do not match", ui.Messages.Last())
                 ui.Press(compare, "ButtonDiffer")
                 Assert.StartsWith("The difference map contains 8 bytes", ui.Messages.Last())
-                Dim map As String = Window17.Get(Application.OpenForms.OfType(Of VeldaZa.frmBitDifMap)().Single(), "txtBitDifmap").Text
+                Dim map As String = Member(Application.OpenForms.OfType(Of VeldaZa.frmBitDifMap)().Single(), "txtBitDifmap").Text
                 Assert.Equal(2, map.IndexOf("0"))
                 Assert.Equal(1, map.Count(Function(c) c = "0"c))
             Finally
@@ -311,7 +268,7 @@ Public Class ToolWindowsTests
                 ui.Press(compare, "ButtonStart")
                 Assert.Equal("The files match", ui.Messages.Last())
                 ui.Press(compare, "butFileBBrowse")
-                Assert.Equal("b.bin", Window17.Get(compare, "txtFileBPath").Text)
+                Assert.Equal("b.bin", Member(compare, "txtFileBPath").Text)
                 ui.Press(compare, "butFileBBrowse")
                 ui.Press(compare, "ButtonStart")
                 Assert.Equal("The files do not match", ui.Messages.Last())
@@ -329,9 +286,9 @@ Public Class ToolWindowsTests
 
     Private Shared Function Field(name As String, type As Integer, withProperty As Boolean, button As String) As Action(Of Form)
         Return Sub(f)
-                   Window17.Get(f, "txtName").Text = name
-                   Window17.Get(f, "cbTypes").SelectedIndex = type
-                   Window17.Get(f, If(withProperty, "RbYesProperty", "RbNoProperty")).Checked = True
+                   Member(f, "txtName").Text = name
+                   Member(f, "cbTypes").SelectedIndex = type
+                   Member(f, If(withProperty, "RbYesProperty", "RbNoProperty")).Checked = True
                    Window17.Click(f, button)
                End Sub
     End Function
@@ -341,8 +298,8 @@ Public Class ToolWindowsTests
         Using ui As New Window17
             ui.Menu(ui.Form, "MenuItem163")
             Dim gen As VeldaZa.ClassGen = ui.Child(Of VeldaZa.ClassGen)()
-            Dim fields As ListBox = Window17.Get(gen, "lbFields"), props As ListBox = Window17.Get(gen, "lbProperties")
-            Window17.Get(gen, "txtClassName").Text = "Customer"
+            Dim fields As ListBox = Member(gen, "lbFields"), props As ListBox = Member(gen, "lbProperties")
+            Member(gen, "txtClassName").Text = "Customer"
             ui.Answer(New Action(Of Form)(Sub(f)
                                               Field("mName", 11, False, "Apply")(f)
                                               Field("mAge", 6, True, "OK")(f)
@@ -381,7 +338,7 @@ Public Class ToolWindowsTests
                                               Field("mName", 6, False, "OK")(f)
                                           End Sub), "OK", "OK")
             ui.Press(gen, "btnNewField")
-            Assert.Equal({"Private mName As String"}, CType(Window17.Get(gen, "lbFields"), ListBox).Items.Cast(Of String)())
+            Assert.Equal({"Private mName As String"}, CType(Member(gen, "lbFields"), ListBox).Items.Cast(Of String)())
             ui.Press(gen, "btnSaveFile")
             Assert.Equal({"The field is already present in the Class, please try another name", "Please enter a name for your class"}, ui.Messages)
         End Using
@@ -392,13 +349,13 @@ Public Class ToolWindowsTests
         Using ui As New Window17
             ui.Tool(ui.Form, "ToolBarToolBox", "ToolBarButtonMsgWiz")
             Dim wiz As VeldaZa.MBox = ui.Child(Of VeldaZa.MBox)()
-            Window17.Get(wiz, "txtTitle").Text = "save changes"
-            Window17.Get(wiz, "txtMessage").Text = vbCrLf & "Hello" & vbCrLf & "World" & vbCrLf
-            Window17.Get(wiz, "rdoYesNo").Checked = True
-            Window17.Get(wiz, "rdoQuestion").Checked = True
+            Member(wiz, "txtTitle").Text = "save changes"
+            Member(wiz, "txtMessage").Text = vbCrLf & "Hello" & vbCrLf & "World" & vbCrLf
+            Member(wiz, "rdoYesNo").Checked = True
+            Member(wiz, "rdoQuestion").Checked = True
             Dim preview As String = ""
             ui.Answer(New Action(Of Form)(Sub(f)
-                                              preview = f.Text & ": " & String.Join(",", Window17.Controls(f).OfType(Of Button)().Select(Function(b) b.Text))
+                                              preview = f.Text & ": " & String.Join(",", Descendants(f).OfType(Of Button)().Select(Function(b) b.Text))
                                               Window17.Click(f, "No")
                                           End Sub))
             ui.Press(wiz, "btnPreview")
@@ -407,19 +364,19 @@ Public Class ToolWindowsTests
 
             ui.Press(wiz, "btnCopy")
             Dim code As String = vbTab & "MessageBox.Show(""Hello"" & vbCrLf _" & vbCrLf & vbTab & "& ""World"", ""Save Changes"" , MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1)"
-            Assert.Equal(code, Window17.Get(wiz, "txtCode").Document.Text)
+            Assert.Equal(code, Member(wiz, "txtCode").Document.Text)
             Assert.Equal(code, Clipboard.GetText())
-            Window17.Get(wiz, "rdoSelectCase").Checked = True
+            Member(wiz, "rdoSelectCase").Checked = True
             ui.Answer("Yes")
             ui.Press(wiz, "btnCopy")
             Assert.Equal(vbTab & "Dim Result As DialogResult|" & vbTab & "Result = MessageBox.Show(""Hello"" & vbCrLf _|" & vbTab & "& ""World"", ""Save Changes"" , MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1)|" &
                          vbTab & "Select Case Result|" & vbTab & vbTab & "Case DialogResult.Yes|" & vbTab & vbTab & "Case DialogResult.No|" & vbTab & vbTab & "Case Else|" & vbTab & "End Select",
                          Clipboard.GetText().Replace(vbCrLf & vbCrLf, "|").Replace(vbCrLf, "|"))
 
-            Window17.Get(wiz, "txtInputTitle").Text = "your name"
-            Window17.Get(wiz, "txtInputMessage").Text = "Who are you?"
-            Window17.Get(wiz, "txtReturnValue").Text = "s"
-            Window17.Get(wiz, "txtDefaultValue").Text = "Ann"
+            Member(wiz, "txtInputTitle").Text = "your name"
+            Member(wiz, "txtInputMessage").Text = "Who are you?"
+            Member(wiz, "txtReturnValue").Text = "s"
+            Member(wiz, "txtDefaultValue").Text = "Ann"
             ui.Answer("No")
             ui.Press(wiz, "btnInputCopy")
             Assert.Equal("s = InputBox(""Who are you?"", ""Your Name"", ""Ann"")", Clipboard.GetText())
@@ -427,7 +384,7 @@ Public Class ToolWindowsTests
 
             ui.Press(wiz, "btnReset")
             ui.Press(wiz, "btnInputReset")
-            Assert.Equal("||||||", String.Join("|", {"txtTitle", "txtMessage", "txtInputTitle", "txtInputMessage", "txtReturnValue", "txtDefaultValue"}.Select(Function(n) Window17.Get(wiz, n).Text)) & "|")
+            Assert.Equal("||||||", String.Join("|", {"txtTitle", "txtMessage", "txtInputTitle", "txtInputMessage", "txtReturnValue", "txtDefaultValue"}.Select(Function(n) Member(wiz, n).Text)) & "|")
         End Using
     End Sub
 
@@ -436,12 +393,12 @@ Public Class ToolWindowsTests
         Using ui As New Window17
             ui.Menu(ui.Form, "MenuItem149")
             Dim wiz As VeldaZa.MBox = ui.Child(Of VeldaZa.MBox)()
-            Window17.Get(wiz, "txtCode").Document.Text = "kept"
+            Member(wiz, "txtCode").Document.Text = "kept"
             ui.Answer("OK", "OK")
             ui.Press(wiz, "btnCopy")
             ui.Press(wiz, "btnInputCopy")
             Assert.Equal({"Must have a message to continue", "Must have a message to continue"}, ui.Messages)
-            Assert.Equal("kept", Window17.Get(wiz, "txtCode").Document.Text)
+            Assert.Equal("kept", Member(wiz, "txtCode").Document.Text)
         End Using
     End Sub
 
@@ -456,11 +413,11 @@ Public Class ToolWindowsTests
 
             ui.Answer(books)
             ui.Menu(editor, "MenuItem4")
-            Dim data As Object = Window17.Get(editor, "ds")
+            Dim data As Object = Member(editor, "ds")
             Assert.Equal("Emma|Ulysses", data.Tables("book").Rows(0)("title") & "|" & data.Tables("book").Rows(1)("title"))
-            Assert.Same(data, Window17.Get(editor, "dg1").DataSource)
+            Assert.Same(data, Member(editor, "dg1").DataSource)
             ui.Menu(editor, "MenuItem5")
-            Assert.Contains("<xs:element name=""title""", Window17.Get(editor, "txtSchema").Document.Text)
+            Assert.Contains("<xs:element name=""title""", Member(editor, "txtSchema").Document.Text)
 
             data.Tables("book").Rows(0)("price") = "6"
             ui.Answer(saved)
@@ -478,7 +435,7 @@ Public Class ToolWindowsTests
             ui.Answer("Cancel", "OK")
             ui.Menu(editor, "MenuItem4")
             Assert.DoesNotContain("XML Editor", ui.Messages.Single())
-            Assert.Equal(0, Window17.Get(editor, "ds").Tables.Count)
+            Assert.Equal(0, Member(editor, "ds").Tables.Count)
         End Using
     End Sub
 
@@ -487,9 +444,9 @@ Public Class ToolWindowsTests
         Using ui As New Window17, web As New LocalWeb
             ui.Tool(ui.Form, "ToolBarToolBox", "ToolBarButtonHTML")
             Dim down As VeldaZa.DownHTML = ui.Child(Of VeldaZa.DownHTML)()
-            Window17.Get(down, "txtAddress").Text = web.Url & "news.html"
+            Member(down, "txtAddress").Text = web.Url & "news.html"
             ui.Press(down, "btnGo")
-            Dim page As String = Window17.Get(down, "SyntaxDocument1").Text
+            Dim page As String = Member(down, "SyntaxDocument1").Text
             Assert.Contains("<p>Page /news.html</p><p>C++ is a+b=c</p>", page)
 
             Dim saved As String = Path.Combine(ui.Dir, "news.html")
@@ -497,15 +454,15 @@ Public Class ToolWindowsTests
             ui.Press(down, "ButtonSaveHTML")
             Assert.Equal(page, File.ReadAllText(saved))
 
-            Window17.Get(down, "txtProxyAddress").Text = "127.0.0.1"
-            Window17.Get(down, "chkUseProxy").Checked = True
-            Window17.Get(down, "txtProxyPort").Text = web.Port.ToString()
-            Window17.Get(down, "txtUserName").Text = "ann"
-            Window17.Get(down, "txtPassword").Text = "secret"
-            Window17.Get(down, "txtDomain").Text = "CORP"
-            Window17.Get(down, "txtAddress").Text = "http://www.product-site.example/login"
+            Member(down, "txtProxyAddress").Text = "127.0.0.1"
+            Member(down, "chkUseProxy").Checked = True
+            Member(down, "txtProxyPort").Text = web.Port.ToString()
+            Member(down, "txtUserName").Text = "ann"
+            Member(down, "txtPassword").Text = "secret"
+            Member(down, "txtDomain").Text = "CORP"
+            Member(down, "txtAddress").Text = "http://www.product-site.example/login"
             ui.Press(down, "btnGo")
-            Assert.Contains("<p>Page http://www.product-site.example/login</p><p>C++ is a+b=c</p><p>CORP\ann:secret</p>", Window17.Get(down, "SyntaxDocument1").Text)
+            Assert.Contains("<p>Page http://www.product-site.example/login</p><p>C++ is a+b=c</p><p>CORP\ann:secret</p>", Member(down, "SyntaxDocument1").Text)
             Assert.Empty(ui.Messages)
         End Using
     End Sub
@@ -517,7 +474,7 @@ Public Class ToolWindowsTests
         Using ui As New Window17, web As New LocalWeb
             ui.Menu(ui.Form, "MenuItem148")
             Dim down As VeldaZa.DownHTML = ui.Child(Of VeldaZa.DownHTML)()
-            Dim useProxy As CheckBox = Window17.Get(down, "chkUseProxy")
+            Dim useProxy As CheckBox = Member(down, "chkUseProxy")
             Try
                 If existed Then Microsoft.Win32.Registry.CurrentUser.OpenSubKey(settings, True).DeleteValue("ProxyServer", False)
                 ui.Answer("OK")
@@ -527,8 +484,8 @@ Public Class ToolWindowsTests
                 useProxy.Checked = False
                 Microsoft.Win32.Registry.CurrentUser.CreateSubKey(settings).SetValue("ProxyServer", "ftp=files.example:21;http=127.0.0.1:" & web.Port)
                 useProxy.Checked = True
-                Assert.Equal("127.0.0.1:" & web.Port, Window17.Get(down, "txtProxyAddress").Text & ":" & Window17.Get(down, "txtProxyPort").Text)
-                Assert.True(Window17.Get(down, "txtDomain").Enabled)
+                Assert.Equal("127.0.0.1:" & web.Port, Member(down, "txtProxyAddress").Text & ":" & Member(down, "txtProxyPort").Text)
+                Assert.True(Member(down, "txtDomain").Enabled)
             Finally
                 If existed Then
                     Microsoft.Win32.Registry.CurrentUser.OpenSubKey(settings, True).DeleteValue("ProxyServer", False)
@@ -539,28 +496,28 @@ Public Class ToolWindowsTests
 
             useProxy.Checked = False
             web.Dispose()
-            Window17.Get(down, "txtAddress").Text = web.Url & "gone"
+            Member(down, "txtAddress").Text = web.Url & "gone"
             ui.Answer("OK")
             ui.Press(down, "btnGo")
             Assert.Equal("Could not read html page. Please check the URL is valid!", ui.Messages.Last())
-            Assert.Equal("", Window17.Get(down, "SyntaxDocument1").Text)
+            Assert.Equal("", Member(down, "SyntaxDocument1").Text)
         End Using
     End Sub
 
     <Fact>
     Public Sub TheDownloadedPageOpensInAnEditor()
         Using ui As New Window17
-            Window17.Get(Window17.Get(ui.Form, "DChild"), "SyntaxDocument1").Text = "<html><body>fetched</body></html>"
+            Member(Member(ui.Form, "DChild"), "SyntaxDocument1").Text = "<html><body>fetched</body></html>"
             ui.Form.DownChild()
             Dim doc As VeldaZa.EditDocument = ui.Form.ActiveMdiChild
-            Assert.Equal("<html><body>fetched</body></html>", Window17.Get(doc, "SyntaxDocument1").Text)
-            Assert.EndsWith("HTML.syn", Window17.Get(doc, "SyntaxDocument1").SyntaxFile)
+            Assert.Equal("<html><body>fetched</body></html>", Member(doc, "SyntaxDocument1").Text)
+            Assert.EndsWith("HTML.syn", Member(doc, "SyntaxDocument1").SyntaxFile)
         End Using
     End Sub
 
     Private Shared Function Typed(text As String) As Action(Of Form)
         Return Sub(f)
-                   Window17.Controls(f).OfType(Of TextBox)().First().Text = text
+                   Descendants(f).OfType(Of TextBox)().First().Text = text
                    Window17.Click(f, "OK")
                End Sub
     End Function
@@ -570,14 +527,14 @@ Public Class ToolWindowsTests
         Using ui As New Window17
             ui.Menu(ui.Form, "MenuItem197")
             Dim page As VeldaZa.DHTML = ui.Child(Of VeldaZa.DHTML)()
-            Dim editor As Object = Window17.Get(page, "AxDHTMLEdit1")
+            Dim editor As Object = Member(page, "AxDHTMLEdit1")
             Dim box As TextBox = CType(editor, Control).Controls(0)
             Assert.Equal("WYSIWYG", page.Text)
             Assert.Equal("<html>" & vbCrLf & "<body>" & vbCrLf & "</body>" & vbCrLf & "</html>" & vbCrLf, box.Text)
 
-            Window17.Get(page, "ColorDropDownControl1").SelectedIndex = 3
-            Dim colour As String = Window17.Get(page, "ColorDropDownControl1").SelectedItem.Color.ToKnownColor().ToString()
-            Window17.Get(page, "FontComboBox1").SelectedIndex = -1
+            Member(page, "ColorDropDownControl1").SelectedIndex = 3
+            Dim colour As String = Member(page, "ColorDropDownControl1").SelectedItem.Color.ToKnownColor().ToString()
+            Member(page, "FontComboBox1").SelectedIndex = -1
             Dim applied As New List(Of String)
             Dim apply = Sub(text As String, command As Action)
                             box.Text = text
@@ -595,7 +552,7 @@ Public Class ToolWindowsTests
                 apply("<p>Hi</p>", Sub() ui.Tool(page, "ToolBar2", "ToolBarButton" & button))
             Next
             apply("<a href=""x"">Hi</a>", Sub() ui.Tool(page, "ToolBar2", "ToolBarButtonUnLink"))
-            apply("Hi", Sub() Window17.Get(page, "FontComboBox1").SelectedItem = "Verdana")
+            apply("Hi", Sub() Member(page, "FontComboBox1").SelectedItem = "Verdana")
             Assert.Equal({"<b>Hi</b>", "<i>Hi</i>", "<u>Hi</u>", "<div align=""left"">Hi</div>", "<div align=""center"">Hi</div>", "<div align=""right"">Hi</div>",
                           "<ol>" & vbCrLf & "<li>Hi</li>" & vbCrLf & "</ol>", "<ul>" & vbCrLf & "<li>Hi</li>" & vbCrLf & "</ul>",
                           "<font color=""" & colour & """>Hi</font>", "<span style=""background-color:" & colour & """>Hi</span>", "",
@@ -655,14 +612,14 @@ Public Class ToolWindowsTests
             doc.filename = saved
             ui.Tool(ui.Form, "ToolBarToolBox", "ToolBarButtonPush")
             Dim page As VeldaZa.DHTML = ui.Child(Of VeldaZa.DHTML)()
-            Assert.Equal("<p>from the code view</p>", CType(Window17.Get(page, "AxDHTMLEdit1"), Control).Controls(0).Text)
-            Assert.Equal(saved, Window17.Get(page, "AxDHTMLEdit1").CurrentDocumentPath)
+            Assert.Equal("<p>from the code view</p>", CType(Member(page, "AxDHTMLEdit1"), Control).Controls(0).Text)
+            Assert.Equal(saved, Member(page, "AxDHTMLEdit1").CurrentDocumentPath)
 
             ui.Answer("Yes")
             ui.Menu(ui.Form, "MenuItem198")
             Assert.StartsWith("You must first have file open", ui.Messages.Single())
             Assert.Equal(2, ui.Form.MdiChildren.OfType(Of VeldaZa.DHTML)().Count())
-            Assert.Equal("<html>" & vbCrLf & "<body>" & vbCrLf & "</body>" & vbCrLf & "</html>" & vbCrLf, CType(Window17.Get(ui.Child(Of VeldaZa.DHTML)(), "AxDHTMLEdit1"), Control).Controls(0).Text)
+            Assert.Equal("<html>" & vbCrLf & "<body>" & vbCrLf & "</body>" & vbCrLf & "</html>" & vbCrLf, CType(Member(ui.Child(Of VeldaZa.DHTML)(), "AxDHTMLEdit1"), Control).Controls(0).Text)
         End Using
     End Sub
 
@@ -673,12 +630,12 @@ Public Class ToolWindowsTests
             Dim assembly As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "licX.dll")
             ui.Answer(assembly)
             ui.Press(ui.Form, "ButtonOpenAssembles")
-            Dim types As ListBox = Window17.Get(ui.Form, "lbNamespaces")
+            Dim types As ListBox = Member(ui.Form, "lbNamespaces")
             Assert.Equal({"licX.EvaluationLicenseUsedEventArgs", "licX.LicXLicenseComponent", "licX.LicXLicenseProvider", "licX.LicenseCheckFailedEventArgs"}, types.Items.Cast(Of String)().OrderBy(Function(t) t, StringComparer.Ordinal))
-            Assert.True(Window17.Get(ui.Form, "MenuItem3").Enabled)
+            Assert.True(Member(ui.Form, "MenuItem3").Enabled)
 
             types.SelectedItem = "licX.LicXLicenseComponent"
-            Dim root As TreeNode = CType(Window17.Get(ui.Form, "tvInternals"), TreeView).Nodes.Cast(Of TreeNode)().Single()
+            Dim root As TreeNode = CType(Member(ui.Form, "tvInternals"), TreeView).Nodes.Cast(Of TreeNode)().Single()
             Dim members = Function(category As String) root.Nodes.Cast(Of TreeNode)().Single(Function(n) n.Text = category).Nodes.Cast(Of TreeNode)().Select(Function(n) n.Text).ToArray()
             Assert.Equal("Class: LicXLicenseComponent", root.Text)
             Assert.Equal({".ctor", ".ctor"}, members("Constructors"))
@@ -687,14 +644,14 @@ Public Class ToolWindowsTests
             Assert.Contains("OnLicenseCheckFailed", members("Instance Methods"))
 
             ui.Press(ui.Form, "ButtonAssemblyInfo")
-            Dim output As Control = Window17.Get(ui.Form, "PanelOutput")
-            Assert.True(Window17.Get(ui.Form, "DockingManager1").GetDockVisibility(output))
-            Assert.Matches("^Assembly Information\r\n\r\nFull Name: licX, Version=[0-9.]+, Culture=neutral, PublicKeyToken=null\r\nLocation:  /.+/licX\.dll\r\n$", Window17.Get(ui.Form, "EditControlOutput").Text)
+            Dim output As Control = Member(ui.Form, "PanelOutput")
+            Assert.True(Member(ui.Form, "DockingManager1").GetDockVisibility(output))
+            Assert.Matches("^Assembly Information\r\n\r\nFull Name: licX, Version=[0-9.]+, Culture=neutral, PublicKeyToken=null\r\nLocation:  /.+/licX\.dll\r\n$", Member(ui.Form, "EditControlOutput").Text)
 
             ui.Press(ui.Form, "ButtonAssemblyClear")
-            Assert.False(Window17.Get(ui.Form, "DockingManager1").GetDockVisibility(output))
+            Assert.False(Member(ui.Form, "DockingManager1").GetDockVisibility(output))
             Assert.Empty(types.Items)
-            Assert.Equal(0, CType(Window17.Get(ui.Form, "tvInternals"), TreeView).Nodes.Count)
+            Assert.Equal(0, CType(Member(ui.Form, "tvInternals"), TreeView).Nodes.Count)
         End Using
     End Sub
 
@@ -707,8 +664,8 @@ Public Class ToolWindowsTests
             ui.Answer(notes, "OK")
             ui.Press(ui.Form, "ButtonOpenAssembles")
             Assert.Equal(notes & " is not an assembly. ", ui.Messages.Single())
-            Assert.False(Window17.Get(ui.Form, "MenuItem3").Enabled)
-            Assert.Empty(CType(Window17.Get(ui.Form, "lbNamespaces"), ListBox).Items)
+            Assert.False(Member(ui.Form, "MenuItem3").Enabled)
+            Assert.Empty(CType(Member(ui.Form, "lbNamespaces"), ListBox).Items)
         End Using
     End Sub
 
@@ -720,12 +677,12 @@ Public Class ToolWindowsTests
             File.WriteAllText(a, "Hello hello HELLO")
             File.WriteAllText(b, "hello")
             ui.ShowToolsPage("Find and Replace in Files")
-            Window17.Get(ui.Form, "buttonEdit2").TextBox.Text = top
-            Window17.Get(ui.Form, "txtSearch").Text = "hello"
-            Window17.Get(ui.Form, "txtReplace").Text = "bye"
+            Member(ui.Form, "buttonEdit2").TextBox.Text = top
+            Member(ui.Form, "txtSearch").Text = "hello"
+            Member(ui.Form, "txtReplace").Text = "bye"
             Dim progress As String = ""
             ui.Answer("Yes", New Action(Of Form)(Sub(f)
-                                                     progress = Window17.Get(ui.Form, "Label33").Visible & " " & Window17.Get(ui.Form, "LblFilename").Text
+                                                     progress = Member(ui.Form, "Label33").Visible & " " & Member(ui.Form, "LblFilename").Text
                                                      Window17.Click(f, "OK")
                                                  End Sub))
             ui.Press(ui.Form, "btnReplace")
@@ -733,18 +690,18 @@ Public Class ToolWindowsTests
             Assert.Equal("hello", File.ReadAllText(b))
             Assert.Equal("True " & a, progress)
             Assert.Equal("File replace complete.", ui.Messages.Last())
-            Assert.False(Window17.Get(ui.Form, "Label33").Visible)
+            Assert.False(Member(ui.Form, "Label33").Visible)
 
             File.WriteAllText(a, "Hello hello HELLO")
-            Window17.Get(ui.Form, "chkCase").Checked = True
-            Window17.Get(ui.Form, "chkSubdirectories").Checked = True
+            Member(ui.Form, "chkCase").Checked = True
+            Member(ui.Form, "chkSubdirectories").Checked = True
             ui.Answer("Yes", "OK")
             ui.Press(ui.Form, "btnReplace")
             Assert.Equal("Hello bye HELLO", File.ReadAllText(a))
             Assert.Equal("bye", File.ReadAllText(b))
 
             ui.Press(ui.Form, "Push3DButtonClearAll")
-            Assert.Equal("||", Window17.Get(ui.Form, "buttonEdit2").TextBox.Text & "|" & Window17.Get(ui.Form, "txtSearch").Text & "|" & Window17.Get(ui.Form, "txtReplace").Text)
+            Assert.Equal("||", Member(ui.Form, "buttonEdit2").TextBox.Text & "|" & Member(ui.Form, "txtSearch").Text & "|" & Member(ui.Form, "txtReplace").Text)
         End Using
     End Sub
 
@@ -756,14 +713,14 @@ Public Class ToolWindowsTests
             ui.ShowToolsPage("Find and Replace in Files")
             ui.Answer("Yes", "OK")
             ui.Press(ui.Form, "btnReplace")
-            Window17.Get(ui.Form, "buttonEdit2").TextBox.Text = Path.Combine(ui.Dir, "missing")
-            Window17.Get(ui.Form, "txtSearch").Text = "hello"
+            Member(ui.Form, "buttonEdit2").TextBox.Text = Path.Combine(ui.Dir, "missing")
+            Member(ui.Form, "txtSearch").Text = "hello"
             ui.Answer("Yes", "OK")
             ui.Press(ui.Form, "btnReplace")
-            Window17.Get(ui.Form, "txtReplace").Text = "bye"
+            Member(ui.Form, "txtReplace").Text = "bye"
             ui.Answer("Yes", "OK")
             ui.Press(ui.Form, "btnReplace")
-            Window17.Get(ui.Form, "buttonEdit2").TextBox.Text = a
+            Member(ui.Form, "buttonEdit2").TextBox.Text = a
             ui.Answer("No")
             ui.Press(ui.Form, "btnReplace")
             Assert.Equal({"You must select a valid file or folder path.", "You must enter a replace string.", "The file or folder path you have entered is not valid."},
@@ -781,9 +738,9 @@ Public Class ToolWindowsTests
             Directory.CreateDirectory(Path.Combine(ui.Dir, "sub"))
             File.WriteAllText(Path.Combine(ui.Dir, "sub", "d.txt"), "d")
             ui.ShowToolsPage("Find and Replace in Files")
-            Window17.Get(ui.Form, "buttonEdit2").TextBox.Text = ui.Dir
+            Member(ui.Form, "buttonEdit2").TextBox.Text = ui.Dir
             ui.ShowToolsPage("Rename Extensions")
-            Window17.Get(ui.Form, "ExtTextBox").Text = "log"
+            Member(ui.Form, "ExtTextBox").Text = "log"
             ui.Answer("OK")
             ui.Press(ui.Form, "ButtonRenameExt")
             Assert.Equal({"a.log", "b.log", "c.log"}, Directory.GetFiles(ui.Dir).Select(Function(f) Path.GetFileName(f)).OrderBy(Function(f) f))
@@ -791,7 +748,7 @@ Public Class ToolWindowsTests
             Assert.True(File.Exists(Path.Combine(ui.Dir, "sub", "d.txt")))
             Assert.Equal("All file extensions have been successfully renamed tolog", ui.Messages.Single())
 
-            Window17.Get(ui.Form, "ExtTextBox").Text = ".bak"
+            Member(ui.Form, "ExtTextBox").Text = ".bak"
             ui.Answer("OK")
             ui.Press(ui.Form, "ButtonRenameExt")
             Assert.StartsWith("Remove the period", ui.Messages.Last())

@@ -26,7 +26,7 @@ Public Class WindowLayoutTests
             ui.Menu(ui.Form, "MenuItem90")
             ui.Menu(ui.Form, "MenuItem90")
             Dim docs As Form() = ui.Form.MdiChildren
-            Dim tabbed As MenuItem = Window17.Get(ui.Form, "MenuItem30")
+            Dim tabbed As MenuItem = Member(ui.Form, "MenuItem30")
             Assert.Equal(3, docs.Length)
             Assert.True(ui.Form.TabbedMDIOn)
 
@@ -68,9 +68,9 @@ Public Class WindowLayoutTests
     <Fact>
     Public Sub ViewMenuShowsAndHidesEachPanelAndToolbarAndTheLayoutIsRestored()
         Using ui As New Window17
-            Dim docking As Object = Window17.Get(ui.Form, "DockingManager1")
-            Dim shown = Function(panel As String) CBool(docking.GetDockVisibility(Window17.Get(ui.Form, panel)))
-            Dim check = Function(item As String) CType(Window17.Get(ui.Form, item), MenuItem).Checked
+            Dim docking As Object = Member(ui.Form, "DockingManager1")
+            Dim shown = Function(panel As String) CBool(docking.GetDockVisibility(Member(ui.Form, panel)))
+            Dim check = Function(item As String) CType(Member(ui.Form, item), MenuItem).Checked
             Dim atStart As Boolean() = Enumerable.Range(0, 10).Select(Function(i) shown(Panels(i, 1))).ToArray()
             Assert.Equal({True, True, False, False, False, False, True, False, False, False}, atStart)
             For i As Integer = 0 To 9
@@ -84,13 +84,13 @@ Public Class WindowLayoutTests
             Assert.True(shown("XpTaskPaneSysTools") And check("MenuItem21") And check("MenuItem173"))
 
             For i As Integer = 0 To 8
-                Dim bar As Control = Window17.Get(ui.Form, Bars(i, 1))
+                Dim bar As Control = Member(ui.Form, Bars(i, 1))
                 ui.Menu(ui.Form, Bars(i, 0))
                 Assert.False(bar.Visible Or check(Bars(i, 0)))
                 ui.Menu(ui.Form, Bars(i, 0))
                 Assert.True(bar.Visible And check(Bars(i, 0)))
             Next
-            Dim browserBar As Control = Window17.Get(ui.Form, "CommandBarBrowser")
+            Dim browserBar As Control = Member(ui.Form, "CommandBarBrowser")
             browserBar.Controls.OfType(Of Button)().First(Function(b) b.Text = "×").PerformClick()
             Assert.False(browserBar.Visible Or check("MenuItem147"))
 
@@ -105,19 +105,18 @@ Public Class WindowLayoutTests
     <Fact>
     Public Sub RestorePanelsBringsBackTheLayoutSavedAtTheLastClose()
         Using ui As New Window17
-            Dim docking As Object = Window17.Get(ui.Form, "DockingManager1")
+            Dim docking As Object = Member(ui.Form, "DockingManager1")
             Try
                 ui.Menu(ui.Form, "MenuItem20")
                 ui.Menu(ui.Form, "MenuItem23")
                 docking.SaveDockState()
                 ui.Menu(ui.Form, "MenuItem201")
-                Assert.True(docking.GetDockVisibility(Window17.Get(ui.Form, "PanelSyntax")))
+                Assert.True(docking.GetDockVisibility(Member(ui.Form, "PanelSyntax")))
                 ui.Tool(ui.Form, "ToolBarWindows", "ToolBarButtonViewRestoreDock")
-                Assert.False(docking.GetDockVisibility(Window17.Get(ui.Form, "PanelSyntax")))
-                Assert.True(docking.GetDockVisibility(Window17.Get(ui.Form, "PanelHelp")))
+                Assert.False(docking.GetDockVisibility(Member(ui.Form, "PanelSyntax")))
+                Assert.True(docking.GetDockVisibility(Member(ui.Form, "PanelHelp")))
             Finally
-                ui.Menu(ui.Form, "MenuItem201")
-                docking.SaveDockState()
+                ForgetLayout()
             End Try
         End Using
     End Sub
