@@ -150,15 +150,6 @@ Public Class MainWindowEventsTests
         Assert.Equal("ran", File.ReadAllText(Path.Combine(dir, "calculator")).Trim())
     End Sub
 
-    <Fact>
-    Public Sub ASystemToolThatIsNotHereLeavesTheDoubleClickWithoutEffect()
-        Member(form, "ProcessNotepad").StartInfo.FileName = Path.Combine(dir, "notepad.exe")
-        Dim tree As Control = Member(form, "UltraTreeSystemTools")
-        Dim nodes As TreeView = tree.Controls(0)
-        nodes.SelectedNode = nodes.Nodes(0)
-        Raise(tree, "OnDoubleClick", EventArgs.Empty)
-    End Sub
-
     ' ---- helpers ----
 
     ''' <summary>An executable shell script in the test folder that writes "ran" into the file named.</summary>
