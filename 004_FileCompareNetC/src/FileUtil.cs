@@ -289,7 +289,7 @@ namespace FileCompareNetC
 		}
 
 		/// <summary>
-		/// eAddBakExtension renames an existing target to name + ".BAK" through the shell,
+		/// eAddBakExtension renames an existing target to name + ".BAK" (File.Move),
 		/// deleting any older .BAK first. Any other non-none option moves it into a Backup
 		/// subfolder, replacing an earlier backup of the same name. Example: target C:\Out\ and
 		/// source D:\a.txt give C:\Out\a.txt.BAK or C:\Out\Backup\a.txt.

@@ -59,8 +59,7 @@ Partial Public Class MainForm
 			atwriter.Close()
 
 			Dim myProcess As New System.Diagnostics.Process()
-			' Start is called with only the MY_REXX string and no arguments. The temp file path is
-			' not passed by this call, so the command itself has to locate the script.
+			' Opens test.rexx (MY_REXX) with its program.
 			ShellOpen(Me.MY_REXX)
 		End If
 	End Sub

@@ -271,8 +271,7 @@ Partial Public Class MainForm
             strwrite.Write(ActiveDoc.SyntaxBoxControl1.Document.Text)
             strwrite.Close()
 
-            ' Starts whatever path MY_BAT holds, not the temp file itself. The text is written and
-            ' the file closed first, so test.bat is complete before that program starts.
+            ' Opens test.bat (MY_BAT) with its program, once the file is written and closed.
             ShellOpen(MY_BAT)
         End If
     End Sub
@@ -294,8 +293,7 @@ Partial Public Class MainForm
             strwrite.Write(ActiveDoc.SyntaxBoxControl1.Document.Text)
             strwrite.Close()
 
-            ' Starts the program whose path is in MY_KIX. As with the batch command, the file is
-            ' already closed at this point, so its contents are complete.
+            ' Opens test.kix (MY_KIX) with its program, once the file is written and closed.
             ShellOpen(MY_KIX)
 
         End If
