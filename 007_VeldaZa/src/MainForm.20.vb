@@ -246,6 +246,7 @@ Partial Public Class MainForm
             ElseIf e.Button Is Me.ToolBarButtonStanCopy Then
                 On Error Resume Next
                 ActiveDoc = CType(Me.ActiveMdiChild, EditDocument) 'Assigns Active document
+                ActiveDoc.SyntaxBoxControl1.Document.StartUndoCapture()
                 ActiveDoc.SyntaxBoxControl1.Copy()
 
             ElseIf e.Button Is Me.ToolBarButtonStanPaste Then

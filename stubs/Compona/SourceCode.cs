@@ -137,7 +137,9 @@ namespace Compona.SourceCode
             Replace(p, p, text, storeUndo);
         }
 
-        public void StartUndoCapture() { capturing = true; captured = null; }
+        /// <summary>Groups the edits of one command into one undo step; a view ends a capture left open once its message loop runs again.</summary>
+        public void StartUndoCapture() { capturing = true; captured = null; CaptureStarted?.Invoke(this, EventArgs.Empty); }
+        internal event EventHandler CaptureStarted;
         public void EndUndoCapture() { capturing = false; captured = null; }
 
         /// <summary>How many undo steps are applied; setting it undoes or redoes up to that step.</summary>

@@ -92,9 +92,10 @@ namespace Compona.Windows.Forms
             set
             {
                 if (value == null || value == document) return;
-                if (document != null) document.Change -= Document_Change;
+                if (document != null) { document.Change -= Document_Change; document.CaptureStarted -= Document_CaptureStarted; }
                 document = value;
                 document.Change += Document_Change;
+                document.CaptureStarted += Document_CaptureStarted;
                 Reload(new TextPoint(0, 0));
             }
         }
@@ -123,6 +124,12 @@ namespace Compona.Windows.Forms
             shown = base.Text;
             syncing = false;
             MoveTo(to, false);
+        }
+
+        /// <summary>Ends a capture once the message loop runs again: one a command leaves open (the toolbar's Copy) would group every later edit into one undo step.</summary>
+        void Document_CaptureStarted(object sender, EventArgs e)
+        {
+            if (IsHandleCreated) BeginInvoke((Action)((SyntaxDocument)sender).EndUndoCapture);
         }
 
         static bool NotAfter(TextPoint p, TextPoint q) { return p.Y < q.Y || (p.Y == q.Y && p.X <= q.X); }

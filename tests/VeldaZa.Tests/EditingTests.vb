@@ -23,6 +23,7 @@ Public Class EditingTests
         ' After a copy each typed change is still an undo step of its own.
         ed.Select(0, 5)
         Standard("ToolBarButtonStanCopy")
+        Application.DoEvents()
         ed.Select(0, 0)
         ed.SelectedText = "1"
         ed.SelectedText = "2"
