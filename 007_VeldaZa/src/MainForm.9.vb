@@ -243,9 +243,11 @@ Partial Public Class MainForm
 
     'Exit
     Private Sub MenuItem12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem12.Click
-        ' Closing the window runs MainForm_Closing: the dock state and the recent files are saved,
-        ' the first open document is closed and MeExit runs.
-        Me.Close()
+        ' Only the first open document is closed here before MeExit runs.
+        If tabbedMDIManager.MdiChildren.Length >= 1 Then
+            tabbedMDIManager.MdiChildren(0).Close()
+        End If
+        MeExit()
     End Sub
 
     Private Sub MenuItem148_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem148.Click

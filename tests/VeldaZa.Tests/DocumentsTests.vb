@@ -121,12 +121,29 @@ Public Class DocumentsTests
     End Sub
 
     <Fact>
-    Public Sub ExitKeepsTheRecentFilesAndTheDockLayoutForTheNextStart()
+    Public Sub ExitClosesTheFirstDocumentEmptiesTheTempFolderAndEndsTheProgram()
+        Editor().SelectedText = "changed"
+        form.TheHandler(New MenuItem(Save("second.txt", "old")), EventArgs.Empty)
+        Editor().SelectedText = "changed "
+        Dim temp As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "bin", "Temp", "test.vbs")
+        File.WriteAllText(temp, "MsgBox 1")
+        ' Only the first document is closed (and asks to be saved); the rest go with the window.
+        Dim said As List(Of String) = Answering(Sub() Member(form, "MenuItem12").PerformClick(), "No")
+        Assert.StartsWith("Would you like to save ", said.Single())
+        Assert.Equal("old", File.ReadAllText(Path.Combine(dir, "second.txt")))
+        Assert.False(File.Exists(temp))
+        Assert.True(form.IsDisposed)
+        ' Application.Exit's quit message is taken here.
+        Application.DoEvents()
+    End Sub
+
+    <Fact>
+    Public Sub ClosingTheWindowKeepsTheRecentFilesAndTheDockLayoutForTheNextStart()
         Dim kix As String = Save("logon.kix", "? ""hello""")
         Try
             Answering(Sub() Member(form, "MenuItem8").PerformClick(), kix)
             Member(form, "MenuItem17").PerformClick()
-            Member(form, "MenuItem12").PerformClick()
+            form.Close()
             Assert.True(form.IsDisposed)
             ' Application.Exit leaves a quit message for the next message loop, which takes it here.
             Application.DoEvents()
