@@ -677,12 +677,20 @@ Partial Public Class MainForm
     End Function
 
     ''' <summary>
-    ''' Opens DChild's editor text, the downloaded HTML, in a new EditDocument with HTML syntax.
-    ''' DChild must be set.
+    ''' Treats DChild's editor text as a file path and opens that file in a new EditDocument with
+    ''' HTML syntax. DChild must be set, and its text must name a readable file.
     ''' </summary>
     Function DownChild()
+        strfileName = DChild.SyntaxDocument1.Text
+
         Dim childForm As New EditDocument
-        childForm.SyntaxDocument1.Text = DChild.SyntaxDocument1.Text
+        Dim r As IO.StreamReader
+        ' The True argument detects the encoding from a byte order mark. The reader is closed once
+        ' the text has been copied.
+        r = New IO.StreamReader(strfileName, True)
+        childForm.SyntaxDocument1.Text = r.ReadToEnd
+        r.Close()
+        r = Nothing
 
         childForm.MdiParent = Me
         childForm.filename = "Untitled " + Nwindow.ToString

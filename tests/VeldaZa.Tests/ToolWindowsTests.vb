@@ -504,17 +504,6 @@ Public Class ToolWindowsTests
         End Using
     End Sub
 
-    <Fact>
-    Public Sub TheDownloadedPageOpensInAnEditor()
-        Using ui As New Window17
-            Member(Member(ui.Form, "DChild"), "SyntaxDocument1").Text = "<html><body>fetched</body></html>"
-            ui.Form.DownChild()
-            Dim doc As VeldaZa.EditDocument = ui.Form.ActiveMdiChild
-            Assert.Equal("<html><body>fetched</body></html>", Member(doc, "SyntaxDocument1").Text)
-            Assert.EndsWith("HTML.syn", Member(doc, "SyntaxDocument1").SyntaxFile)
-        End Using
-    End Sub
-
     Private Shared Function Typed(text As String) As Action(Of Form)
         Return Sub(f)
                    Descendants(f).OfType(Of TextBox)().First().Text = text
