@@ -131,7 +131,9 @@ Public Class DownHTML
                 ' Opened read-only from the current user's hive. ProxyServer holds either
                 ' "host:port" or per-protocol entries such as "http=host:8080;ftp=host:21".
                 Dim RegKey0 As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(Key, False)
-                Proxy = CType(RegKey0?.GetValue("ProxyServer"), String)
+                If Not RegKey0 Is Nothing Then
+                    Proxy = CType(RegKey0.GetValue("ProxyServer"), String)
+                End If
 
                 ' A missing value comes back as Nothing, which compares equal to "" here, so
                 ' it is reported as not detected.
