@@ -1,5 +1,4 @@
 Imports System.ComponentModel
-Imports System.Linq
 Imports System.Net
 
 ''' <summary>

@@ -1,5 +1,4 @@
 Imports System.Drawing
-Imports System.Linq
 
 ''' <summary>Issue 15's editing of the active document, from the main window's toolbars and panels and the document's menus.</summary>
 Public Class EditingTests

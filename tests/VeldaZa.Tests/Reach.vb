@@ -1,4 +1,3 @@
-Imports System.Linq
 Imports System.Reflection
 Imports System.Runtime.ExceptionServices
 Imports Microsoft.Win32

@@ -1,5 +1,3 @@
-Imports System.Linq
-
 ''' <summary>Issue 15's snippet library: the My Code panel's folder list, its snippet editor and their context menu.</summary>
 Public Class SnippetsTests
     Inherits EditorWindowTest
