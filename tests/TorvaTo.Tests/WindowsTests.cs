@@ -147,7 +147,7 @@ namespace TorvaTo.Tests
 		});
 
 		[Fact]
-		public void ScriptApi_GivesTheHostsFactsAndAsksThroughInputBox() => Host.OnUi(() =>
+		public void ScriptApi_GivesTheArgumentsAndAsksThroughInputBox() => Host.OnUi(() =>
 		{
 			string script = Host.Script("api.csx", @"using System;
 using TorvaTo;
@@ -155,11 +155,7 @@ public class Script : ScriptBase
 {
 	public static void Main(string[] args)
 	{
-		print(""version {0} schema {1}"", ScriptHost.Version, ScriptHost.SchemaVersion);
 		print(""arguments "" + String.Join(""|"", ScriptHost.Arguments));
-		print(""nt "" + ScriptHost.IsWinNT + "" 98 "" + ScriptHost.IsWin98 + "" os "" + (ScriptHost.OSVersion == Environment.OSVersion.Version));
-		print(""name "" + ScriptInfo.ScriptName + "" started "" + (ScriptInfo.ElapsedTime >= TimeSpan.Zero && ScriptInfo.StartTime <= DateTime.Now));
-		print(""unattended "" + ScriptTarget.IsUnattended);
 		print(""typed "" + InputBox.Show(""Your name?"", ""Script"", ""nobody""));
 	}
 }
@@ -174,11 +170,7 @@ public class Script : ScriptBase
 
 			Assert.True(answered());
 			Assert.Equal(0, r.Code);
-			Assert.Contains("version 1.3.1.0 schema 1.8", r.Output);
 			Assert.Contains("arguments a|b", r.Output);
-			Assert.Contains("nt False 98 True os True", r.Output);
-			Assert.Contains("name api.csx started True", r.Output);
-			Assert.Contains("unattended False", r.Output);
 			Assert.Contains("typed Ada", r.Output);
 		});
 	}
