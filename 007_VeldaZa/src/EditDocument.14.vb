@@ -926,15 +926,12 @@ Partial Public Class EditDocument
         SyntaxBoxControl1.AutoListClear()
         SyntaxBoxControl1.AutoListBeginLoad()
         Dim names As New SortedList
-        Dim asm As System.Reflection.Assembly
-        For Each asm In New System.Reflection.Assembly() {GetType(Object).Assembly, GetType(Uri).Assembly, GetType(System.Xml.XmlDocument).Assembly, GetType(System.Data.DataSet).Assembly, GetType(Color).Assembly, GetType(Form).Assembly}
-            Dim t As Type
-            For Each t In asm.GetExportedTypes()
-                If Not t.IsNested AndAlso t.FullName.StartsWith("System.") AndAlso t.Namespace.StartsWith("System") Then
-                    If t.Namespace.Length > 6 Then names(t.Namespace.Substring(6)) = 0
-                    names(t.FullName.Split("`"c)(0).Substring(6)) = IIf(t.IsEnum, 3, IIf(t.IsInterface, 5, IIf(t.IsValueType, 2, 1)))
-                End If
-            Next
+        Dim t As Type
+        For Each t In FrameworkTypes()
+            If Not t.IsNested AndAlso t.FullName.StartsWith("System.") AndAlso t.Namespace.StartsWith("System") Then
+                If t.Namespace.Length > 6 Then names(t.Namespace.Substring(6)) = 0
+                names(t.FullName.Split("`"c)(0).Substring(6)) = IIf(t.IsEnum, 3, IIf(t.IsInterface, 5, IIf(t.IsValueType, 2, 1)))
+            End If
         Next
         Dim entry As DictionaryEntry
         For Each entry In names

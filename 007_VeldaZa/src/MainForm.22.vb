@@ -368,12 +368,9 @@ Partial Public Class MainForm
 
         If ActiveMdiChild Is ActiveDoc Then
             Dim names As New SortedList
-            Dim asm As System.Reflection.Assembly
-            For Each asm In New System.Reflection.Assembly() {GetType(Object).Assembly, GetType(Uri).Assembly, GetType(System.Xml.XmlDocument).Assembly, GetType(System.Data.DataSet).Assembly, GetType(Color).Assembly, GetType(Form).Assembly, GetType(Microsoft.VisualBasic.Interaction).Assembly}
-                Dim t As Type
-                For Each t In asm.GetExportedTypes()
-                    If Not t.Namespace Is Nothing Then names(t.Namespace) = 0
-                Next
+            Dim t As Type
+            For Each t In FrameworkTypes()
+                If Not t.Namespace Is Nothing Then names(t.Namespace) = 0
             Next
             ActiveDoc.SyntaxBoxControl1.AutoListIcons = ImageListFramework
             ActiveDoc.SyntaxBoxControl1.AutoListClear()

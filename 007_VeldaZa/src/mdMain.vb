@@ -173,6 +173,19 @@ Module mdMain
         Return Process.Start(target)
     End Function
 
+    ''' <summary>
+    ''' The public types of the .NET Framework assemblies this program runs on (core, System, XML,
+    ''' data, drawing, Windows Forms, Visual Basic), which the completion lists are read from.
+    ''' </summary>
+    Public Function FrameworkTypes() As ArrayList
+        Dim types As New ArrayList
+        Dim asm As System.Reflection.Assembly
+        For Each asm In New System.Reflection.Assembly() {GetType(Object).Assembly, GetType(Uri).Assembly, GetType(System.Xml.XmlDocument).Assembly, GetType(System.Data.DataSet).Assembly, GetType(Color).Assembly, GetType(Form).Assembly, GetType(Microsoft.VisualBasic.Interaction).Assembly}
+            types.AddRange(asm.GetExportedTypes())
+        Next
+        Return types
+    End Function
+
     Public Sub LogOffWindows()
 
         ' The result of the call is ignored, so a refused logoff is not reported.
