@@ -214,7 +214,7 @@ Public Class frmMain
             ' Display a bit different map
 
             ' Check the buffers using a byte by byte comparison
-            For iCheckIndex As Integer = 0 To Math.Min(cIntFileABytesLastRead, cIntFileBBytesLastRead)
+            For iCheckIndex As Integer = 0 To Math.Min(cIntFileABytesLastRead, cIntFileBBytesLastRead) - 1
                 ' Update the progress indicator
                 proCompareProgress.Value = iCheckIndex
 

@@ -221,7 +221,7 @@ Public Class ToolWindowsTests
         Using ui As New Window17
             Dim a As String = Path.Combine(ui.Dir, "a.bin"), b As String = Path.Combine(ui.Dir, "b.bin")
             File.WriteAllText(a, "ABCDEFGH")
-            File.WriteAllText(b, "ABXDEFGH")
+            File.WriteAllText(b, "ABXDEFGZ")
             ui.Tool(ui.Form, "ToolBarToolBox", "ToolBarButtonFileCompare")
             Dim compare As VeldaZa.frmMain = ui.Child(Of VeldaZa.frmMain)()
             Try
@@ -239,8 +239,7 @@ Public Class ToolWindowsTests
                 ui.Press(compare, "ButtonDiffer")
                 Assert.StartsWith("The difference map contains 8 bytes", ui.Messages.Last())
                 Dim map As String = Member(Application.OpenForms.OfType(Of VeldaZa.frmBitDifMap)().Single(), "txtBitDifmap").Text
-                Assert.Equal(2, map.IndexOf("0"))
-                Assert.Equal(1, map.Count(Function(c) c = "0"c))
+                Assert.Equal("11011110", map)
             Finally
                 For Each name As String In {"gIntBufferSize", "gBumBufferMulti", "gBlnStopOnDif", "gBlnDispBitDifMap"}
                     Application.UserAppDataRegistry.DeleteValue(name, False)
