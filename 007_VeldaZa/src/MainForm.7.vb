@@ -736,6 +736,7 @@ Partial Public Class MainForm
             If filenametemp Like "Untitled *" Then
                 MsgBox("You must SAVE the current file before passing it to the WYSIWYG Editor")
                 ActiveDoc.SFDlg()
+                filenametemp = ActiveDoc.filename
             End If
 
 

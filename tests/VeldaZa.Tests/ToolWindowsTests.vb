@@ -606,17 +606,18 @@ Public Class ToolWindowsTests
     Public Sub TheActiveDocumentGoesToTheWysiwygEditorAndWithoutOneAnEmptyPageIsOffered()
         Using ui As New Window17
             Dim saved As String = Path.Combine(ui.Dir, "page.html")
-            File.WriteAllText(saved, "<p>from the code view</p>")
-            Dim doc As VeldaZa.EditDocument = ui.Form.ActiveMdiChild
-            doc.filename = saved
+            Member(ui.Form.ActiveMdiChild, "SyntaxDocument1").Text = "<p>hello</p>"
+            ui.Answer("OK", saved)
             ui.Tool(ui.Form, "ToolBarToolBox", "ToolBarButtonPush")
+            Assert.StartsWith("You must SAVE the current file", ui.Messages.Single())
+            Assert.Equal("<p>hello</p>", File.ReadAllText(saved))
             Dim page As VeldaZa.DHTML = ui.Child(Of VeldaZa.DHTML)()
-            Assert.Equal("<p>from the code view</p>", CType(Member(page, "AxDHTMLEdit1"), Control).Controls(0).Text)
+            Assert.Equal("<p>hello</p>", CType(Member(page, "AxDHTMLEdit1"), Control).Controls(0).Text)
             Assert.Equal(saved, Member(page, "AxDHTMLEdit1").CurrentDocumentPath)
 
             ui.Answer("Yes")
             ui.Menu(ui.Form, "MenuItem198")
-            Assert.StartsWith("You must first have file open", ui.Messages.Single())
+            Assert.StartsWith("You must first have file open", ui.Messages.Last())
             Assert.Equal(2, ui.Form.MdiChildren.OfType(Of VeldaZa.DHTML)().Count())
             Assert.Equal("<html>" & vbCrLf & "<body>" & vbCrLf & "</body>" & vbCrLf & "</html>" & vbCrLf, CType(Member(ui.Child(Of VeldaZa.DHTML)(), "AxDHTMLEdit1"), Control).Controls(0).Text)
         End Using
