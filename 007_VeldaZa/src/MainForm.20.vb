@@ -53,13 +53,12 @@ Partial Public Class MainForm
     End Sub
 
     ''' <summary>
-    ''' Run with Associated Program: ProcessExecute starts the chosen file with UseShellExecute, so
-    ''' the program registered for its type opens it.
+    ''' Run with Associated Program: the chosen file goes to ShellOpen, so the program registered
+    ''' for its type opens it.
     ''' </summary>
     Private Sub MenuItem172_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem172.Click
         On Error Resume Next
-        ProcessExecute.StartInfo.FileName = FileListBox1.Folder.ToString() & "/" & FileListBox1.FileName
-        ProcessExecute.Start()
+        ShellOpen(FileListBox1.Folder.ToString() & "/" & FileListBox1.FileName)
     End Sub
 
     Private Sub ToolBarNet_ButtonClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ToolBarButtonClickEventArgs) Handles ToolBarNet.ButtonClick

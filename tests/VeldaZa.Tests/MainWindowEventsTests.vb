@@ -9,18 +9,20 @@ Public Class MainWindowEventsTests
 
     <Fact>
     Public Sub FileListMenuOpensTheChosenFileAndRunsItWithItsProgram()
-        Dim script As String = Executable("run.sh", "ran")
+        ' A document that is not itself executable, run by the program the desktop's opener has for it
+        ' (the associations Scripts16 sets up).
+        Dim script As String = Save("words.pl", "open(F, '>', '" & Path.Combine(dir, "ran") & "'); print F 'ran'; close(F);" & vbLf)
+        Dim associations As String = Scripts16.Setup
         Dim files = Member(form, "FileListBox1")
         files.Folder = dir
-        files.SelectedItem = "run.sh"
+        files.SelectedItem = "words.pl"
 
         Member(form, "MenuItem171").PerformClick()
         Assert.Equal(File.ReadAllText(script).Replace(vbLf, vbCrLf), Member(form.ActiveMdiChild, "SyntaxDocument1").Text)
 
         Member(form, "MenuItem172").PerformClick()
-        Dim proc As Process = Member(form, "ProcessExecute")
-        Assert.True(proc.WaitForExit(30000))
-        Assert.Equal("ran", File.ReadAllText(Path.Combine(dir, "ran")).Trim())
+        Dim ran As String = Path.Combine(dir, "ran")
+        Assert.True(WaitFor(Function() File.Exists(ran) AndAlso File.ReadAllText(ran) = "ran"))
     End Sub
 
     <Fact>
