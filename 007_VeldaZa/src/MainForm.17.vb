@@ -300,8 +300,8 @@ Partial Public Class MainForm
         ActiveDoc = ActiveMdiChild
         cp = ActiveDoc.SyntaxBoxControl1.Caret.Position
         ActiveDoc.SyntaxBoxControl1.Document.StartUndoCapture()
-        DateTimePickerExt1.Value = DateTime.Today
-        ' Formats the picker's value, which the previous line set to DateTime.Today.
+        DateTimePickerExt1.Value = DateTime.Now
+        ' Formats the picker's value, which the previous line set to DateTime.Now.
         today = DateTimePickerExt1.Value.ToLongTimeString
         ActiveDoc.SyntaxBoxControl1.Document.InsertText(today, cp.X, cp.Y, True)
         ActiveDoc.SyntaxBoxControl1.Document.EndUndoCapture()
@@ -314,7 +314,7 @@ Partial Public Class MainForm
         ActiveDoc = ActiveMdiChild
         cp = ActiveDoc.SyntaxBoxControl1.Caret.Position
         ActiveDoc.SyntaxBoxControl1.Document.StartUndoCapture()
-        DateTimePickerExt1.Value = DateTime.Today
+        DateTimePickerExt1.Value = DateTime.Now
         ' Uses the culture's short time pattern on the value set just above.
         today = DateTimePickerExt1.Value.ToShortTimeString
         ActiveDoc.SyntaxBoxControl1.Document.InsertText(today, cp.X, cp.Y, True)
@@ -329,7 +329,7 @@ Partial Public Class MainForm
         ActiveDoc = ActiveMdiChild
         cp = ActiveDoc.SyntaxBoxControl1.Caret.Position
         ActiveDoc.SyntaxBoxControl1.Document.StartUndoCapture()
-        DateTimePickerExt1.Value = DateTime.Today
+        DateTimePickerExt1.Value = DateTime.Now
         today = DateTimePickerExt1.Value.ToLongDateString
         time = DateTimePickerExt1.Value.ToLongTimeString
         ' The date and the time are joined by a single space into one string, so one InsertText
@@ -346,7 +346,7 @@ Partial Public Class MainForm
         ActiveDoc = ActiveMdiChild
         cp = ActiveDoc.SyntaxBoxControl1.Caret.Position
         ActiveDoc.SyntaxBoxControl1.Document.StartUndoCapture()
-        DateTimePickerExt1.Value = DateTime.Today
+        DateTimePickerExt1.Value = DateTime.Now
         today = DateTimePickerExt1.Value.ToShortDateString
         time = DateTimePickerExt1.Value.ToShortTimeString
         ' Both parts come from the same picker value, so the date and the time in the text always

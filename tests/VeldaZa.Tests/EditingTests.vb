@@ -157,6 +157,7 @@ Public Class EditingTests
         Dim symbols As ListBox = Member(form, "ListBoxSymbols")
         symbols.SelectedItem = "<"
         Dim inserted As New List(Of String)
+        Dim started As Date = Now
         For Each insert As Action In New Action() {
                 Sub() Member(form, "ShadowButtonColorWeb").PerformClick(),
                 Sub() Member(form, "ShadowButtonColorRGB").PerformClick(),
@@ -165,7 +166,9 @@ Public Class EditingTests
                 Sub() ChooseItem("GroupViewHTMLControls", 0),
                 Sub() ChooseItem("GroupViewASPControls", 0),
                 Sub() ChooseItem("GroupViewVBNet", 1),
-                Sub() ChooseItem("GroupViewCSharp", 1)}
+                Sub() ChooseItem("GroupViewCSharp", 1),
+                Sub() Member(form, "ShadowButtonInsertTimeLong").PerformClick(),
+                Sub() Member(form, "ShadowButtonDateTimeLong").PerformClick()}
             ed.Text = ""
             insert()
             inserted.Add(ed.Text)
@@ -174,6 +177,10 @@ Public Class EditingTests
         Assert.Contains("asp:Label", inserted(5))
         Assert.Contains("CheckBox", inserted(6))
         Assert.Contains("System.Windows.Forms.Button", inserted(7))
+        ' The time is the current one, to the second.
+        Dim times = Enumerable.Range(0, CInt((Now - started).TotalSeconds) + 2).Select(Function(s) started.AddSeconds(s))
+        Assert.Contains(inserted(8), times.Select(Function(t) t.ToLongTimeString()))
+        Assert.Contains(inserted(9), times.Select(Function(t) t.ToLongDateString() & " " & t.ToLongTimeString()))
     End Sub
 
     <Fact>
