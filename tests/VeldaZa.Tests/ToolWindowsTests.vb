@@ -220,7 +220,7 @@ Public Class ToolWindowsTests
         Using ui As New Window17
             Dim a As String = Path.Combine(ui.Dir, "a.bin"), b As String = Path.Combine(ui.Dir, "b.bin")
             File.WriteAllText(a, "ABCDEFGH")
-            File.WriteAllText(b, "ABXDEFGH")
+            File.WriteAllText(b, "ABXDEFGZ")
             ui.Tool(ui.Form, "ToolBarToolBox", "ToolBarButtonFileCompare")
             Dim compare As VeldaZa.frmMain = ui.Child(Of VeldaZa.frmMain)()
             Try
@@ -238,8 +238,7 @@ Public Class ToolWindowsTests
                 ui.Press(compare, "ButtonDiffer")
                 Assert.StartsWith("The difference map contains 8 bytes", ui.Messages.Last())
                 Dim map As String = Member(Application.OpenForms.OfType(Of VeldaZa.frmBitDifMap)().Single(), "txtBitDifmap").Text
-                Assert.Equal(2, map.IndexOf("0"))
-                Assert.Equal(1, map.Count(Function(c) c = "0"c))
+                Assert.Equal("11011110", map)
             Finally
                 For Each name As String In {"gIntBufferSize", "gBumBufferMulti", "gBlnStopOnDif", "gBlnDispBitDifMap"}
                     Application.UserAppDataRegistry.DeleteValue(name, False)
@@ -595,17 +594,18 @@ Public Class ToolWindowsTests
     Public Sub TheActiveDocumentGoesToTheWysiwygEditorAndWithoutOneAnEmptyPageIsOffered()
         Using ui As New Window17
             Dim saved As String = Path.Combine(ui.Dir, "page.html")
-            File.WriteAllText(saved, "<p>from the code view</p>")
-            Dim doc As VeldaZa.EditDocument = ui.Form.ActiveMdiChild
-            doc.filename = saved
+            Member(ui.Form.ActiveMdiChild, "SyntaxDocument1").Text = "<p>hello</p>"
+            ui.Answer("OK", saved)
             ui.Tool(ui.Form, "ToolBarToolBox", "ToolBarButtonPush")
+            Assert.StartsWith("You must SAVE the current file", ui.Messages.Single())
+            Assert.Equal("<p>hello</p>", File.ReadAllText(saved))
             Dim page As VeldaZa.DHTML = ui.Child(Of VeldaZa.DHTML)()
-            Assert.Equal("<p>from the code view</p>", CType(Member(page, "AxDHTMLEdit1"), Control).Controls(0).Text)
+            Assert.Equal("<p>hello</p>", CType(Member(page, "AxDHTMLEdit1"), Control).Controls(0).Text)
             Assert.Equal(saved, Member(page, "AxDHTMLEdit1").CurrentDocumentPath)
 
             ui.Answer("Yes")
             ui.Menu(ui.Form, "MenuItem198")
-            Assert.StartsWith("You must first have file open", ui.Messages.Single())
+            Assert.StartsWith("You must first have file open", ui.Messages.Last())
             Assert.Equal(2, ui.Form.MdiChildren.OfType(Of VeldaZa.DHTML)().Count())
             Assert.Equal("<html>" & vbCrLf & "<body>" & vbCrLf & "</body>" & vbCrLf & "</html>" & vbCrLf, CType(Member(ui.Child(Of VeldaZa.DHTML)(), "AxDHTMLEdit1"), Control).Controls(0).Text)
         End Using
