@@ -76,12 +76,22 @@ End Class
 	public static void Main() { System.Console.WriteLine(new System.Xml.Linq.XElement(""made"", 1)); }
 }
 ");
+			// Scripts of one name in two folders, the second written later: each runs its own build.
+			string same = "public class Script {{ public static void Main() {{ System.Console.WriteLine(\"{0}\"); }} }}";
+			Directory.CreateDirectory(Path.Combine(Host.Dir, "d1"));
+			Directory.CreateDirectory(Path.Combine(Host.Dir, "d2"));
+			string two = Host.Script("d2/same.csx", String.Format(same, "TWO")), one = Host.Script("d1/same.csx", String.Format(same, "ONE"));
+			File.SetLastWriteTime(two, DateTime.Now.AddSeconds(-2));
 			var r = Host.Launch("/n", "/r:System.Xml.Linq.dll", "/o:" + output, script);
 			var missing = LaunchFailing("/n", "/o:" + Path.Combine(Host.Dir, "missing"), script);
+			var first = Host.Launch("/n", "/o:" + output, one);
+			var second = Host.Launch("/n", "/o:" + output, two);
 
 			Assert.Equal(0, r.Code);
 			Assert.Contains("<made>1</made>", r.Output);
-			Assert.True(File.Exists(Path.Combine(output, "linq.csx.dll")));
+			Assert.Single(Directory.GetFiles(output, "linq.csx.*.dll"));
+			Assert.Equal("ONE", first.Output.Trim());
+			Assert.Equal("TWO", second.Output.Trim());
 			Assert.Equal(1, missing.Code);
 			Assert.Contains("The output folder does not exist", missing.Box);
 		});

@@ -388,15 +388,16 @@ namespace TorvaTo.Engine
 		}
 
 		/// <summary>
-		/// Compiles the script into the output folder, named after the script file and its
-		/// extension. A build there that is newer than the script is used again unless the Compile
+		/// Compiles the script into the output folder, named after the script file, its extension
+		/// and the hash of its full path, so that scripts of one name in other folders keep builds
+		/// of their own. A build there that is newer than the script is used again unless the Compile
 		/// option forces a new one. Compiler errors, and with the Verbose option the warnings too,
 		/// end in a CompilerError.
 		/// </summary>
-		public void Compile(ScriptSource script)
+		public void Compile(FileScript script)
 		{
 			ConfigureLanguage(script.Language);
-			cmpp.OutputAssembly = Path.Combine(strOutputDir, Path.GetFileName(script.Path) + (cmpp.GenerateExecutable ? ".exe" : ".dll"));
+			cmpp.OutputAssembly = Path.Combine(strOutputDir, Path.GetFileName(script.Path) + "." + Path.GetFullPath(script.FullPath).GetHashCode().ToString("x8") + (cmpp.GenerateExecutable ? ".exe" : ".dll"));
 			success = !HostOptions.HasFlag(CommandOptions.Compile) && File.Exists(cmpp.OutputAssembly)
 				&& File.GetLastWriteTime(cmpp.OutputAssembly) > script.LastModified;
 			if (success)
