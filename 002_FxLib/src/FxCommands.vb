@@ -1141,8 +1141,8 @@ Public Module FxCommands
 
         Dim lcString As String = tcString
         Dim loString As String()
-        ' Splits on the carriage return only, the first character of CrLf, so every line after
-        ' the first keeps the line feed at its start.
+        ' Splits on the carriage return, the first character of CrLf; the line feed that follows
+        ' it is dropped from the start of the line taken below.
         Dim delimStr As Char() = New Char(0) {Microsoft.VisualBasic.ControlChars.CrLf.Chars(0)}
         Dim lcTextOut As String = ""
 
@@ -1153,6 +1153,7 @@ Public Module FxCommands
             ' tnLineNo is 1-based; a number outside the lines makes the index fail, and the
             ' empty Catch leaves the result as an empty string.
             lcTextOut = loString(tnLineNo - 1)
+            If lcTextOut.StartsWith(vbLf, StringComparison.Ordinal) Then lcTextOut = lcTextOut.Substring(1)
 
         Catch
         End Try

@@ -93,6 +93,7 @@ Public Class FxCommandsTests
         Assert.Equal(2, GetWordCount(FileToString(name)))
         Assert.Equal("Hello World", ProperCase("hELLO wORLD"))
         Assert.Equal(4, InStrN("a", "banana", 2))
+        Assert.Equal("two", GetLineFromString("one" & vbCrLf & "two" & vbCrLf & "three", 2))
     End Sub
 
     <Fact>
