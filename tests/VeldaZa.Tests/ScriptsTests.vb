@@ -267,6 +267,14 @@ Public Class ScriptsTests
             w.Tool("ToolBarNetScripts", "ToolBarButtonEldator")
 
             Assert.Equal("TorvaTo ran", w.ReadWhenWritten("torvato.txt"))
+
+            ' A Portable Script opens as its information page, which the host writes to the temporary folder.
+            Dim page As String = Path.Combine(Path.GetTempPath(), "test.html")
+            File.Delete(page)
+            w.Document(Nothing, "<psf schema=""1.8""><script file=""greeter.csx""><Title>Greeter</Title></script></psf>")
+            w.Choose("ComboBoxScriptType", "PSF")
+            w.Tool("ToolBarNetScripts", "ToolBarButtonEldator")
+            Assert.Contains("greeter.csx", w.ReadWhenWritten(page))
         End Using
     End Sub
 
