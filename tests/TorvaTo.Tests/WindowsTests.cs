@@ -44,13 +44,14 @@ namespace TorvaTo.Tests
 				Assert.Equal(new[] { "True", "False", "False", "True", "10" }, shown);
 				Assert.Equal(new[] { "False", "True", "True", "False" }, defaults.Take(4));
 
-				// Cancel kept the saved settings, which the host reads: no tray icon, stop after 10 s.
+				// Cancel kept the saved settings, which the host reads: no tray icon, no console messages,
+				// stop after 10 s.
 				using (RegistryKey key = Registry.CurrentUser.OpenSubKey(Host.Settings))
 				{
 					Assert.Equal("10", key.GetValue("StopAfterSecondsValue"));
 					key.Flush();
 				}
-				var r = Host.Child(40000, "/n", Host.Script("endless.csx", @"public class Script : TorvaTo.ScriptBase
+				var r = Host.Child(40000, "/t", Host.Script("endless.csx", @"public class Script : TorvaTo.ScriptBase
 {
 	public static void Main()
 	{
@@ -65,6 +66,9 @@ namespace TorvaTo.Tests
 				Assert.Equal(0, r.Code);
 				Assert.Contains("tray False", r.Output);
 				Assert.DoesNotContain("finished", r.Output);
+				// No console messages: neither the banner nor, asked for with /t, the progress.
+				Assert.DoesNotContain("Eldator (TM) Script", r.Output);
+				Assert.DoesNotContain("Compiling", r.Output);
 			}
 			finally
 			{

@@ -50,6 +50,8 @@ namespace TorvaTo.WinHost
 			{
 				string message = Version.BuildFatalErrorReport(ex.Message, Thread.CurrentThread.CurrentCulture, ex.GetBaseException());
 				MessageBox.Show(message,"TorvaTo .NET",MessageBoxButtons.OK,MessageBoxIcon.Error);
+				if (NotificationTray.CreateLogEntry)
+					NotificationTray.WriteEventLog(message,System.Diagnostics.EventLogEntryType.Error,0);
 				return 1;
 			}
 			return 0;

@@ -116,7 +116,7 @@ namespace TorvaTo.WinHost
 			}
 		}
 
-		private static void WriteEventLog(string message, EventLogEntryType type, int eventID)
+		internal static void WriteEventLog(string message, EventLogEntryType type, int eventID)
 		{
 			// Entries are written only on Win32NT platforms; elsewhere the call does nothing.
 			if (ScriptHost.IsWinNT) 

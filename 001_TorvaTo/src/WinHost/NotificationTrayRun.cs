@@ -32,7 +32,9 @@ namespace TorvaTo.WinHost
 					Version.WriteUsage();
 					return;
 				}
-				if (!HostOptions.HasFlag(CommandOptions.NoLogo))
+				// The banner and the progress messages are the host's console messages, written only
+				// when the user's settings show them (ShowConsole)
+				if (!HostOptions.HasFlag(CommandOptions.NoLogo) && ShowConsole)
 					Version.WriteBanner();
 				if (HostOptions.HasFlag(CommandOptions.DisplayOptions))
 				{
@@ -161,7 +163,7 @@ namespace TorvaTo.WinHost
 
 		private static void Trace(string message)
 		{
-			if (HostOptions.HasFlag(CommandOptions.Trace))
+			if (HostOptions.HasFlag(CommandOptions.Trace) && ShowConsole)
 				Console.WriteLine(message);
 		}
 
