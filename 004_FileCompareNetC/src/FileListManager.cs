@@ -91,10 +91,16 @@ namespace FileCompareNetC
 		{
 			ArrayList rightArray =this.lists[RIGHT].GetFiles();
 			ArrayList leftArray = this.lists[LEFT].GetFiles();
-			// Only left records drive the loop, so a right record with no match keeps its initial
-			// OnlyHere of true; flags here are only ever set, never cleared.
+			// Only left records drive the loop, so every right record first counts as one with no
+			// match, and each left record's flags are cleared before it is compared.
+			foreach (cFileList.DirCache.FileInfoClass fileInfoR in rightArray)
+			{
+				fileInfoR.OnlyHere = true;
+				fileInfoR.SizeDiff = fileInfoR.DateDiff = fileInfoR.CRCDiff = false;
+			}
 			foreach (cFileList.DirCache.FileInfoClass fileInfoL in leftArray)
 			{
+				fileInfoL.SizeDiff = fileInfoL.DateDiff = fileInfoL.CRCDiff = false;
 				// Names match exactly and case-sensitively, unlike the path check in cFileList.
 				cFileList.DirCache.FileInfoClass fileInfoR = FindFileInList(rightArray, fileInfoL.Name);
 				if (fileInfoR == null)

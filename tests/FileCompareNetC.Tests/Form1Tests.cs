@@ -26,6 +26,13 @@ namespace FileCompareNetC.Tests
 				Assert.Equal("CRC", Ui.Cell(ui.Left, "diff.txt", CHANGE));
 				Assert.Equal("", Ui.Cell(ui.Left, "same.txt", CHANGE));
 				Assert.Equal("Only here", Ui.Cell(ui.Right, "onlyR.txt", CHANGE));
+
+				ui.Type(1, ui.L);                                                   // L against L: nothing differs
+				Assert.Equal("", Ui.Cell(ui.Left, "diff.txt", CHANGE));
+				ui.Type(0, ui.R);                                                   // R against L
+				Assert.Equal("Only here", Ui.Cell(ui.Right, "onlyL.txt", CHANGE));
+				ui.Type(0, ui.L);
+				Assert.Equal("", Ui.Cell(ui.Right, "diff.txt", CHANGE));
 			}
 		}
 
