@@ -2,8 +2,8 @@
  * Pairs two file lists with their ListViews, left at index 0 and right at index 1, and handles
  * comparing, filtering, sorting and archive toggling for both. CompareLists matches right records
  * to left ones by name and sets difference flags on both. Refresh then rebuilds one ListView from
- * the cached records through the current filter. RefreshDir does rescan, compare and redraw for
- * one side in that order.
+ * the cached records through the current filter. RefreshDir rescans one side, compares, and
+ * redraws both sides, in that order.
  */
 using System;
 using System.Collections;
@@ -188,10 +188,11 @@ namespace FileCompareNetC
 		public void RefreshDir(int listIndex)
 		{
 			// The rescan replaces this side's records, so CompareLists must run again to rebuild
-			// their flags before the redraw.
+			// their flags before the redraw; it changes both sides' flags, so both are redrawn.
 			this.lists[listIndex].RefreshDir();
 			this.CompareLists();
 			this.Refresh(listIndex);
+			this.Refresh(listIndex == LEFT ? RIGHT : LEFT);
 		}
 		public void RenameFileInCache(int listIndex, string oldName, string newName)
 		{

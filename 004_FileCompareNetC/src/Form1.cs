@@ -1189,11 +1189,12 @@ namespace FileCompareNetC {
         return;
       }
       // On success the cached entry is renamed instead of rereading the folder, then both sides
-      // are recompared and only the edited list is redrawn.
+      // are recompared and redrawn.
       int list = (sender == (object)lvFiles0) ? 0 : 1;
       fileListManager.RenameFileInCache(list, oldFileName, e.Label);
       fileListManager.CompareLists();
       fileListManager.Refresh(list);    
+      fileListManager.Refresh(1 - list);   // the other list
 
     }
 

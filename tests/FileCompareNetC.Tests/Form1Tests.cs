@@ -144,6 +144,7 @@ namespace FileCompareNetC.Tests
 				Assert.Equal("line A\nline X\nline C\n", File.ReadAllText(Path.Combine(ui.R, "diff.txt.BAK")));
 				Assert.Equal("", Ui.Cell(ui.Right, "diff.txt", CHANGE));
 				Assert.Equal("Only here", Ui.Cell(ui.Right, "diff.txt.BAK", CHANGE));
+				Assert.Equal("", Ui.Cell(ui.Left, "diff.txt", CHANGE));
 
 				ui.Select(ui.Left, "onlyL.txt");
 				ui.Click("popMenuCut");
@@ -152,6 +153,7 @@ namespace FileCompareNetC.Tests
 				Assert.True(File.Exists(Path.Combine(ui.R, "onlyL.txt")));
 				Assert.False(File.Exists(Path.Combine(ui.L, "onlyL.txt")));
 				Assert.DoesNotContain("onlyL.txt", Ui.Names(ui.Left));
+				Assert.Equal("Only here", Ui.Cell(ui.Right, "onlyL.txt", CHANGE));
 			}
 		}
 
@@ -161,20 +163,23 @@ namespace FileCompareNetC.Tests
 			using (var ui = new Ui())
 			{
 				ui.OpenBoth();
-				ui.Select(ui.Left, "ten.bin");
+				ui.Select(ui.Left, "diff.txt");
 				ui.Key(ui.Left, Keys.Delete);
-				Assert.False(File.Exists(Path.Combine(ui.L, "ten.bin")));
-				Assert.DoesNotContain("ten.bin", Ui.Names(ui.Left));
+				Assert.False(File.Exists(Path.Combine(ui.L, "diff.txt")));
+				Assert.DoesNotContain("diff.txt", Ui.Names(ui.Left));
+				Assert.Equal("Only here", Ui.Cell(ui.Right, "diff.txt", CHANGE));
 
 				int index = Array.IndexOf(Ui.Names(ui.Left), "onlyL.txt");
 				Ui.Call(ui.Form, "lvFilesItemAfterLabelEdit", ui.Left, new LabelEditEventArgs(index, "onlyR.txt"));
 				Assert.True(File.Exists(Path.Combine(ui.L, "onlyR.txt")));
 				Assert.Equal("Size,CRC", Ui.Cell(ui.Left, "onlyR.txt", CHANGE)); // now matched by the right one
+				Assert.Equal("Size,CRC", Ui.Cell(ui.Right, "onlyR.txt", CHANGE));
 
-				Ui.Write(ui.L, "new.txt", "new");
+				Ui.Write(ui.L, "diff.txt", "new");
 				ui.Select(ui.Left, "same.txt");
 				ui.Key(ui.Left, Keys.F5);
-				Assert.Contains("new.txt", Ui.Names(ui.Left));
+				Assert.Contains("diff.txt", Ui.Names(ui.Left));
+				Assert.StartsWith("Size", Ui.Cell(ui.Right, "diff.txt", CHANGE));
 				ui.Select(ui.Left, "same.txt");
 				ui.Key(ui.Left, Keys.A | Keys.Control);
 				Assert.Equal(ui.Left.Items.Count, ui.Left.SelectedItems.Count);
