@@ -85,8 +85,8 @@ namespace FileCompareNetC {
     /// </summary>
     int activeList;
     /// <summary>
-    /// Index of the bolded matching item in the list named by lastHilightLV; -1 means nothing has
-    /// been highlighted yet.
+    /// Index of the bolded matching item in the list named by lastHilightLV; -1 means the focused
+    /// file has no match.
     /// </summary>
     int lastHilightIndex = -1;
     /// <summary>
@@ -712,11 +712,12 @@ namespace FileCompareNetC {
     /// <summary>
     /// Bolds the file in the other list whose name matches the focused item, and scrolls it into
     /// view. lastHilightLV is set to the other list before the lookup, while lastHilightIndex
-    /// changes only when a match is found.
+    /// stays -1 unless a match is found.
     /// </summary>
     private void lvFilesSelectedIndexChange(object sender, System.EventArgs e) {
       // clear last highlight
       ClearLastHightlight();
+      lastHilightIndex = -1;
 
       ListView listFrom = (ListView)sender;
       ListView listTo;

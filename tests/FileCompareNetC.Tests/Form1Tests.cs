@@ -127,6 +127,11 @@ namespace FileCompareNetC.Tests
 					"|line X|Fill|Added",
 					"line C|line C|Identical|Identical" }, rows);
 				Assert.Equal(Path.Combine(ui.R, "diff.txt"), Ui.Field<Label>(cmp, "lblFilePath1").Text);
+
+				ui.Select(ui.Right, "onlyR.txt");                                   // no partner on the left
+				Ui.Field<ContextMenu>(ui.Form, "contextMenu1").MenuItems.Clear();   // Mono's popup, empty, returns at once
+				Ui.Call(ui.Form, "lvFilesMouseUp", ui.Right, new MouseEventArgs(MouseButtons.Right, 1, 0, 0, 0));
+				Assert.False(Ui.Field<MenuItem>(ui.Form, "popupMenuCompareBoth").Enabled);
 			}
 		}
 
