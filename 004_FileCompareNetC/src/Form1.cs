@@ -694,6 +694,7 @@ namespace FileCompareNetC {
       fUserOptions form = new fUserOptions();
       form.Options = userOptions;
       form.ShowDialog(this);
+      fileListManager.Options = userOptions;   // the lists keep a copy of the CRC size limit
     }
     /// <summary>
     /// Restores the list's normal font on the previously bolded item. It returns early when nothing

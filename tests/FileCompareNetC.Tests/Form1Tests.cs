@@ -192,7 +192,7 @@ namespace FileCompareNetC.Tests
 		}
 
 		[Fact]
-		public void OptionsAreSavedInTheRegistryAndReadBack()
+		public void OptionsAreSavedInTheRegistryReadBackAndUsedAtTheNextRefresh()
 		{
 			const string KEY = @"Software\ElmeVio\FileCompareNet";
 			var key = Registry.CurrentUser.CreateSubKey(KEY);
@@ -201,6 +201,8 @@ namespace FileCompareNetC.Tests
 			{
 				using (var ui = new Ui())
 				{
+					Ui.Write(ui.L, "big.bin", new string('0', 3000)); Ui.Write(ui.R, "big.bin", new string('0', 3000));
+					ui.OpenBoth();
 					ui.WhenShown(f => f is fUserOptions, d =>
 					{
 						Ui.Field<TextBox>(d, "txtCRCSize").Text = "2";
@@ -211,6 +213,11 @@ namespace FileCompareNetC.Tests
 					});
 					ui.Click("menuFileOptions");
 					ui.Check();
+					ui.Select(ui.Left, "big.bin"); ui.Key(ui.Left, Keys.F5);
+					ui.Select(ui.Right, "big.bin"); ui.Key(ui.Right, Keys.F5);
+					Assert.Equal("", Ui.Cell(ui.Left, "big.bin", CRC));             // over 2 KB: no CRC
+					Assert.Equal("", Ui.Cell(ui.Right, "big.bin", CRC));
+					Assert.Equal("CBF43926", Ui.Cell(ui.Left, "nine.bin", CRC));
 				}
 				var read = new UserOptions();
 				Assert.Equal(2048, read.MaxCRCFileSize);
