@@ -2,8 +2,8 @@
  * Pairs two file lists with their ListViews, left at index 0 and right at index 1, and handles
  * comparing, filtering, sorting and archive toggling for both. CompareLists matches right records
  * to left ones by name and sets difference flags on both. Refresh then rebuilds one ListView from
- * the cached records through the current filter. RefreshDir does rescan, compare and redraw for
- * one side in that order.
+ * the cached records through the current filter. RefreshDir rescans one side, compares, and
+ * redraws both sides, in that order.
  */
 using System;
 using System.Collections;
@@ -91,10 +91,16 @@ namespace FileCompareNetC
 		{
 			ArrayList rightArray =this.lists[RIGHT].GetFiles();
 			ArrayList leftArray = this.lists[LEFT].GetFiles();
-			// Only left records drive the loop, so a right record with no match keeps its initial
-			// OnlyHere of true; flags here are only ever set, never cleared.
+			// Only left records drive the loop, so every right record first counts as one with no
+			// match, and each left record's flags are cleared before it is compared.
+			foreach (cFileList.DirCache.FileInfoClass fileInfoR in rightArray)
+			{
+				fileInfoR.OnlyHere = true;
+				fileInfoR.SizeDiff = fileInfoR.DateDiff = fileInfoR.CRCDiff = false;
+			}
 			foreach (cFileList.DirCache.FileInfoClass fileInfoL in leftArray)
 			{
+				fileInfoL.SizeDiff = fileInfoL.DateDiff = fileInfoL.CRCDiff = false;
 				// Names match exactly and case-sensitively, unlike the path check in cFileList.
 				cFileList.DirCache.FileInfoClass fileInfoR = FindFileInList(rightArray, fileInfoL.Name);
 				if (fileInfoR == null)
@@ -182,10 +188,11 @@ namespace FileCompareNetC
 		public void RefreshDir(int listIndex)
 		{
 			// The rescan replaces this side's records, so CompareLists must run again to rebuild
-			// their flags before the redraw.
+			// their flags before the redraw; it changes both sides' flags, so both are redrawn.
 			this.lists[listIndex].RefreshDir();
 			this.CompareLists();
 			this.Refresh(listIndex);
+			this.Refresh(listIndex == LEFT ? RIGHT : LEFT);
 		}
 		public void RenameFileInCache(int listIndex, string oldName, string newName)
 		{

@@ -85,8 +85,8 @@ namespace FileCompareNetC {
     /// </summary>
     int activeList;
     /// <summary>
-    /// Index of the bolded matching item in the list named by lastHilightLV; -1 means nothing has
-    /// been highlighted yet.
+    /// Index of the bolded matching item in the list named by lastHilightLV; -1 means the focused
+    /// file has no match.
     /// </summary>
     int lastHilightIndex = -1;
     /// <summary>
@@ -694,6 +694,7 @@ namespace FileCompareNetC {
       fUserOptions form = new fUserOptions();
       form.Options = userOptions;
       form.ShowDialog(this);
+      fileListManager.Options = userOptions;   // the lists keep a copy of the CRC size limit
     }
     /// <summary>
     /// Restores the list's normal font on the previously bolded item. It returns early when nothing
@@ -712,11 +713,12 @@ namespace FileCompareNetC {
     /// <summary>
     /// Bolds the file in the other list whose name matches the focused item, and scrolls it into
     /// view. lastHilightLV is set to the other list before the lookup, while lastHilightIndex
-    /// changes only when a match is found.
+    /// stays -1 unless a match is found.
     /// </summary>
     private void lvFilesSelectedIndexChange(object sender, System.EventArgs e) {
       // clear last highlight
       ClearLastHightlight();
+      lastHilightIndex = -1;
 
       ListView listFrom = (ListView)sender;
       ListView listTo;
@@ -1189,11 +1191,12 @@ namespace FileCompareNetC {
         return;
       }
       // On success the cached entry is renamed instead of rereading the folder, then both sides
-      // are recompared and only the edited list is redrawn.
+      // are recompared and redrawn.
       int list = (sender == (object)lvFiles0) ? 0 : 1;
       fileListManager.RenameFileInCache(list, oldFileName, e.Label);
       fileListManager.CompareLists();
       fileListManager.Refresh(list);    
+      fileListManager.Refresh(1 - list);   // the other list
 
     }
 

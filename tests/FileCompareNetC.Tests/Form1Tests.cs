@@ -26,6 +26,13 @@ namespace FileCompareNetC.Tests
 				Assert.Equal("CRC", Ui.Cell(ui.Left, "diff.txt", CHANGE));
 				Assert.Equal("", Ui.Cell(ui.Left, "same.txt", CHANGE));
 				Assert.Equal("Only here", Ui.Cell(ui.Right, "onlyR.txt", CHANGE));
+
+				ui.Type(1, ui.L);                                                   // L against L: nothing differs
+				Assert.Equal("", Ui.Cell(ui.Left, "diff.txt", CHANGE));
+				ui.Type(0, ui.R);                                                   // R against L
+				Assert.Equal("Only here", Ui.Cell(ui.Right, "onlyL.txt", CHANGE));
+				ui.Type(0, ui.L);
+				Assert.Equal("", Ui.Cell(ui.Right, "diff.txt", CHANGE));
 			}
 		}
 
@@ -120,6 +127,11 @@ namespace FileCompareNetC.Tests
 					"|line X|Fill|Added",
 					"line C|line C|Identical|Identical" }, rows);
 				Assert.Equal(Path.Combine(ui.R, "diff.txt"), Ui.Field<Label>(cmp, "lblFilePath1").Text);
+
+				ui.Select(ui.Right, "onlyR.txt");                                   // no partner on the left
+				Ui.Field<ContextMenu>(ui.Form, "contextMenu1").MenuItems.Clear();   // Mono's popup, empty, returns at once
+				Ui.Call(ui.Form, "lvFilesMouseUp", ui.Right, new MouseEventArgs(MouseButtons.Right, 1, 0, 0, 0));
+				Assert.False(Ui.Field<MenuItem>(ui.Form, "popupMenuCompareBoth").Enabled);
 			}
 		}
 
@@ -137,6 +149,7 @@ namespace FileCompareNetC.Tests
 				Assert.Equal("line A\nline X\nline C\n", File.ReadAllText(Path.Combine(ui.R, "diff.txt.BAK")));
 				Assert.Equal("", Ui.Cell(ui.Right, "diff.txt", CHANGE));
 				Assert.Equal("Only here", Ui.Cell(ui.Right, "diff.txt.BAK", CHANGE));
+				Assert.Equal("", Ui.Cell(ui.Left, "diff.txt", CHANGE));
 
 				ui.Select(ui.Left, "onlyL.txt");
 				ui.Click("popMenuCut");
@@ -145,6 +158,7 @@ namespace FileCompareNetC.Tests
 				Assert.True(File.Exists(Path.Combine(ui.R, "onlyL.txt")));
 				Assert.False(File.Exists(Path.Combine(ui.L, "onlyL.txt")));
 				Assert.DoesNotContain("onlyL.txt", Ui.Names(ui.Left));
+				Assert.Equal("Only here", Ui.Cell(ui.Right, "onlyL.txt", CHANGE));
 			}
 		}
 
@@ -154,20 +168,23 @@ namespace FileCompareNetC.Tests
 			using (var ui = new Ui())
 			{
 				ui.OpenBoth();
-				ui.Select(ui.Left, "ten.bin");
+				ui.Select(ui.Left, "diff.txt");
 				ui.Key(ui.Left, Keys.Delete);
-				Assert.False(File.Exists(Path.Combine(ui.L, "ten.bin")));
-				Assert.DoesNotContain("ten.bin", Ui.Names(ui.Left));
+				Assert.False(File.Exists(Path.Combine(ui.L, "diff.txt")));
+				Assert.DoesNotContain("diff.txt", Ui.Names(ui.Left));
+				Assert.Equal("Only here", Ui.Cell(ui.Right, "diff.txt", CHANGE));
 
 				int index = Array.IndexOf(Ui.Names(ui.Left), "onlyL.txt");
 				Ui.Call(ui.Form, "lvFilesItemAfterLabelEdit", ui.Left, new LabelEditEventArgs(index, "onlyR.txt"));
 				Assert.True(File.Exists(Path.Combine(ui.L, "onlyR.txt")));
 				Assert.Equal("Size,CRC", Ui.Cell(ui.Left, "onlyR.txt", CHANGE)); // now matched by the right one
+				Assert.Equal("Size,CRC", Ui.Cell(ui.Right, "onlyR.txt", CHANGE));
 
-				Ui.Write(ui.L, "new.txt", "new");
+				Ui.Write(ui.L, "diff.txt", "new");
 				ui.Select(ui.Left, "same.txt");
 				ui.Key(ui.Left, Keys.F5);
-				Assert.Contains("new.txt", Ui.Names(ui.Left));
+				Assert.Contains("diff.txt", Ui.Names(ui.Left));
+				Assert.StartsWith("Size", Ui.Cell(ui.Right, "diff.txt", CHANGE));
 				ui.Select(ui.Left, "same.txt");
 				ui.Key(ui.Left, Keys.A | Keys.Control);
 				Assert.Equal(ui.Left.Items.Count, ui.Left.SelectedItems.Count);
@@ -175,7 +192,7 @@ namespace FileCompareNetC.Tests
 		}
 
 		[Fact]
-		public void OptionsAreSavedInTheRegistryAndReadBack()
+		public void OptionsAreSavedInTheRegistryReadBackAndUsedAtTheNextRefresh()
 		{
 			const string KEY = @"Software\ElmeVio\FileCompareNet";
 			var key = Registry.CurrentUser.CreateSubKey(KEY);
@@ -184,6 +201,8 @@ namespace FileCompareNetC.Tests
 			{
 				using (var ui = new Ui())
 				{
+					Ui.Write(ui.L, "big.bin", new string('0', 3000)); Ui.Write(ui.R, "big.bin", new string('0', 3000));
+					ui.OpenBoth();
 					ui.WhenShown(f => f is fUserOptions, d =>
 					{
 						Ui.Field<TextBox>(d, "txtCRCSize").Text = "2";
@@ -194,6 +213,11 @@ namespace FileCompareNetC.Tests
 					});
 					ui.Click("menuFileOptions");
 					ui.Check();
+					ui.Select(ui.Left, "big.bin"); ui.Key(ui.Left, Keys.F5);
+					ui.Select(ui.Right, "big.bin"); ui.Key(ui.Right, Keys.F5);
+					Assert.Equal("", Ui.Cell(ui.Left, "big.bin", CRC));             // over 2 KB: no CRC
+					Assert.Equal("", Ui.Cell(ui.Right, "big.bin", CRC));
+					Assert.Equal("CBF43926", Ui.Cell(ui.Left, "nine.bin", CRC));
 				}
 				var read = new UserOptions();
 				Assert.Equal(2048, read.MaxCRCFileSize);
