@@ -113,9 +113,9 @@
         If lStartColumn > m_lMaxRecLen Then
             Err.Raise(sxError.ColFirstTooBig, , "Start column value greater than maximum record length of " & CStr(m_lMaxRecLen) & ". Check MaxRecordLength property value")
         End If
-        ' With the default maximum of 255, start 250 and length 5 give 255 and pass. Start 250 and
-        ' length 6 give 256 and raise ColLenTooBig.
-        If lStartColumn + lNumberOfColumns > m_lMaxRecLen Then
+        ' With the default maximum of 255, start 250 and length 6 end at column 255 and pass. Start
+        ' 250 and length 7 end at column 256 and raise ColLenTooBig.
+        If lStartColumn + lNumberOfColumns - 1 > m_lMaxRecLen Then
             Err.Raise(sxError.ColLenTooBig, , "Column range overlaps the maximum record length of " & CStr(m_lMaxRecLen) & ". Check MaxRecordLength property value")
         End If
         If Not ValidateStartLength(lStartColumn, lNumberOfColumns) Then
@@ -421,7 +421,7 @@ RecsProcessed:
                 ' this is to take care of any older apps that set this to 100, which may now exceed the 
                 ' 'high ground' when record lengths are forced to encompass CRLF ( the 'high ground' being
                 ' the difference between the MinRecordLength and the MaxRecordLength )
-                m_lMinRecLen = 100
+                Value = 100
             End If
             m_lMinRecLen = Value
         End Set

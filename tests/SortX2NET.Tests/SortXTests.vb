@@ -91,6 +91,9 @@ Public Class SortXTests
         Dim sx As New SortX2NET.SortX
         Assert.Equal(CInt(sxError.BadInputfile), ErrNumber(Sub() sx.Execute(m_In & ".missing", m_Out)))
         Assert.Equal(CInt(sxError.ColFirstTooSmall), ErrNumber(Sub() sx.DefineMid(0, 2)))
+        ' A key may end at the last column of the maximum record length (255), not beyond it.
+        Assert.Equal(0, ErrNumber(Sub() sx.DefineLeft(255)))
+        Assert.Equal(CInt(sxError.ColLenTooBig), ErrNumber(Sub() sx.DefineLeft(256)))
         sx.ClearDefinitions()
         File.WriteAllText(m_In, "")
         Assert.Equal(CInt(sxError.EEmptyInputFile), ErrNumber(Sub() sx.Execute(m_In, m_Out)))
