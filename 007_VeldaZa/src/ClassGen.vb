@@ -117,9 +117,21 @@ Public Class ClassGen
                         sw.WriteLine(sTabSize & "End Property")
                         sw.WriteLine()
                     Case PropertyTypes.Read
-                        s = .Modifier & "ReadOnly Property " & .Name & " As " & .DataType
+                        s = sTabSize & .Modifier.ToString.Substring(1) & " ReadOnly Property " & .Name & " As " & .DataType.ToString.Substring(1)
+                        sw.WriteLine(s)
+                        sw.WriteLine(sTabSize & sTabSize & "Get")
+                        sw.WriteLine(sTabSize & sTabSize & sTabSize & "Return " & .FieldName)
+                        sw.WriteLine(sTabSize & sTabSize & "End Get")
+                        sw.WriteLine(sTabSize & "End Property")
+                        sw.WriteLine()
                     Case PropertyTypes.Write
-                        s = .Modifier & "WriteOnly Property " & .Name & " As " & .DataType
+                        s = sTabSize & .Modifier.ToString.Substring(1) & " WriteOnly Property " & .Name & " As " & .DataType.ToString.Substring(1)
+                        sw.WriteLine(s)
+                        sw.WriteLine(sTabSize & sTabSize & "Set(ByVal Value as " & .DataType.ToString.Substring(1) & ")")
+                        sw.WriteLine(sTabSize & sTabSize & sTabSize & .FieldName & "=Value")
+                        sw.WriteLine(sTabSize & sTabSize & "End Set")
+                        sw.WriteLine(sTabSize & "End Property")
+                        sw.WriteLine()
 
                 End Select
             End With
