@@ -85,6 +85,7 @@ Public Class DHTML
                 Else
                     AxDHTMLEdit1.SaveDocument(AxDHTMLEdit1.CurrentDocumentPath)
                 End If
+                If Err.Number <> 0 Then MsgBox(Err.Description, MsgBoxStyle.Exclamation)
             ElseIf e.Button Is ToolBarButtonPreview Then
                 ' Flips between editing and browse preview. BrowseMode is a Boolean, so exactly
                 ' one of the two branches runs on each click.
