@@ -140,12 +140,12 @@ Partial Public Class EditDocument
         ' JScript, Office, VisualBasic, Vsa and Win32. New groups can go anywhere between
         ' AutoListBeginLoad and AutoListEndLoad, but this order shows the heads to the user
         ' alphabetically by first segment.
-        SyntaxBoxControl1.AutoListAdd(".CSharp ", 0)
+        SyntaxBoxControl1.AutoListAdd(".CSharp", 0)
         SyntaxBoxControl1.AutoListAdd(".CSharp.Compiler", 1)
         SyntaxBoxControl1.AutoListAdd(".CSharp.CompilerError", 1)
         SyntaxBoxControl1.AutoListAdd(".CSharp.CSharpCodeProvider", 1)
         SyntaxBoxControl1.AutoListAdd(".CSharp.ErrorLevel", 1)
-        SyntaxBoxControl1.AutoListAdd(".Data.Odbc ", 0)
+        SyntaxBoxControl1.AutoListAdd(".Data.Odbc", 0)
         ' A head such as '.IE' is added just before its members. Only the shared prefix links
         ' '.IE.Manager' to '.IE', so deleting a head line leaves its members in the list, and
         ' deleting members leaves the head on its own.
@@ -160,7 +160,7 @@ Partial Public Class EditDocument
         ' '.JScript.ActivationObject' to '.JScript.With' under one head, and the nested
         ' '.JScript.Vsa' group comes at its end. Most of its entries take index 1, and the lines
         ' that differ are picked out by name below.
-        SyntaxBoxControl1.AutoListAdd(".JScript ", 0)
+        SyntaxBoxControl1.AutoListAdd(".JScript", 0)
         SyntaxBoxControl1.AutoListAdd(".JScript.ActivationObject", 1)
         SyntaxBoxControl1.AutoListAdd(".JScript.ActiveXObjectConstructor", 1)
         SyntaxBoxControl1.AutoListAdd(".JScript.ArgumentsObject", 1)
