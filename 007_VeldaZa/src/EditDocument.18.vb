@@ -51,7 +51,7 @@ Partial Public Class EditDocument
         ' Each entry takes the bare member name, a dot-prefixed template, a description and an
         ' icon index. The first two differ only when the template adds a call, index or assignment
         ' tail. This block is the window properties, all with index 2.
-        SyntaxBoxControl1.AutoListAdd("close", ".close", "Is used to return a Boolean value that determines if a window has been closed. If it has, the value returned is true.", 2)
+        SyntaxBoxControl1.AutoListAdd("closed", ".closed", "Is used to return a Boolean value that determines if a window has been closed. If it has, the value returned is true.", 2)
         ' VB writes a quote inside a literal as two quotes, so ".defaultStatus(=""message"")"
         ' becomes the text .defaultStatus(="message") with real quote marks.
         SyntaxBoxControl1.AutoListAdd("defaultStatus", ".defaultStatus(=""message"")", "Is used to define the default message displayed in a window's status bar.", 2)
@@ -282,7 +282,7 @@ Partial Public Class EditDocument
         SyntaxBoxControl1.AutoListAdd("releaseEvents", ".releaseEvents(", "Is used to set the document to release any events of the type eventType and passes them along to objects further down the event heirarchy.", 1)
         SyntaxBoxControl1.AutoListAdd("routeEvent", ".routeEvent(", "Is used to send the event specified along the normal event hierarchy.", 1)
         SyntaxBoxControl1.AutoListAdd("write", ".write(", "Is used to write HTML expressions to the specified document.", 1)
-        SyntaxBoxControl1.AutoListAdd("write", ".write(", "Is used to write HTML expressions to the specified document, with the addition of writing a new line character after any specified expressions.", 1)
+        SyntaxBoxControl1.AutoListAdd("writeln", ".writeln(", "Is used to write HTML expressions to the specified document, with the addition of writing a new line character after any specified expressions.", 1)
 
         ' Document handlers, icon index 11. This is the only list that offers keyboard events and
         ' onDblClick.
@@ -340,7 +340,7 @@ Partial Public Class EditDocument
         SyntaxBoxControl1.AutoListAdd("siblingBelow", ".siblingBelow ", "Is a reference to the Layer object below the specified layer in z-order, amongst layers that share the same parent layer.", 2)
         SyntaxBoxControl1.AutoListAdd("src", ".src", "Returns a string containing the URL of the source of the layer's content. This is the same as the SRC attribute of the <LAYER> tag.", 2)
         SyntaxBoxControl1.AutoListAdd("top", ".top", "Is a reference to the top-most browser window that contains the specified layer.", 2)
-        SyntaxBoxControl1.AutoListAdd("visibilty ", ".visibilty= ", "Determines whether or not a layer is visible.", 2)
+        SyntaxBoxControl1.AutoListAdd("visibility ", ".visibility= ", "Determines whether or not a layer is visible.", 2)
         SyntaxBoxControl1.AutoListAdd("zIndex", ".zIndex", "Returns the relative z-order of the specified layer in relation to any sibling layers.", 2)
 
 
