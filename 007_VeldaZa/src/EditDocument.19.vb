@@ -169,7 +169,7 @@ Partial Public Class EditDocument
        )
 
         SyntaxBoxControl1.AutoListAdd("pow" _
-    , ".pow" _
+    , ".pow(" _
     , "Returns the value of a base expression taken to a specified power" _
     , 1 _
        )
@@ -277,11 +277,11 @@ Partial Public Class EditDocument
    , 1 _
        )
 
-        ' Window properties begin here. This "close" row is added as a property: index 2 and
-        ' ".close" with no parentheses. A second "close" row for the method, with ".close()"
-        ' and index 1, follows in the window methods, so the list carries both under one name.
-        SyntaxBoxControl1.AutoListAdd("close" _
-    , ".close" _
+        ' Window properties begin here. This "closed" row is the property: index 2 and
+        ' ".closed" with no parentheses. The "close" row for the method, with ".close()" and
+        ' index 1, follows in the window methods.
+        SyntaxBoxControl1.AutoListAdd("closed" _
+    , ".closed" _
     , "Is used to return a Boolean value that determines if a window has been closed. If it has, the value returned is true." _
    , 2 _
        )
@@ -480,7 +480,7 @@ Partial Public Class EditDocument
        )
 
         ' This is the method form of close, inserting the full call ".close()" with index 1.
-        ' The document block adds a third "close" row later with the same insert text.
+        ' The document block adds a second "close" row later with the same insert text.
         SyntaxBoxControl1.AutoListAdd("close" _
     , ".close()" _
     , "Is used to close a specified window." _
@@ -1028,8 +1028,8 @@ Partial Public Class EditDocument
    , 1 _
        )
 
-        SyntaxBoxControl1.AutoListAdd("write" _
-    , ".write(" _
+        SyntaxBoxControl1.AutoListAdd("writeln" _
+    , ".writeln(" _
   , "Is used to write HTML expressions to the specified document, with the addition of writing a new line character after any specified expressions." _
   , 1 _
        )
@@ -1211,8 +1211,8 @@ Partial Public Class EditDocument
    , 2 _
        )
 
-        SyntaxBoxControl1.AutoListAdd("visibilty " _
-    , ".visibilty= " _
+        SyntaxBoxControl1.AutoListAdd("visibility" _
+    , ".visibility= " _
     , "Determines whether or not a layer is visible." _
    , 2 _
        )
@@ -1576,13 +1576,13 @@ Partial Public Class EditDocument
         SyntaxBoxControl1.AutoListAdd("preference" _
    , ".preference(" _
    , "allows a signed script to get and set certain Navigator preferences." _
-  , 11 _
+  , 1 _
        )
 
         SyntaxBoxControl1.AutoListAdd("taintEnabled" _
     , ".taintEnabled()" _
     , "Determines whether or not data tainting is enabled returning true if it is, and false if not." _
-   , 11 _
+   , 1 _
        )
 
         ' Number constants begin here, all with index 2 and bare insert text. Their
