@@ -237,11 +237,12 @@ Partial Public Class EditDocument
             SyntaxBoxControl1.InfoTipCount = 1
             SyntaxBoxControl1.InfoTipImage = Me.ImageListAuto.Images(5)
             SyntaxBoxControl1.InfoTipPosition = New Compona.SourceCode.TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
-        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*Date*" Then
+        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*Date*" AndAlso Not (SyntaxBoxControl1.Selection.Text.ToString Like "FormatDateTime*" OrElse SyntaxBoxControl1.Selection.Text.ToString Like "IsDate*" OrElse SyntaxBoxControl1.Selection.Text.ToString Like "*vbGeneralDate*" OrElse SyntaxBoxControl1.Selection.Text.ToString Like "*vbLongDate*" OrElse SyntaxBoxControl1.Selection.Text.ToString Like "*vbShortDate*" OrElse SyntaxBoxControl1.Selection.Text.ToString Like "*vbDate*") Then
             ' Stars on both sides make a containment test: any selection containing date anywhere,
-            ' in any case, that no earlier branch claimed ends here, for example "Date", "Date()"
-            ' or "myDate". A branch for a name containing Date that sits below this test is
-            ' reached only by selections that fail this test.
+            ' in any case, that no earlier branch claimed and that is not one of the Date names
+            ' excluded in the test ends here, for example "Date", "Date()" or "myDate". A branch
+            ' for a name containing Date that sits below this test is reached only by selections
+            ' that fail this test.
             SyntaxBoxControl1.InfoTipText = "<b><font color=red>Date</font></b>  <br><hr>Returns the current system date, "
             SyntaxBoxControl1.InfoTipVisible = True
             SyntaxBoxControl1.InfoTipCount = 1
@@ -377,7 +378,7 @@ Partial Public Class EditDocument
             SyntaxBoxControl1.InfoTipCount = 1
             SyntaxBoxControl1.InfoTipImage = Me.ImageListAuto.Images(5)
             SyntaxBoxControl1.InfoTipPosition = New Compona.SourceCode.TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
-        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "InStr*" Then
+        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "InStr*" AndAlso Not (SyntaxBoxControl1.Selection.Text.ToString Like "InstrRev*") Then
             ' InStr is tested by prefix. Because case is ignored, "instr(s, t)" and "INSTR" also
             ' land here.
             SyntaxBoxControl1.InfoTipText = "<b><font color=red>InStr</font>([start, ]string1, string2[, compare])</b> <br><hr>Returns the position of the first occurrence of one string within another"
@@ -528,9 +529,9 @@ Partial Public Class EditDocument
             SyntaxBoxControl1.InfoTipCount = 1
             SyntaxBoxControl1.InfoTipImage = Me.ImageListAuto.Images(5)
             SyntaxBoxControl1.InfoTipPosition = New Compona.SourceCode.TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
-        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "Option Explicit " Then
-            ' The pattern has no wildcard, so the whole selection must equal it character for
-            ' character, including the space that ends the pattern. Case is still ignored.
+        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "Option Explicit*" Then
+            ' The trailing star lets the selection end right after the statement or carry more
+            ' text, such as a space. Case is still ignored.
             SyntaxBoxControl1.InfoTipText = "<b><font color=red>Option Explicit</font></b>  <br><hr>Used at script level to force explicit declaration of all variables in that script"
             SyntaxBoxControl1.InfoTipVisible = True
             SyntaxBoxControl1.InfoTipCount = 1
@@ -906,12 +907,12 @@ Partial Public Class EditDocument
         ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*Raise*" Then
             ' This is a containment test rather than ends-with, so "Err.Raise n" with its
             ' arguments after the name still matches.
-            SyntaxBoxControl1.InfoTipText = "<b>[object.]<font color=red>Raise</font>(number, source, description, helpfile, helpcontext)</b> <br><hr>Closes an open TextStream file, generates a run-time error"
+            SyntaxBoxControl1.InfoTipText = "<b>[object.]<font color=red>Raise</font>(number, source, description, helpfile, helpcontext)</b> <br><hr>Generates a run-time error"
             SyntaxBoxControl1.InfoTipVisible = True
             SyntaxBoxControl1.InfoTipCount = 1
             SyntaxBoxControl1.InfoTipImage = Me.ImageListAuto.Images(5)
             SyntaxBoxControl1.InfoTipPosition = New Compona.SourceCode.TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
-        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*Read*" Then
+        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*Read*" AndAlso Not (SyntaxBoxControl1.Selection.Text.ToString Like "*ReadAll" OrElse SyntaxBoxControl1.Selection.Text.ToString Like "*ReadLine") Then
             ' This is a containment test, so arguments after the name still match, as in "s =
             ' f.Read(5)".
             SyntaxBoxControl1.InfoTipText = "<b>[object.]<font color=red>Read</font>(characters)</b> <br> <hr>Reads a specified number of characters from a TextStream file and returns resulting string"
@@ -931,7 +932,7 @@ Partial Public Class EditDocument
             SyntaxBoxControl1.InfoTipCount = 1
             SyntaxBoxControl1.InfoTipImage = Me.ImageListAuto.Images(5)
             SyntaxBoxControl1.InfoTipPosition = New Compona.SourceCode.TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
-        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*Remove*" Then
+        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*Remove*" AndAlso Not (SyntaxBoxControl1.Selection.Text.ToString Like "*RemoveAll") Then
             ' This is a containment test, so "d.Remove k" with its argument still reaches here.
             SyntaxBoxControl1.InfoTipText = "<b>[object.]<font color=red>Remove</font>(key)</b> <br><hr>Removes a key, item pair from a Dictionary object"
             SyntaxBoxControl1.InfoTipVisible = True
@@ -1055,10 +1056,10 @@ Partial Public Class EditDocument
             SyntaxBoxControl1.InfoTipCount = 1
             SyntaxBoxControl1.InfoTipImage = Me.ImageListAuto.Images(5)
             SyntaxBoxControl1.InfoTipPosition = New Compona.SourceCode.TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
-        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*Line" Then
+        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*Line" AndAlso Not (SyntaxBoxControl1.Selection.Text.ToString Like "*vbNewLine") Then
             ' This is an ends-with test: "f.Line" lands here. The AtEndOfLine and SkipLine
-            ' branches above take those names first. Any other selection ending in line, such as a
-            ' variable "strLine", ends up here.
+            ' branches above take those names first. Any other selection ending in line except
+            ' vbNewLine, such as a variable "strLine", ends up here.
             SyntaxBoxControl1.InfoTipText = "<b>[object.]<font color=red>Line</font></b> <br> <hr>Read only property that returns the current line number in a TextStream file"
             SyntaxBoxControl1.InfoTipVisible = True
             SyntaxBoxControl1.InfoTipCount = 1
@@ -1420,7 +1421,7 @@ Partial Public Class EditDocument
             SyntaxBoxControl1.InfoTipCount = 1
             SyntaxBoxControl1.InfoTipImage = Me.ImageListAuto.Images(5)
             SyntaxBoxControl1.InfoTipPosition = New Compona.SourceCode.TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
-        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*vbCr*" Then
+        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*vbCr*" AndAlso Not (SyntaxBoxControl1.Selection.Text.ToString Like "*vbCrLf*") Then
             SyntaxBoxControl1.InfoTipText = "<b>vbCr</b>  Value [Chr(13)] <br><hr>" & vbCrLf & "Carriage return."
             SyntaxBoxControl1.InfoTipVisible = True
             SyntaxBoxControl1.InfoTipCount = 1
