@@ -105,9 +105,9 @@ Inherits System.Windows.Forms.Form
             SyntaxBoxControl1.InfoTipCount = 1
             SyntaxBoxControl1.InfoTipImage = ImageListAuto.Images(6)
             SyntaxBoxControl1.InfoTipPosition = New Compona.SourceCode.TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
-        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*cfcol*" Then
-            ' Catches any selection containing the five letters "cfcol", such as "cfcol header =
-            ' "Name" width = "20"". The whole syntax, with its four attributes, is on one line,
+        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*cfcol*" AndAlso Not (SyntaxBoxControl1.Selection.Text.ToString Like "*cfcollection*") Then
+            ' Catches any selection containing the five letters "cfcol" but not "cfcollection", such as
+            ' "cfcol header = "Name" width = "20"". The whole syntax, with its four attributes, is on one line,
             ' and the description notes that the tag is used only inside cftable.
             SyntaxBoxControl1.InfoTipText = "<b>&lt;cfcol header = ""column_header_text"" width = ""number"" align = ""position"" text = ""text""&gt;</b> <br>defines table column header, width, alignment, and text. used only inside a cftable."
             SyntaxBoxControl1.InfoTipVisible = True
@@ -226,7 +226,7 @@ Inherits System.Windows.Forms.Form
             SyntaxBoxControl1.InfoTipCount = 1
             SyntaxBoxControl1.InfoTipImage = ImageListAuto.Images(6)
             SyntaxBoxControl1.InfoTipPosition = New Compona.SourceCode.TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
-        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*cfgrid*" Then
+        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*cfgrid*" AndAlso Not (SyntaxBoxControl1.Selection.Text.ToString Like "*cfgridcolumn*" OrElse SyntaxBoxControl1.Selection.Text.ToString Like "*cfgridrow*" OrElse SyntaxBoxControl1.Selection.Text.ToString Like "*cfgridupdate*") Then
             ' The longest syntax in the chain, with forty-six attributes mostly one per line, so
             ' this string carries the most line breaks of any tip. It also shows the closing
             ' cfgrid tag after a "..." body line.
@@ -277,7 +277,7 @@ Inherits System.Windows.Forms.Form
             SyntaxBoxControl1.InfoTipCount = 1
             SyntaxBoxControl1.InfoTipImage = ImageListAuto.Images(6)
             SyntaxBoxControl1.InfoTipPosition = New Compona.SourceCode.TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
-        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*cfhttp*" Then
+        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*cfhttp*" AndAlso Not (SyntaxBoxControl1.Selection.Text.ToString Like "*cfhttpparam*") Then
             ' url and method share the first line, and the port placeholder ends in a literal hash
             ' sign. The closing cfhttp tag follows outside the bold block, before the two-line
             ' description.
@@ -303,7 +303,7 @@ Inherits System.Windows.Forms.Form
             SyntaxBoxControl1.InfoTipCount = 1
             SyntaxBoxControl1.InfoTipImage = ImageListAuto.Images(6)
             SyntaxBoxControl1.InfoTipPosition = New Compona.SourceCode.TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
-        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*cfelse*" Then
+        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*cfelse*" AndAlso Not (SyntaxBoxControl1.Selection.Text.ToString Like "*cfelseif*") Then
             ' Matches selections such as "cfelse". The syntax and one-line description follow the
             ' cfif entry, with extra spaces before the description's line break.
             SyntaxBoxControl1.InfoTipText = "<b>&lt;cfelse expression&gt;</b>   <br>used to create if-then-else constructs"
@@ -403,7 +403,7 @@ Inherits System.Windows.Forms.Form
             SyntaxBoxControl1.InfoTipCount = 1
             SyntaxBoxControl1.InfoTipImage = ImageListAuto.Images(6)
             SyntaxBoxControl1.InfoTipPosition = New Compona.SourceCode.TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
-        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*cfmail*" Then
+        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*cfmail*" AndAlso Not (SyntaxBoxControl1.Selection.Text.ToString Like "*cfmailparam*") Then
             ' Thirteen attributes, from to through timeout, covering recipients, query-driven
             ' sending and the mail server connection.
             SyntaxBoxControl1.InfoTipText = "<b>&lt;cfmail to = ""recipient"" <br>from=""sender"" <br>cc=""copy_to"" <br>subject = ""msg_subject"" <br>type = ""msg_type"" <br>query = ""query_name"" <br>maxrows = ""max_msgs"" <br>mimeattach = ""path"" <br>group = ""query_column"" <br>startrow = ""query_row"" <br>server = ""servername"" <br>port = ""port_id"" <br>timeout = ""seconds""&gt;</b>  <br>assembles and posts an email message"
@@ -430,7 +430,7 @@ Inherits System.Windows.Forms.Form
         ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*cfobject*" Then
             ' Five attributes: action, class, name, context and server. Selections such as
             ' "cfobject action = "create"" land here.
-            SyntaxBoxControl1.InfoTipText = "<b>&lt;cfobject action = ""action"" <br>class = ""program_id"" <br>name = ""text"" <br>context = ""context"" <br>server = ""server_name""&gt;</b> <br>displays output of database query or other operation"
+            SyntaxBoxControl1.InfoTipText = "<b>&lt;cfobject action = ""action"" <br>class = ""program_id"" <br>name = ""text"" <br>context = ""context"" <br>server = ""server_name""&gt;</b> <br>creates an object and lets you use its methods and properties"
             SyntaxBoxControl1.InfoTipVisible = True
             SyntaxBoxControl1.InfoTipCount = 1
             SyntaxBoxControl1.InfoTipImage = ImageListAuto.Images(6)
@@ -475,7 +475,7 @@ Inherits System.Windows.Forms.Form
             SyntaxBoxControl1.InfoTipCount = 1
             SyntaxBoxControl1.InfoTipImage = ImageListAuto.Images(6)
             SyntaxBoxControl1.InfoTipPosition = New Compona.SourceCode.TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
-        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*cfquery*" Then
+        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*cfquery*" AndAlso Not (SyntaxBoxControl1.Selection.Text.ToString Like "*cfqueryparam*") Then
             ' Seven attributes, with the timeout placeholder reading milliseconds, then a body
             ' line for the SQL and the closing cfquery tag, all inside the bold block.
             SyntaxBoxControl1.InfoTipText = "<b>&lt;cfquery name = ""query_name"" <br>datasource = ""ds_name"" <br>username = ""username"" <br>password = ""password"" <br>maxrows = ""number"" <br>timeout = ""milliseconds"" <br>debug = ""yes/no""&gt; <br>...sql statements...<br>&lt;/cfquery&gt;</b> <br>passes sql to a database."
@@ -554,13 +554,14 @@ Inherits System.Windows.Forms.Form
             SyntaxBoxControl1.InfoTipCount = 1
             SyntaxBoxControl1.InfoTipImage = ImageListAuto.Images(6)
             SyntaxBoxControl1.InfoTipPosition = New Compona.SourceCode.TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
-        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*cfservlet*" Then
+        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*cfservlet*" AndAlso Not (SyntaxBoxControl1.Selection.Text.ToString Like "*cfservletparam*") Then
             ' The example nests one cfservletparam line, with name and value, between the opening
             ' tag with its five attributes and the closing cfservlet tag.
             SyntaxBoxControl1.InfoTipText = "<b>&lt;cfservlet code = ""sclass name of servlet"" <br>jrunproxy = ""proxy server""<br>timeout = ""timeout in seconds""<br>writeoutput = ""yes"" or ""no"" <br>debug = ""yes"" or ""no""&gt; <br>&lt;cfservletparam name = ""parameter name"" <br>value = ""value""&gt; <br>...<br>&lt;/cfservlet&gt;</b> <br>executes a java servlet on a jrun engine. <br>this tag is used in conjunction with the <b>cfserletparam</b> tag, which passes data to the servlet."
             SyntaxBoxControl1.InfoTipVisible = True
             SyntaxBoxControl1.InfoTipCount = 1
             SyntaxBoxControl1.InfoTipImage = ImageListAuto.Images(6)
+            SyntaxBoxControl1.InfoTipPosition = New Compona.SourceCode.TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
         ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*cfservletparam*" Then
             ' Shows two forms of the child tag inside a cfservlet block. One passes a name and
             ' value; the other maps a servlet attribute to a variable with a type of int, double,
@@ -569,14 +570,16 @@ Inherits System.Windows.Forms.Form
             SyntaxBoxControl1.InfoTipVisible = True
             SyntaxBoxControl1.InfoTipCount = 1
             SyntaxBoxControl1.InfoTipImage = ImageListAuto.Images(6)
-        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*cfset*" Then
-            ' Any selection containing "cfset", such as "cfset total = price * qty", ends here
-            ' when no earlier pattern matched. The syntax is an unquoted assignment rather than
+            SyntaxBoxControl1.InfoTipPosition = New Compona.SourceCode.TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
+        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*cfset*" AndAlso Not (SyntaxBoxControl1.Selection.Text.ToString Like "*cfsetting*") Then
+            ' Any selection containing "cfset" but not "cfsetting", such as "cfset total = price * qty",
+            ' ends here when no earlier pattern matched. The syntax is an unquoted assignment rather than
             ' named attributes.
             SyntaxBoxControl1.InfoTipText = "<b>&lt;cfset variable_name = expression&gt;</b> <br>defines a variable"
             SyntaxBoxControl1.InfoTipVisible = True
             SyntaxBoxControl1.InfoTipCount = 1
             SyntaxBoxControl1.InfoTipImage = ImageListAuto.Images(6)
+            SyntaxBoxControl1.InfoTipPosition = New Compona.SourceCode.TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
         ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*cfsetting*" Then
             ' Shows one attribute, enablecfoutputonly, taking a yes/no value.
             SyntaxBoxControl1.InfoTipText = "<b>&lt;cfsetting enablecfoutputonly = ""yes/no""&gt;</b> <br>define and control a variety cold fusion settings"
@@ -640,7 +643,7 @@ Inherits System.Windows.Forms.Form
             SyntaxBoxControl1.InfoTipCount = 1
             SyntaxBoxControl1.InfoTipImage = ImageListAuto.Images(6)
             SyntaxBoxControl1.InfoTipPosition = New Compona.SourceCode.TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
-        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*cftree*" Then
+        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*cftree*" AndAlso Not (SyntaxBoxControl1.Selection.Text.ToString Like "*cftreeitem*") Then
             ' Twenty-two attributes, including the border and scroll settings, closed by the
             ' cftree end tag in the same bold block.
             SyntaxBoxControl1.InfoTipText = "<b>&lt;cftree name = ""name"" <br>required = ""yes/no"" <br>delimiter = ""delimiter"" <br>completepath = ""yes/no"" <br>appendkey = ""yes/no"" <br>highlighthref = ""yes/no"" <br>onvalidate = ""script_name"" <br>message = ""text"" <br>onerror = ""text"" <br>font = ""font"" <br>fontsize = ""size"" <br>italic = ""yes/no"" <br>bold = ""yes/no"" <br>height = ""integer"" <br>width  =""integer"" <br>vspace = ""integer"" <br>hspace = ""integer"" <br>align = ""alignment"" <br>border = ""yes/no"" <br>hscroll = ""yes/no"" <br>vscroll = ""yes/no"" <br>notsupported = ""text""&gt; &lt;/cftree&gt;</b>  <br>used in <b>cfform</b> to create a tree control element."
@@ -667,7 +670,7 @@ Inherits System.Windows.Forms.Form
             ' The last branch. No Else follows it, so a selection containing none of the 76
             ' patterns leaves the tip's text, image, position and visibility exactly as an earlier
             ' call left them. Six attributes, from action through validate.
-            SyntaxBoxControl1.InfoTipText = "<b>&lt;cfwddx action = ""action"" <br>input = ""inputdata"" <br>output = ""resultvariablename"" <br>toplevelvariable = ""toplevelvariablenameforjavascript"" <br>usetimezoneinfo = ""yes"" or ""no"" <br>validate = ""yes"" or ""no""&gt;</b>  <br>updates records in an odbc data source."
+            SyntaxBoxControl1.InfoTipText = "<b>&lt;cfwddx action = ""action"" <br>input = ""inputdata"" <br>output = ""resultvariablename"" <br>toplevelvariable = ""toplevelvariablenameforjavascript"" <br>usetimezoneinfo = ""yes"" or ""no"" <br>validate = ""yes"" or ""no""&gt;</b>  <br>serializes and deserializes cfml data structures to and from wddx packets."
             SyntaxBoxControl1.InfoTipVisible = True
             SyntaxBoxControl1.InfoTipCount = 1
             SyntaxBoxControl1.InfoTipImage = ImageListAuto.Images(6)
