@@ -146,15 +146,16 @@ Partial Public Class EditDocument
             SyntaxBoxControl1.InfoTipCount = 1
             SyntaxBoxControl1.InfoTipImage = ImageListAuto.Images(7)
             SyntaxBoxControl1.InfoTipPosition = New Compona.SourceCode.TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
-        ElseIf (SyntaxBoxControl1.Selection.Text.ToString() Like "*Date*") Then
+        ElseIf (SyntaxBoxControl1.Selection.Text.ToString() Like "*Date*" AndAlso Not (SyntaxBoxControl1.Selection.Text.ToString() Like "*getDate*" OrElse SyntaxBoxControl1.Selection.Text.ToString() Like "*setDate*")) Then
             ' This pattern matches any selection that contains date in any letter case, such as
-            ' new Date() or a word like update. Each of these gets this constructor tip.
+            ' new Date() or a word like update. Each of these, unless it holds getDate or setDate,
+            ' gets this constructor tip.
             SyntaxBoxControl1.InfoTipText = "<b>var newDateObj = new Date()</b> " + " " + "enables basic storage and retrieval of dates and times"
             SyntaxBoxControl1.InfoTipVisible = True
             SyntaxBoxControl1.InfoTipCount = 1
             SyntaxBoxControl1.InfoTipImage = ImageListAuto.Images(7)
             SyntaxBoxControl1.InfoTipPosition = New Compona.SourceCode.TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
-        ElseIf (SyntaxBoxControl1.Selection.Text.ToString() Like "*escape*") Then
+        ElseIf (SyntaxBoxControl1.Selection.Text.ToString() Like "*escape*" AndAlso Not SyntaxBoxControl1.Selection.Text.ToString() Like "*unescape*") Then
             ' The selection escape(str) lands here. The argument name charstring appears both in
             ' the bold syntax and at the start of the description, so the two parts name the
             ' argument the same way.
@@ -255,7 +256,7 @@ Partial Public Class EditDocument
             SyntaxBoxControl1.InfoTipCount = 1
             SyntaxBoxControl1.InfoTipImage = ImageListAuto.Images(7)
             SyntaxBoxControl1.InfoTipPosition = New Compona.SourceCode.TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
-        ElseIf (SyntaxBoxControl1.Selection.Text.ToString() Like "*getTime*") Then
+        ElseIf (SyntaxBoxControl1.Selection.Text.ToString() Like "*getTime*" AndAlso Not SyntaxBoxControl1.Selection.Text.ToString() Like "*getTimezoneOffset*") Then
             SyntaxBoxControl1.InfoTipText = "<b>objDate.getTime()</b> " + " " + "retrieves the time stored in a Date object," + " " + "getTime method returns integer value representing number of milliseconds between midnight," + " " + "January 1, 1970 and time stored in Date object"
             SyntaxBoxControl1.InfoTipVisible = True
             SyntaxBoxControl1.InfoTipCount = 1
@@ -275,7 +276,7 @@ Partial Public Class EditDocument
             SyntaxBoxControl1.InfoTipCount = 1
             SyntaxBoxControl1.InfoTipImage = ImageListAuto.Images(7)
             SyntaxBoxControl1.InfoTipPosition = New Compona.SourceCode.TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
-        ElseIf (SyntaxBoxControl1.Selection.Text.ToString() Like "*indexOf*") Then
+        ElseIf (SyntaxBoxControl1.Selection.Text.ToString() Like "*indexOf*" AndAlso Not SyntaxBoxControl1.Selection.Text.ToString() Like "*lastIndexOf*") Then
             ' indexOf may appear anywhere in the selection. A selection such as str.indexOf('a')
             ' lands here because none of the earlier keys occur in it.
             SyntaxBoxControl1.InfoTipText = "<b>strVariable.indexOf(substring, startindex)</b> " + " " + "finds first occurrence a substring within a String object"
@@ -338,10 +339,11 @@ Partial Public Class EditDocument
             SyntaxBoxControl1.InfoTipCount = 1
             SyntaxBoxControl1.InfoTipImage = ImageListAuto.Images(7)
             SyntaxBoxControl1.InfoTipPosition = New Compona.SourceCode.TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
-        ElseIf (SyntaxBoxControl1.Selection.Text.ToString() Like "*Math*") Then
+        ElseIf (SyntaxBoxControl1.Selection.Text.ToString() Like "*Math*" AndAlso Not (SyntaxBoxControl1.Selection.Text.ToString() Like "*max*" OrElse SyntaxBoxControl1.Selection.Text.ToString() Like "*min*")) Then
             ' Math is tested after abs, acos, asin, atan, ceil, cos, exp, floor and log.
             ' Math.abs(x) therefore shows the abs tip. Only a selection holding Math and none of
-            ' the earlier keys, such as Math alone or Math.PI, gets this general object tip.
+            ' the earlier keys, nor max or min, such as Math alone or Math.PI, gets this general
+            ' object tip.
             SyntaxBoxControl1.InfoTipText = "<b>Math[.{property | method}]</b> " + " " + "built-in object that provides basic mathematics functionality and constants"
             SyntaxBoxControl1.InfoTipVisible = True
             SyntaxBoxControl1.InfoTipCount = 1
@@ -353,13 +355,13 @@ Partial Public Class EditDocument
             SyntaxBoxControl1.InfoTipCount = 1
             SyntaxBoxControl1.InfoTipImage = ImageListAuto.Images(7)
             SyntaxBoxControl1.InfoTipPosition = New Compona.SourceCode.TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
-        ElseIf (SyntaxBoxControl1.Selection.Text.ToString() Like "*min*") Then
+        ElseIf (SyntaxBoxControl1.Selection.Text.ToString() Like "*min*" AndAlso Not SyntaxBoxControl1.Selection.Text.ToString() Like "*setMinutes*") Then
             SyntaxBoxControl1.InfoTipText = "<b>retVal = Math.min(number1, number2)</b> " + " " + "returns the lesser of two supplied numbers"
             SyntaxBoxControl1.InfoTipVisible = True
             SyntaxBoxControl1.InfoTipCount = 1
             SyntaxBoxControl1.InfoTipImage = ImageListAuto.Images(7)
             SyntaxBoxControl1.InfoTipPosition = New Compona.SourceCode.TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
-        ElseIf (SyntaxBoxControl1.Selection.Text.ToString() Like "*parse*") Then
+        ElseIf (SyntaxBoxControl1.Selection.Text.ToString() Like "*parse*" AndAlso Not (SyntaxBoxControl1.Selection.Text.ToString() Like "*parseFloat*" OrElse SyntaxBoxControl1.Selection.Text.ToString() Like "*parseInt*")) Then
             ' The doubled quotes inside the literal each produce one quote character in the
             ' string. The tip therefore shows the sample date wrapped in quotes.
             SyntaxBoxControl1.InfoTipText = "<b>Date.parse(datestring)</b> " + " " + "datestring argument is string containing a date in a format such as ""Feb 1, 2003 06:35:00"""
@@ -373,7 +375,7 @@ Partial Public Class EditDocument
             SyntaxBoxControl1.InfoTipCount = 1
             SyntaxBoxControl1.InfoTipImage = ImageListAuto.Images(7)
             SyntaxBoxControl1.InfoTipPosition = New Compona.SourceCode.TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
-        ElseIf (SyntaxBoxControl1.Selection.Text.ToString() Like "*parseFloat*") Then
+        ElseIf (SyntaxBoxControl1.Selection.Text.ToString() Like "*parseInt*") Then
             SyntaxBoxControl1.InfoTipText = "<b>parseInt(numstring)</b> " + " " + "numstring argument is String object that contains an integer, converts String objects into integers"
             SyntaxBoxControl1.InfoTipVisible = True
             SyntaxBoxControl1.InfoTipCount = 1
@@ -435,7 +437,7 @@ Partial Public Class EditDocument
             SyntaxBoxControl1.InfoTipImage = ImageListAuto.Images(7)
             SyntaxBoxControl1.InfoTipPosition = New Compona.SourceCode.TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
         ElseIf (SyntaxBoxControl1.Selection.Text.ToString() Like "*setSeconds*") Then
-            SyntaxBoxControl1.InfoTipText = "<b>dateObj.setSeconds(numSeconds)</b> " + " " + "numSeconds argument is numeric value equal to the desired minutes value, modifies the seconds value stored in Date object"
+            SyntaxBoxControl1.InfoTipText = "<b>dateObj.setSeconds(numSeconds)</b> " + " " + "numSeconds argument is numeric value equal to the desired seconds value, modifies the seconds value stored in Date object"
             SyntaxBoxControl1.InfoTipVisible = True
             SyntaxBoxControl1.InfoTipCount = 1
             SyntaxBoxControl1.InfoTipImage = ImageListAuto.Images(7)
@@ -443,7 +445,7 @@ Partial Public Class EditDocument
         ElseIf (SyntaxBoxControl1.Selection.Text.ToString() Like "*setTime*") Then
             ' The description is split over two literals joined by one space. The break falls
             ' inside the date phrase, so the displayed text runs on without an extra gap.
-            SyntaxBoxControl1.InfoTipText = "<b>dateObj.setTime(milliseconds)</b> " + " " + "milliseconds argument is an integer value representing the number of elapsed seconds since midnight," + " " + "Jan 1, 1970(GMT), sets the date and time value directly in Date object"
+            SyntaxBoxControl1.InfoTipText = "<b>dateObj.setTime(milliseconds)</b> " + " " + "milliseconds argument is an integer value representing the number of elapsed milliseconds since midnight," + " " + "Jan 1, 1970(GMT), sets the date and time value directly in Date object"
             SyntaxBoxControl1.InfoTipVisible = True
             SyntaxBoxControl1.InfoTipCount = 1
             SyntaxBoxControl1.InfoTipImage = ImageListAuto.Images(7)
@@ -465,7 +467,7 @@ Partial Public Class EditDocument
             SyntaxBoxControl1.InfoTipImage = ImageListAuto.Images(7)
             SyntaxBoxControl1.InfoTipPosition = New Compona.SourceCode.TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
         ElseIf (SyntaxBoxControl1.Selection.Text.ToString() Like "*small*") Then
-            SyntaxBoxControl1.InfoTipText = "<b>strVariable.small()</b> " + " " + "places HTML <> tags around text in a String object"
+            SyntaxBoxControl1.InfoTipText = "<b>strVariable.small()</b> " + " " + "places HTML <small> tags around text in a String object"
             SyntaxBoxControl1.InfoTipVisible = True
             SyntaxBoxControl1.InfoTipCount = 1
             SyntaxBoxControl1.InfoTipImage = ImageListAuto.Images(7)
@@ -491,7 +493,7 @@ Partial Public Class EditDocument
             SyntaxBoxControl1.InfoTipCount = 1
             SyntaxBoxControl1.InfoTipImage = ImageListAuto.Images(7)
             SyntaxBoxControl1.InfoTipPosition = New Compona.SourceCode.TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
-        ElseIf (SyntaxBoxControl1.Selection.Text.ToString() Like "*sub*") Then
+        ElseIf (SyntaxBoxControl1.Selection.Text.ToString() Like "*sub*" AndAlso Not SyntaxBoxControl1.Selection.Text.ToString() Like "*substring*") Then
             SyntaxBoxControl1.InfoTipText = "<b>strVariable.sub()</b> " + " " + "places HTML <sub> tags around text in a String object"
             SyntaxBoxControl1.InfoTipVisible = True
             SyntaxBoxControl1.InfoTipCount = 1
@@ -522,7 +524,7 @@ Partial Public Class EditDocument
         ElseIf (SyntaxBoxControl1.Selection.Text.ToString() Like "*toGMTString*") Then
             ' As in the parse branch, the doubled quotes put one literal quote character on each
             ' side of the sample GMT string shown in the tip.
-            SyntaxBoxControl1.InfoTipText = "<b>dateObj.toGMTString()</b> " + " " + "converts the date to a string using GMT convention, toGMTString method returns a string object that contains the date format" + "as follows:""05 Jan 1996 00:00:00 GMT"""
+            SyntaxBoxControl1.InfoTipText = "<b>dateObj.toGMTString()</b> " + " " + "converts the date to a string using GMT convention, toGMTString method returns a string object that contains the date format" + " as follows:""05 Jan 1996 00:00:00 GMT"""
             SyntaxBoxControl1.InfoTipVisible = True
             SyntaxBoxControl1.InfoTipCount = 1
             SyntaxBoxControl1.InfoTipImage = ImageListAuto.Images(7)
