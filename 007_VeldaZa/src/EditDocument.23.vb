@@ -65,7 +65,7 @@ Partial Public Class EditDocument
         ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*anchor*" Then
             ' A selection such as "s.anchor(name)" fails abs and acos and is caught by this third
             ' test. Nothing earlier in the list contains "anchor".
-            SyntaxBoxControl1.InfoTipText = "<b>strVariable.anchor(anchorstring)  anchorstringargument is text you want to be placed in the NAME attribute of an HTML anchor, places an HTML anchor tag with NAME attribute around specified text in the object"
+            SyntaxBoxControl1.InfoTipText = "<b>strVariable.anchor(anchorstring)</b>  anchorstringargument is text you want to be placed in the NAME attribute of an HTML anchor, places an HTML anchor tag with NAME attribute around specified text in the object"
             SyntaxBoxControl1.InfoTipVisible = True
             SyntaxBoxControl1.InfoTipCount = 1
             SyntaxBoxControl1.InfoTipImage = ImageListAuto.Images(16)
@@ -145,7 +145,7 @@ Partial Public Class EditDocument
             SyntaxBoxControl1.InfoTipCount = 1
             SyntaxBoxControl1.InfoTipImage = ImageListAuto.Images(16)
             SyntaxBoxControl1.InfoTipPosition = New Compona.SourceCode.TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
-        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*Date*" Then
+        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*Date*" AndAlso Not (SyntaxBoxControl1.Selection.Text.ToString Like "*getDate*" OrElse SyntaxBoxControl1.Selection.Text.ToString Like "*setDate*") Then
             ' The Date object's tip shows for a selection like "new Date()", since no earlier
             ' pattern appears in that text.
             SyntaxBoxControl1.InfoTipText = "<b>var newDateObj = new Date()</b>  enables basic storage and retrieval of dates and times"
@@ -153,7 +153,7 @@ Partial Public Class EditDocument
             SyntaxBoxControl1.InfoTipCount = 1
             SyntaxBoxControl1.InfoTipImage = ImageListAuto.Images(16)
             SyntaxBoxControl1.InfoTipPosition = New Compona.SourceCode.TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
-        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*escape*" Then
+        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*escape*" AndAlso Not (SyntaxBoxControl1.Selection.Text.ToString Like "*unescape*") Then
             ' "escape(s)" contains none of the fourteen patterns tested before this one, so it
             ' stops here.
             SyntaxBoxControl1.InfoTipText = "<b>escape(charstring)</b>  charstring argument is a String object to be encoded, encodes String objects so they can be read by all computers"
@@ -253,7 +253,7 @@ Partial Public Class EditDocument
             SyntaxBoxControl1.InfoTipCount = 1
             SyntaxBoxControl1.InfoTipImage = ImageListAuto.Images(16)
             SyntaxBoxControl1.InfoTipPosition = New Compona.SourceCode.TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
-        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*getTime*" Then
+        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*getTime*" AndAlso Not (SyntaxBoxControl1.Selection.Text.ToString Like "*getTimezoneOffset*") Then
             SyntaxBoxControl1.InfoTipText = "<b>objDate.getTime()</b>  retrieves the time stored in a Date object, getTime method returns integer value representing number of milliseconds between midnight, January 1, 19160 and time stored in Date object"
             SyntaxBoxControl1.InfoTipVisible = True
             SyntaxBoxControl1.InfoTipCount = 1
@@ -271,7 +271,7 @@ Partial Public Class EditDocument
             SyntaxBoxControl1.InfoTipCount = 1
             SyntaxBoxControl1.InfoTipImage = ImageListAuto.Images(16)
             SyntaxBoxControl1.InfoTipPosition = New Compona.SourceCode.TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
-        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*indexOf*" Then
+        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*indexOf*" AndAlso Not (SyntaxBoxControl1.Selection.Text.ToString Like "*lastIndexOf*") Then
             SyntaxBoxControl1.InfoTipText = "<b>strVariable.indexOf(substring, startindex)</b>  finds first occurrence a substring within a String object"
             SyntaxBoxControl1.InfoTipVisible = True
             SyntaxBoxControl1.InfoTipCount = 1
@@ -329,10 +329,10 @@ Partial Public Class EditDocument
             SyntaxBoxControl1.InfoTipCount = 1
             SyntaxBoxControl1.InfoTipImage = ImageListAuto.Images(16)
             SyntaxBoxControl1.InfoTipPosition = New Compona.SourceCode.TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
-        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*Math*" Then
-            ' The general Math tip appears only when the selection contains "Math" and none of the
-            ' names tested above. For example, "Math.PI" reaches here because it contains none of
-            ' those earlier names.
+        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*Math*" AndAlso Not (SyntaxBoxControl1.Selection.Text.ToString Like "*max*" OrElse SyntaxBoxControl1.Selection.Text.ToString Like "*min*") Then
+            ' The general Math tip appears only when the selection contains "Math", none of the
+            ' names tested above, and neither max nor min. For example, "Math.PI" reaches here
+            ' because it contains none of those names.
             SyntaxBoxControl1.InfoTipText = "<b>Math[.{property | method}]</b>  built-in object that provides basic mathematics functionality and constants"
             SyntaxBoxControl1.InfoTipVisible = True
             SyntaxBoxControl1.InfoTipCount = 1
@@ -344,13 +344,13 @@ Partial Public Class EditDocument
             SyntaxBoxControl1.InfoTipCount = 1
             SyntaxBoxControl1.InfoTipImage = ImageListAuto.Images(16)
             SyntaxBoxControl1.InfoTipPosition = New Compona.SourceCode.TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
-        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*min*" Then
+        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*min*" AndAlso Not (SyntaxBoxControl1.Selection.Text.ToString Like "*setMinutes*") Then
             SyntaxBoxControl1.InfoTipText = "<b>retVal = Math.min(number1, number2)</b>  returns the lesser of two supplied numbers"
             SyntaxBoxControl1.InfoTipVisible = True
             SyntaxBoxControl1.InfoTipCount = 1
             SyntaxBoxControl1.InfoTipImage = ImageListAuto.Images(16)
             SyntaxBoxControl1.InfoTipPosition = New Compona.SourceCode.TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
-        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*parse*" Then
+        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*parse*" AndAlso Not (SyntaxBoxControl1.Selection.Text.ToString Like "*parseFloat*" OrElse SyntaxBoxControl1.Selection.Text.ToString Like "*parseInt*") Then
             ' Each doubled quotation mark inside the VB literal stands for one quotation mark in
             ' the text. The tip therefore shows the sample date string wrapped in quotes.
             SyntaxBoxControl1.InfoTipText = "<b>Date.parse(datestring)</b>  datestring argument is string containing a date in a format such as ""Feb 1, 2003 06:35:00"""
@@ -364,7 +364,7 @@ Partial Public Class EditDocument
             SyntaxBoxControl1.InfoTipCount = 1
             SyntaxBoxControl1.InfoTipImage = ImageListAuto.Images(16)
             SyntaxBoxControl1.InfoTipPosition = New Compona.SourceCode.TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
-        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*parseFloat*" Then
+        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*parseInt*" Then
             SyntaxBoxControl1.InfoTipText = "<b>parseInt(numstring)</b>  numstring argument is String object that contains an integer, converts String objects into integers"
             SyntaxBoxControl1.InfoTipVisible = True
             SyntaxBoxControl1.InfoTipCount = 1
@@ -421,13 +421,13 @@ Partial Public Class EditDocument
             SyntaxBoxControl1.InfoTipImage = ImageListAuto.Images(16)
             SyntaxBoxControl1.InfoTipPosition = New Compona.SourceCode.TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
         ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*setSeconds*" Then
-            SyntaxBoxControl1.InfoTipText = "<b>dateObj.setSeconds(numSeconds)</b>  numSeconds argument is numeric value equal to the desired minutes value, modifies the seconds value stored in Date object"
+            SyntaxBoxControl1.InfoTipText = "<b>dateObj.setSeconds(numSeconds)</b>  numSeconds argument is numeric value equal to the desired seconds value, modifies the seconds value stored in Date object"
             SyntaxBoxControl1.InfoTipVisible = True
             SyntaxBoxControl1.InfoTipCount = 1
             SyntaxBoxControl1.InfoTipImage = ImageListAuto.Images(16)
             SyntaxBoxControl1.InfoTipPosition = New Compona.SourceCode.TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
         ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*setTime*" Then
-            SyntaxBoxControl1.InfoTipText = "<b>dateObj.setTime(milliseconds)</b>  milliseconds argument is an integer value representing the number of elapsed seconds since midnight, Jan 1, 19160(GMT), sets the date and time value directly in Date object"
+            SyntaxBoxControl1.InfoTipText = "<b>dateObj.setTime(milliseconds)</b>  milliseconds argument is an integer value representing the number of elapsed milliseconds since midnight, Jan 1, 19160(GMT), sets the date and time value directly in Date object"
             SyntaxBoxControl1.InfoTipVisible = True
             SyntaxBoxControl1.InfoTipCount = 1
             SyntaxBoxControl1.InfoTipImage = ImageListAuto.Images(16)
@@ -447,7 +447,7 @@ Partial Public Class EditDocument
             SyntaxBoxControl1.InfoTipImage = ImageListAuto.Images(16)
             SyntaxBoxControl1.InfoTipPosition = New Compona.SourceCode.TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
         ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*small*" Then
-            SyntaxBoxControl1.InfoTipText = "<b>strVariable.small()</b>  places HTML <> tags around text in a String object"
+            SyntaxBoxControl1.InfoTipText = "<b>strVariable.small()</b>  places HTML <small> tags around text in a String object"
             SyntaxBoxControl1.InfoTipVisible = True
             SyntaxBoxControl1.InfoTipCount = 1
             SyntaxBoxControl1.InfoTipImage = ImageListAuto.Images(16)
@@ -473,7 +473,7 @@ Partial Public Class EditDocument
             SyntaxBoxControl1.InfoTipCount = 1
             SyntaxBoxControl1.InfoTipImage = ImageListAuto.Images(16)
             SyntaxBoxControl1.InfoTipPosition = New Compona.SourceCode.TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
-        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*sub*" Then
+        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*sub*" AndAlso Not (SyntaxBoxControl1.Selection.Text.ToString Like "*substring*") Then
             SyntaxBoxControl1.InfoTipText = "<b>strVariable.sub()</b>  places HTML <sub> tags around text in a String object"
             SyntaxBoxControl1.InfoTipVisible = True
             SyntaxBoxControl1.InfoTipCount = 1
@@ -502,7 +502,7 @@ Partial Public Class EditDocument
         ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*toGMTString*" Then
             ' The doubled quotes are VB escapes again, the same as in the Date.parse branch, so
             ' the sample GMT string is shown in quotation marks.
-            SyntaxBoxControl1.InfoTipText = "<b>dateObj.toGMTString()</b>  converts the date to a string using GMT convention, toGMTString method returns a string object that contains the date formatas follows:""05 Jan 1996 00:00:00 GMT"""
+            SyntaxBoxControl1.InfoTipText = "<b>dateObj.toGMTString()</b>  converts the date to a string using GMT convention, toGMTString method returns a string object that contains the date format as follows:""05 Jan 1996 00:00:00 GMT"""
             SyntaxBoxControl1.InfoTipVisible = True
             SyntaxBoxControl1.InfoTipCount = 1
             SyntaxBoxControl1.InfoTipImage = ImageListAuto.Images(16)
