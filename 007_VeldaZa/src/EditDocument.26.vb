@@ -13,10 +13,10 @@ Partial Public Class EditDocument
     Public Function JavaScriptTipHold()
         ' Like with a leading and trailing asterisk is a substring test, and under Option
         ' Compare Text it ignores case, so both "ESCAPE" and "myEscapeFn" match here. The
-        ' ElseIf chain stops at the first match. A later pattern is tried only when the
-        ' selection contains none of the earlier names, so the order of branches decides which
+        ' ElseIf chain stops at the first match. A later pattern is tried only when no earlier
+        ' test has matched the selection, so the order of branches decides which
         ' tip wins.
-        If SyntaxBoxControl1.Selection.Text.ToString() Like "*escape*" = True Then
+        If SyntaxBoxControl1.Selection.Text.ToString() Like "*escape*" = True AndAlso Not (SyntaxBoxControl1.Selection.Text.ToString() Like "*unescape*") Then
             SyntaxBoxControl1.InfoTipText = "<b>escape(string)</b>  Encodes the string that is contained in the string argument to make it portable."
             SyntaxBoxControl1.InfoTipVisible = True
             SyntaxBoxControl1.InfoTipCount = 1
@@ -73,7 +73,7 @@ Partial Public Class EditDocument
             SyntaxBoxControl1.InfoTipCount = 1
             SyntaxBoxControl1.InfoTipImage = Me.ImageListAuto.Images.Item(9)
             SyntaxBoxControl1.InfoTipPosition = New Compona.SourceCode.TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
-        ElseIf SyntaxBoxControl1.Selection.Text.ToString() Like "*taint*" = True Then
+        ElseIf SyntaxBoxControl1.Selection.Text.ToString() Like "*taint*" = True AndAlso Not (SyntaxBoxControl1.Selection.Text.ToString() Like "*untaint*") Then
             SyntaxBoxControl1.InfoTipText = "<b>taint</b>  Function is deprecated.<br>" & vbNewLine
             SyntaxBoxControl1.InfoTipVisible = True
             SyntaxBoxControl1.InfoTipCount = 1
