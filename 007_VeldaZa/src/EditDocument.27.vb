@@ -32,7 +32,7 @@ Partial Public Class EditDocument
     ''' Picks one help tip for the text selected in SyntaxBoxControl1 by testing the selection
     ''' against a long chain of Like patterns from top to bottom and stopping at the first that
     ''' matches. A matching branch fills the control's InfoTip properties: markup text, visibility,
-    ''' a count of 1, image 9 of ImageListAuto and, in most branches, a position taken from the
+    ''' a count of 1, image 9 of ImageListAuto and a position taken from the
     ''' caret. Keyword tips come first, then vb constants whose values exist only as literal text.
     ''' When nothing matches, including an empty selection, the tip keeps its previous state. No
     ''' return value is assigned, so the function returns Nothing.
@@ -125,7 +125,7 @@ Partial Public Class EditDocument
             SyntaxBoxControl1.InfoTipCount = 1
             SyntaxBoxControl1.InfoTipImage = ImageListAuto.Images(9)
             SyntaxBoxControl1.InfoTipPosition = New TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
-        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*Default*" Then
+        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*Default*" AndAlso Not (SyntaxBoxControl1.Selection.Text.ToString Like "*vbDefaultButton*") Then
             ' Only the bold keyword line and one sentence; the trailing '<br>' with NewLine adds a
             ' final break. The branch needs 'Default' somewhere in the selection and none of the
             ' seven earlier keywords.
@@ -156,12 +156,12 @@ Partial Public Class EditDocument
             SyntaxBoxControl1.InfoTipCount = 1
             SyntaxBoxControl1.InfoTipImage = ImageListAuto.Images(9)
             SyntaxBoxControl1.InfoTipPosition = New TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
-        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*Else*" Then
+        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*Else*" AndAlso Not (SyntaxBoxControl1.Selection.Text.ToString Like "*ElseIf*") Then
             ' The heading names If..Then..Else and Select..Case in one bold run, then a single
             ' sentence and a closing break; the tip is placed at the caret like the branches
             ' before it.
             SyntaxBoxControl1.InfoTipText = "The <b>Else</b> keyword is used in <b>If..Then..Else / Select..Case</b> Statements<br>" & ControlChars.NewLine & _
-            "The <b>Each</b> specifies the loop variable to be used in a For Each loop.<br>" & ControlChars.NewLine
+            "The <b>Else</b> keyword introduces a group of statements to be run if no previous condition tested true.<br>" & ControlChars.NewLine
             SyntaxBoxControl1.InfoTipVisible = True
             SyntaxBoxControl1.InfoTipCount = 1
             SyntaxBoxControl1.InfoTipImage = ImageListAuto.Images(9)
@@ -175,7 +175,7 @@ Partial Public Class EditDocument
             SyntaxBoxControl1.InfoTipCount = 1
             SyntaxBoxControl1.InfoTipImage = ImageListAuto.Images(9)
             SyntaxBoxControl1.InfoTipPosition = New TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
-        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*End*" Then
+        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*End*" AndAlso Not (SyntaxBoxControl1.Selection.Text.ToString Like "*Friend*") Then
             ' A single-sentence tip with the bold keyword placed in front of the text rather than
             ' inside a 'The ... keyword' phrase; the string still ends with '<br>' and NewLine.
             SyntaxBoxControl1.InfoTipText = "<b>End</b> When used with an additional keyword, <b>End</b> indicates the end of the definition of a procedure or block.<br>" & ControlChars.NewLine
@@ -200,7 +200,7 @@ Partial Public Class EditDocument
             SyntaxBoxControl1.InfoTipCount = 1
             SyntaxBoxControl1.InfoTipImage = ImageListAuto.Images(9)
             SyntaxBoxControl1.InfoTipPosition = New TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
-        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*False*" Then
+        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*False*" AndAlso Not (SyntaxBoxControl1.Selection.Text.ToString Like "*vbFalse*") Then
             ' One plain sentence with no heading and no break; nothing else is added to the tip
             ' text.
             SyntaxBoxControl1.InfoTipText = "The <b>False</b> keyword represents a Boolean value that fails a conditional test."
@@ -237,9 +237,9 @@ Partial Public Class EditDocument
             SyntaxBoxControl1.InfoTipCount = 1
             SyntaxBoxControl1.InfoTipImage = ImageListAuto.Images(9)
             SyntaxBoxControl1.InfoTipPosition = New TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
-        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*In*" Then
-            ' Two letters are enough for this pattern, so it is met by any selection that holds
-            ' 'in' anywhere, in any letter case, once every pattern above has failed.
+        ElseIf Regex.IsMatch(SyntaxBoxControl1.Selection.Text.ToString, "\bIn\b", RegexOptions.IgnoreCase) Then
+            ' This test needs 'In' as a whole word, in any letter case, once every pattern above
+            ' has failed; longer words that merely hold the two letters pass on to later branches.
             SyntaxBoxControl1.InfoTipText = "The <b>In</b> keyword is used in <b>For Each...Next</b> Statements<br>" & ControlChars.NewLine & _
             "The <b>In</b> keyword specifies the group the loop variable is to traverse in a For Each loop."
             SyntaxBoxControl1.InfoTipVisible = True
@@ -248,7 +248,7 @@ Partial Public Class EditDocument
             SyntaxBoxControl1.InfoTipPosition = New TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
         ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*Is*" Then
             ' The heading names both the Is operator and Select..Case in bold; one more sentence
-            ' follows. Like the In test, this two-letter pattern accepts 'is' anywhere in the
+            ' follows. Unlike the In test, this two-letter pattern accepts 'is' anywhere in the
             ' selection.
             SyntaxBoxControl1.InfoTipText = "The <b>Is</b> keyword is used in <b>Is Operator/Select..Case</b> Statements<br>" & ControlChars.NewLine & _
             "The <b>Is</b> keyword introduces an Is clause that makes a comparison."
@@ -274,9 +274,10 @@ Partial Public Class EditDocument
             SyntaxBoxControl1.InfoTipCount = 1
             SyntaxBoxControl1.InfoTipImage = ImageListAuto.Images(9)
             SyntaxBoxControl1.InfoTipPosition = New TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
-        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*Me*" Then
+        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*Me*" AndAlso Not (SyntaxBoxControl1.Selection.Text.ToString Like "*Resume*") Then
             ' Three sentences separated by two breaks; every occurrence of the keyword in the text
-            ' carries bold tags. The two-letter pattern is met by 'me' anywhere in the selection.
+            ' carries bold tags. The two-letter pattern is met by 'me' anywhere in the selection
+            ' except inside 'Resume'.
             SyntaxBoxControl1.InfoTipText = "The <b>Me</b> keyword is used in <b>Class/Structure</b> Statements<br>" & ControlChars.NewLine & _
             "The <b>Me</b> keyword provides a way to refer to the specific instance of a class or structure in which the code is currently executing.<br>" & ControlChars.NewLine & _
             "<b>Me</b> behaves like either an object variable or a structure variable referring to the current instance."
@@ -332,7 +333,7 @@ Partial Public Class EditDocument
             SyntaxBoxControl1.InfoTipCount = 1
             SyntaxBoxControl1.InfoTipImage = ImageListAuto.Images(9)
             SyntaxBoxControl1.InfoTipPosition = New TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
-        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*New*" Then
+        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*New*" AndAlso Not (SyntaxBoxControl1.Selection.Text.ToString Like "*vbNewLine*") Then
             ' Three sentences; the last has no trailing period or break, so the tip ends directly
             ' after its final words.
             SyntaxBoxControl1.InfoTipText = "The <b>New</b> keyword introduces a New clause, which creates a new object instance.<br>" & ControlChars.NewLine & _
@@ -387,16 +388,16 @@ Partial Public Class EditDocument
             SyntaxBoxControl1.InfoTipCount = 1
             SyntaxBoxControl1.InfoTipImage = ImageListAuto.Images(9)
             SyntaxBoxControl1.InfoTipPosition = New TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
-        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*On*" Then
-            ' This two-letter pattern accepts 'on' anywhere in the selection and in any case, so
-            ' it applies to every selection that reaches it with those letters in sequence.
+        ElseIf Regex.IsMatch(SyntaxBoxControl1.Selection.Text.ToString, "\bOn\b", RegexOptions.IgnoreCase) Then
+            ' This test accepts 'On' only as a whole word and in any case, so longer words that
+            ' hold those letters in sequence pass on to the branches below.
             SyntaxBoxControl1.InfoTipText = "The <b>On</b> keyword is used in <b>On Error/Option Explicit/Option Strict</b> Statements.<br>" & ControlChars.NewLine & _
             "The <b>On</b> keyword either introduces a response to a run-time error or turns a compiler option on."
             SyntaxBoxControl1.InfoTipVisible = True
             SyntaxBoxControl1.InfoTipCount = 1
             SyntaxBoxControl1.InfoTipImage = ImageListAuto.Images(9)
             SyntaxBoxControl1.InfoTipPosition = New TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
-        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*Option*" Then
+        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*Option*" AndAlso Not (SyntaxBoxControl1.Selection.Text.ToString Like "*Optional*") Then
             ' A one-sentence tip naming all three Option statements in a single bold run, with no
             ' break.
             SyntaxBoxControl1.InfoTipText = "The <b>Option</b> keyword is used in <b>Option Compare/Option Explicit/Option Strict</b> Statements."
@@ -508,40 +509,42 @@ Partial Public Class EditDocument
             SyntaxBoxControl1.InfoTipImage = ImageListAuto.Images(9)
             SyntaxBoxControl1.InfoTipPosition = New TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
         ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*Shadows*" Then
-            ' From this branch through WriteOnly no InfoTipPosition is assigned, so the tip
-            ' appears at whatever position the control already held, for example a caret point
-            ' stored by an earlier call that matched a positioned branch.
+            ' From this branch through WriteOnly the InfoTipPosition is assigned from the caret,
+            ' as in the branches above.
             SyntaxBoxControl1.InfoTipText = "The <b>Shadows</b> keyword is used in <b>Class/Const/Declare/Delegate/Dim/Enum/Event/Fuction/Interface/Property/Structure/Sub</b> Statements.<br>" & ControlChars.NewLine & _
             "The <b>Shadows</b> keyword indicates that a declared programming element shadows, or hides, an identically named element, or set of overloaded elements, in a base class."
             SyntaxBoxControl1.InfoTipVisible = True
             SyntaxBoxControl1.InfoTipCount = 1
             SyntaxBoxControl1.InfoTipImage = ImageListAuto.Images(9)
+            SyntaxBoxControl1.InfoTipPosition = New TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
         ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*Shared*" Then
             ' Three sentences across two breaks; like the Shadows branch above, it sets text,
-            ' visibility, count and image but leaves the position unchanged.
+            ' visibility, count, image and position.
             SyntaxBoxControl1.InfoTipText = "The <b>Shared</b> keyword is used in <b>Dim/Event/Fuction/Property/Sub</b> Statements.<br>" & ControlChars.NewLine & _
             "The <b>Shared</b> keyword indicates that one or more declared programming elements are shared.<br>" & ControlChars.NewLine & _
             "Shared elements are not associated with a specific instance of a class or structure."
             SyntaxBoxControl1.InfoTipVisible = True
             SyntaxBoxControl1.InfoTipCount = 1
             SyntaxBoxControl1.InfoTipImage = ImageListAuto.Images(9)
+            SyntaxBoxControl1.InfoTipPosition = New TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
         ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*Static*" Then
-            ' Three sentences on variables that outlive their procedure; the tip keeps its
-            ' previous position.
+            ' Three sentences on variables that outlive their procedure; the tip is placed at the
+            ' caret.
             SyntaxBoxControl1.InfoTipText = "The <b>Static</b> keyword is used in a <b>Dim</b> Statement.<br>" & ControlChars.NewLine & _
             "The <b>Static</b> keyword indicates that one or more declared variables are static.<br>" & ControlChars.NewLine & _
             "Static variables remain in existence and retain their latest values after termination of the procedure in which they are declared."
             SyntaxBoxControl1.InfoTipVisible = True
             SyntaxBoxControl1.InfoTipCount = 1
             SyntaxBoxControl1.InfoTipImage = ImageListAuto.Images(9)
+            SyntaxBoxControl1.InfoTipPosition = New TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
         ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*Step*" Then
-            ' Heading plus one sentence on the loop increment; position is not updated in this
-            ' branch.
+            ' Heading plus one sentence on the loop increment; the tip is placed at the caret.
             SyntaxBoxControl1.InfoTipText = "The <b>Step</b> keyword is used in <b>For...Next</b> Statements.<br>" & ControlChars.NewLine & _
             "The <b>Step</b> keyword specifies an increment value for a loop counter."
             SyntaxBoxControl1.InfoTipVisible = True
             SyntaxBoxControl1.InfoTipCount = 1
             SyntaxBoxControl1.InfoTipImage = ImageListAuto.Images(9)
+            SyntaxBoxControl1.InfoTipPosition = New TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
         ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*Then*" Then
             ' The heading reads Statements/Directives, covering both If blocks and conditional
             ' compilation; one sentence follows.
@@ -550,21 +553,23 @@ Partial Public Class EditDocument
             SyntaxBoxControl1.InfoTipVisible = True
             SyntaxBoxControl1.InfoTipCount = 1
             SyntaxBoxControl1.InfoTipImage = ImageListAuto.Images(9)
-        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*To*" Then
-            ' A two-letter pattern again, accepting 'to' anywhere in the selection; one sentence
-            ' covers both loop bounds and Case ranges.
+            SyntaxBoxControl1.InfoTipPosition = New TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
+        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*To*" AndAlso Not (SyntaxBoxControl1.Selection.Text.ToString Like "*vbDefaultButton*") Then
+            ' A two-letter pattern again, accepting 'to' anywhere in the selection outside a
+            ' default-button constant; one sentence covers both loop bounds and Case ranges.
             SyntaxBoxControl1.InfoTipText = "The <b>To</b> keyword is used in <b>For..Next/Select..Case</b> Statements.<br>" & ControlChars.NewLine & _
             "The <b>To</b> keyword separates the beginning and ending values of a loop counter or of a value match range."
             SyntaxBoxControl1.InfoTipVisible = True
             SyntaxBoxControl1.InfoTipCount = 1
             SyntaxBoxControl1.InfoTipImage = ImageListAuto.Images(9)
-        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*True*" Then
-            ' One sentence, mirroring the False tip in shape: no heading, no break and no position
-            ' update.
+            SyntaxBoxControl1.InfoTipPosition = New TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
+        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*True*" AndAlso Not (SyntaxBoxControl1.Selection.Text.ToString Like "*vbTrue*") Then
+            ' One sentence, mirroring the False tip in shape: no heading and no break.
             SyntaxBoxControl1.InfoTipText = "The <b>True</b> keyword represents a Boolean value that passes a conditional test."
             SyntaxBoxControl1.InfoTipVisible = True
             SyntaxBoxControl1.InfoTipCount = 1
             SyntaxBoxControl1.InfoTipImage = ImageListAuto.Images(9)
+            SyntaxBoxControl1.InfoTipPosition = New TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
         ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*TypeOf*" Then
             ' The heading names If...Then...Else in bold; the sentence describes the clause that
             ' tests an object's type.
@@ -573,6 +578,7 @@ Partial Public Class EditDocument
             SyntaxBoxControl1.InfoTipVisible = True
             SyntaxBoxControl1.InfoTipCount = 1
             SyntaxBoxControl1.InfoTipImage = ImageListAuto.Images(9)
+            SyntaxBoxControl1.InfoTipPosition = New TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
         ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*Unicode*" Then
             ' Worded in parallel with the Ansi tip for the same Declare modifier position; heading
             ' and one sentence.
@@ -581,6 +587,7 @@ Partial Public Class EditDocument
             SyntaxBoxControl1.InfoTipVisible = True
             SyntaxBoxControl1.InfoTipCount = 1
             SyntaxBoxControl1.InfoTipImage = ImageListAuto.Images(9)
+            SyntaxBoxControl1.InfoTipPosition = New TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
         ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*Until*" Then
             ' Heading plus one sentence; the While tip below uses the same Do...Loop heading.
             SyntaxBoxControl1.InfoTipText = "The <b>Until</b> keyword is used in <b>Do...Loop</b> Statements.<br>" & ControlChars.NewLine & _
@@ -588,6 +595,7 @@ Partial Public Class EditDocument
             SyntaxBoxControl1.InfoTipVisible = True
             SyntaxBoxControl1.InfoTipCount = 1
             SyntaxBoxControl1.InfoTipImage = ImageListAuto.Images(9)
+            SyntaxBoxControl1.InfoTipPosition = New TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
         ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*When*" Then
             ' Names Try...Catch...Finally in bold; one sentence describes the extra condition on a
             ' Catch.
@@ -596,6 +604,7 @@ Partial Public Class EditDocument
             SyntaxBoxControl1.InfoTipVisible = True
             SyntaxBoxControl1.InfoTipCount = 1
             SyntaxBoxControl1.InfoTipImage = ImageListAuto.Images(9)
+            SyntaxBoxControl1.InfoTipPosition = New TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
         ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*While*" Then
             ' Three sentences; the last distinguishes the Do-loop keyword from the While...End
             ' While block, whose name sits inside a bold run.
@@ -605,6 +614,7 @@ Partial Public Class EditDocument
             SyntaxBoxControl1.InfoTipVisible = True
             SyntaxBoxControl1.InfoTipCount = 1
             SyntaxBoxControl1.InfoTipImage = ImageListAuto.Images(9)
+            SyntaxBoxControl1.InfoTipPosition = New TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
         ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*WithEvents*" Then
             ' The heading names the Dim statement; one sentence on variables that refer to
             ' event-raising instances.
@@ -613,6 +623,7 @@ Partial Public Class EditDocument
             SyntaxBoxControl1.InfoTipVisible = True
             SyntaxBoxControl1.InfoTipCount = 1
             SyntaxBoxControl1.InfoTipImage = ImageListAuto.Images(9)
+            SyntaxBoxControl1.InfoTipPosition = New TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
         ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "WriteOnly" Then
             ' This pattern has no asterisks, so it matches only when the whole selection is
             ' 'WriteOnly' in any letter case; a longer selection such as 'WriteOnly Property P'
@@ -622,10 +633,11 @@ Partial Public Class EditDocument
             SyntaxBoxControl1.InfoTipVisible = True
             SyntaxBoxControl1.InfoTipCount = 1
             SyntaxBoxControl1.InfoTipImage = ImageListAuto.Images(9)
+            SyntaxBoxControl1.InfoTipPosition = New TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
         ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*vbBinaryCompare*" Then
             ' Constant tips begin here: a bold name, the value written as 'Value = n' inside the
-            ' literal, a break, then the meaning. The caret position is assigned again from this
-            ' branch on.
+            ' literal, a break, then the meaning. The caret position is assigned as in the keyword
+            ' branches.
             SyntaxBoxControl1.InfoTipText = "<b>vbBinaryCompare</b>  Value = 0 <br>" & ControlChars.NewLine & _
             "Performs a binary comparison."
             SyntaxBoxControl1.InfoTipVisible = True
@@ -931,7 +943,7 @@ Partial Public Class EditDocument
             SyntaxBoxControl1.InfoTipCount = 1
             SyntaxBoxControl1.InfoTipImage = ImageListAuto.Images(9)
             SyntaxBoxControl1.InfoTipPosition = New TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
-        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*vbCr*" Then
+        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*vbCr*" AndAlso Not (SyntaxBoxControl1.Selection.Text.ToString Like "*vbCrLf*") Then
             ' The value text shows the Chr(13) expression inside brackets rather than the
             ' character itself, so the tip carries no raw control character.
             SyntaxBoxControl1.InfoTipText = "<b>vbCr</b>  Value [Chr(13)] <br>" & ControlChars.NewLine & _
