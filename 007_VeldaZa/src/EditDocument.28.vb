@@ -22,7 +22,7 @@ Partial Public Class EditDocument
     ''' <summary>
     ''' Picks a tooltip for the scripting keyword or macro found in the editor's current selection,
     ''' then shows it at the caret. The selection text is tested against one Like pattern per
-    ''' keyword in a single If/ElseIf chain. Because Option Compare Text is on, each test is a
+    ''' keyword, plus a few exclusions, in a single If/ElseIf chain. Because Option Compare Text is on, each test is a
     ''' case-insensitive substring check, and the first pattern that matches wins. The chosen branch
     ''' writes the tip text, makes the tip visible with a count of one, assigns image 12 of
     ''' ImageListAuto and anchors the tip at the caret. The function never assigns a return value,
@@ -95,7 +95,7 @@ Partial Public Class EditDocument
             SyntaxBoxControl1.infoTipCount = 1
             SyntaxBoxControl1.infotipimage = Me.ImageListAuto.Images(12)
             SyntaxBoxControl1.infoTipPosition = New Compona.SourceCode.TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
-        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*Address*" Then
+        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*Address*" AndAlso Not (SyntaxBoxControl1.Selection.Text.ToString Like "*IPAddress*") Then
             ' The @ appears only in the displayed text; the pattern has none. So Address, @Address
             ' and @ADDRESS all match, as long as no earlier pattern already did.
             SyntaxBoxControl1.InfoTipText = "<b>@Address(character)</b> Address of the network adapter"
@@ -103,19 +103,19 @@ Partial Public Class EditDocument
             SyntaxBoxControl1.infoTipCount = 1
             SyntaxBoxControl1.infotipimage = Me.ImageListAuto.Images(12)
             SyntaxBoxControl1.infoTipPosition = New Compona.SourceCode.TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
-        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*ASC*" Then
+        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*ASC*" AndAlso Not (SyntaxBoxControl1.Selection.Text.ToString Like "*SETASCII*") Then
             ' With only three letters, this pattern also fires on any longer word that contains
-            ' asc and reaches this test. A selection of Asc("A") is the plain case that lands
+            ' asc, other than SetASCII, and reaches this test. A selection of Asc("A") is the plain case that lands
             ' here.
             SyntaxBoxControl1.InfoTipText = "<b>Asc(character)</b> Returns the ASCII code of the character specified"
             SyntaxBoxControl1.infotipvisible = True
             SyntaxBoxControl1.infoTipCount = 1
             SyntaxBoxControl1.infotipimage = Me.ImageListAuto.Images(12)
             SyntaxBoxControl1.infoTipPosition = New Compona.SourceCode.TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
-        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*At*" Then
+        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*At*" AndAlso Not (SyntaxBoxControl1.Selection.Text.ToString Like "*Date*" OrElse SyntaxBoxControl1.Selection.Text.ToString Like "*GetFileAttr*" OrElse SyntaxBoxControl1.Selection.Text.ToString Like "*SetFileAttr*" OrElse SyntaxBoxControl1.Selection.Text.ToString Like "*FormatNumber*" OrElse SyntaxBoxControl1.Selection.Text.ToString Like "*SetSystemState*") Then
             ' Two letters make this one of the broadest tests in the chain. Any selection
             ' containing at in any case, such as At(5, 10), stops here. A keyword below this
-            ' branch is reached only by selections that do not contain those two letters.
+            ' branch that contains those two letters is reached only if the condition excludes it.
             SyntaxBoxControl1.InfoTipText = "<b>At(row, column)</b> Places the cursor in the position indicated"
             SyntaxBoxControl1.infotipvisible = True
             SyntaxBoxControl1.infoTipCount = 1
@@ -149,7 +149,7 @@ Partial Public Class EditDocument
         ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*BREAK*" Then
             ' A selection such as BREAK ON contains none of the earlier patterns, so it lands here
             ' on the break test.
-            SyntaxBoxControl1.InfoTipText = "<b>BREAK <ON | OFF></b> Changes the character mode to large characters"
+            SyntaxBoxControl1.InfoTipText = "<b>BREAK <ON | OFF></b> Enables or disables the ability to interrupt the script with Ctrl+C and Ctrl+Break"
             SyntaxBoxControl1.infotipvisible = True
             SyntaxBoxControl1.infoTipCount = 1
             SyntaxBoxControl1.infotipimage = Me.ImageListAuto.Images(12)
@@ -190,7 +190,7 @@ Partial Public Class EditDocument
         ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*CD*" Then
             ' Only two letters are needed here, so any selection containing cd that got past the
             ' tests above stops at this branch. CD "C:\Temp" is one such selection.
-            SyntaxBoxControl1.InfoTipText = "<b>CD ""directory""</b> Changes the character mode to large characters"
+            SyntaxBoxControl1.InfoTipText = "<b>CD ""directory""</b> Changes the current working directory"
             SyntaxBoxControl1.infotipvisible = True
             SyntaxBoxControl1.infoTipCount = 1
             SyntaxBoxControl1.infotipimage = Me.ImageListAuto.Images(12)
@@ -322,7 +322,7 @@ Partial Public Class EditDocument
             SyntaxBoxControl1.infoTipCount = 1
             SyntaxBoxControl1.infotipimage = Me.ImageListAuto.Images(12)
             SyntaxBoxControl1.infoTipPosition = New Compona.SourceCode.TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
-        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*Day*" Then
+        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*Day*" AndAlso Not (SyntaxBoxControl1.Selection.Text.ToString Like "*DayNo*") Then
             SyntaxBoxControl1.InfoTipText = "<b>@Day</b> Day of the week (Monday, Tuesday, etc...)"
             SyntaxBoxControl1.infotipvisible = True
             SyntaxBoxControl1.infoTipCount = 1
@@ -394,7 +394,7 @@ Partial Public Class EditDocument
             SyntaxBoxControl1.infoTipCount = 1
             SyntaxBoxControl1.infotipimage = Me.ImageListAuto.Images(12)
             SyntaxBoxControl1.infoTipPosition = New Compona.SourceCode.TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
-        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*DIM*" Then
+        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*DIM*" AndAlso Not (SyntaxBoxControl1.Selection.Text.ToString Like "*ReDim*") Then
             ' Dim $a, $b contains none of the earlier patterns and matches here. The bracketed
             ' part of the syntax marks the extra variable names as optional.
             SyntaxBoxControl1.InfoTipText = "<b>Dim ""variable1"" [<,>""variableX""]</b> Declare one or more local variables"
@@ -402,7 +402,7 @@ Partial Public Class EditDocument
             SyntaxBoxControl1.infoTipCount = 1
             SyntaxBoxControl1.infotipimage = Me.ImageListAuto.Images(12)
             SyntaxBoxControl1.infoTipPosition = New Compona.SourceCode.TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
-        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*Dir*" Then
+        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*Dir*" AndAlso Not (SyntaxBoxControl1.Selection.Text.ToString Like "*HomeDir*" OrElse SyntaxBoxControl1.Selection.Text.ToString Like "*ScriptDir*" OrElse SyntaxBoxControl1.Selection.Text.ToString Like "*StartDir*" OrElse SyntaxBoxControl1.Selection.Text.ToString Like "*REDIRECTOUTPUT*") Then
             ' In the description, four quote characters inside the VB literal yield two printed
             ' quotes, so the tip shows ("") for the empty-string argument. A selection of
             ' Dir("C:\*.*") lands here.
@@ -419,7 +419,7 @@ Partial Public Class EditDocument
             SyntaxBoxControl1.infoTipCount = 1
             SyntaxBoxControl1.infotipimage = Me.ImageListAuto.Images(12)
             SyntaxBoxControl1.infoTipPosition = New Compona.SourceCode.TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
-        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*Domain*" Then
+        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*Domain*" AndAlso Not (SyntaxBoxControl1.Selection.Text.ToString Like "*LDomain*") Then
             ' @Domain reaches here. domain does not contain dim, because the o breaks it, so the
             ' DIM test above lets it pass.
             SyntaxBoxControl1.InfoTipText = "<b>@Domain</b> Domain or workgroup the computer belongs to"
@@ -483,7 +483,7 @@ Partial Public Class EditDocument
             SyntaxBoxControl1.infoTipCount = 1
             SyntaxBoxControl1.infotipimage = Me.ImageListAuto.Images(12)
             SyntaxBoxControl1.infoTipPosition = New Compona.SourceCode.TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
-        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*Exist*" Then
+        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*Exist*" AndAlso Not (SyntaxBoxControl1.Selection.Text.ToString Like "*KeyExist*") Then
             ' Exist is tested just before EXIT. exist does not contain exit, nor the reverse, so
             ' swapping these two tests would change nothing for either word.
             SyntaxBoxControl1.InfoTipText = "<b>Exist (""file name"")</b> Checks for the existence of one or more files"
@@ -502,7 +502,7 @@ Partial Public Class EditDocument
         ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*ExpandEnvironmentVars*" Then
             ' ExpandEnvironmentVars holds none of the earlier patterns, so a selection of it
             ' reaches this branch.
-            SyntaxBoxControl1.InfoTipText = "<b>ExpandEnvironmentVars (""string"")</b> Changes the character mode to large characters"
+            SyntaxBoxControl1.InfoTipText = "<b>ExpandEnvironmentVars (""string"")</b> Expands any environment variables in a string and returns the resulting string"
             SyntaxBoxControl1.infotipvisible = True
             SyntaxBoxControl1.infoTipCount = 1
             SyntaxBoxControl1.infotipimage = Me.ImageListAuto.Images(12)
@@ -524,7 +524,7 @@ Partial Public Class EditDocument
             SyntaxBoxControl1.infotipimage = Me.ImageListAuto.Images(12)
             SyntaxBoxControl1.infoTipPosition = New Compona.SourceCode.TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
         ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*FormatNumber*" Then
-            SyntaxBoxControl1.InfoTipText = "<b>FormatNumber(expression, decimalplaces, leadingdigit, parentheses, group)</b> Changes the character mode to large characters"
+            SyntaxBoxControl1.InfoTipText = "<b>FormatNumber(expression, decimalplaces, leadingdigit, parentheses, group)</b> Returns an expression formatted as a number"
             SyntaxBoxControl1.infotipvisible = True
             SyntaxBoxControl1.infoTipCount = 1
             SyntaxBoxControl1.infotipimage = Me.ImageListAuto.Images(12)
@@ -615,9 +615,9 @@ Partial Public Class EditDocument
             SyntaxBoxControl1.infoTipCount = 1
             SyntaxBoxControl1.infotipimage = Me.ImageListAuto.Images(12)
             SyntaxBoxControl1.infoTipPosition = New Compona.SourceCode.TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
-        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*GO*" Then
-            ' Two letters suffice, so any selection with go that got past the earlier tests stops
-            ' here, for example Go C:. The description itself nests a second bold GO.
+        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*GO*" AndAlso Not (SyntaxBoxControl1.Selection.Text.ToString Like "*GOSUB*" OrElse SyntaxBoxControl1.Selection.Text.ToString Like "*GOTO*" OrElse SyntaxBoxControl1.Selection.Text.ToString Like "*LogOff*" OrElse SyntaxBoxControl1.Selection.Text.ToString Like "*LogonMode*") Then
+            ' Two letters suffice, so any selection with go that got past the earlier tests and the
+            ' exclusions in the condition stops here, for example Go C:. The description itself nests a second bold GO.
             SyntaxBoxControl1.InfoTipText = "<b>Go <i>drive</i></b> Changes the current drive. Use <b>GO</b> if you want to specify a variable as the drive to change to."
             SyntaxBoxControl1.infotipvisible = True
             SyntaxBoxControl1.infoTipCount = 1
@@ -635,8 +635,8 @@ Partial Public Class EditDocument
             SyntaxBoxControl1.infoTipCount = 1
             SyntaxBoxControl1.infotipimage = Me.ImageListAuto.Images(12)
             SyntaxBoxControl1.infoTipPosition = New Compona.SourceCode.TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
-        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*HomeDir*" Then
-            ' Reached only by selections that contain homedir and none of the earlier patterns.
+        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*HomeDir*" AndAlso Not (SyntaxBoxControl1.Selection.Text.ToString Like "*LongHomeDir*") Then
+            ' Reached only by selections that contain homedir, but not longhomedir, and none of the earlier patterns.
             SyntaxBoxControl1.InfoTipText = "<b>@HomeDir</b> Short name of the directory part of home directory"
             SyntaxBoxControl1.infotipvisible = True
             SyntaxBoxControl1.infoTipCount = 1
@@ -680,10 +680,10 @@ Partial Public Class EditDocument
             SyntaxBoxControl1.infoTipCount = 1
             SyntaxBoxControl1.infotipimage = Me.ImageListAuto.Images(12)
             SyntaxBoxControl1.infoTipPosition = New Compona.SourceCode.TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
-        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*Int*" Then
+        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*Int*" AndAlso Not (SyntaxBoxControl1.Selection.Text.ToString Like "*SetDefaultPrinter*") Then
             ' Tracing Int(4.7): the CInt test and every other earlier test fail, and this one
             ' succeeds. Since int occurs inside many longer words, a keyword containing it that
-            ' sits below this branch is reached only by selections without those letters.
+            ' sits below this branch is reached only by selections without those letters, unless the condition excludes it.
             SyntaxBoxControl1.InfoTipText = "<b>Int(expression)</b> Removes the fractional part of a number and returns the resulting integer value"
             SyntaxBoxControl1.infotipvisible = True
             SyntaxBoxControl1.infoTipCount = 1
@@ -697,7 +697,7 @@ Partial Public Class EditDocument
             SyntaxBoxControl1.infoTipCount = 1
             SyntaxBoxControl1.infotipimage = Me.ImageListAuto.Images(12)
             SyntaxBoxControl1.infoTipPosition = New Compona.SourceCode.TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
-        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*IPAddressX *" Then
+        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*IPAddress*" Then
             SyntaxBoxControl1.InfoTipText = "<b>@IPAddressX</b> TCP/IP address (possible values for x are 0 - 3). Addresses are padded so that the resulting string always consists of four sets of three characters separated by periods (a total of 15 characters)."
             SyntaxBoxControl1.infotipvisible = True
             SyntaxBoxControl1.infoTipCount = 1
@@ -873,9 +873,9 @@ Partial Public Class EditDocument
             SyntaxBoxControl1.infoTipCount = 1
             SyntaxBoxControl1.infotipimage = Me.ImageListAuto.Images(12)
             SyntaxBoxControl1.infoTipPosition = New Compona.SourceCode.TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
-        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*MD*" Then
+        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*MD*" AndAlso Not (SyntaxBoxControl1.Selection.Text.ToString Like "*MDayNo*") Then
             ' Two letters suffice, so any selection with md that got past the earlier tests stops
-            ' here, for example MD "C:\Logs".
+            ' here, for example MD "C:\Logs"; @MDayNo is excluded by the condition.
             SyntaxBoxControl1.InfoTipText = "<b>MD ""<i>directory</i>""</b> Creates a new directory / directory structure"
             SyntaxBoxControl1.infotipvisible = True
             SyntaxBoxControl1.infoTipCount = 1
@@ -1077,9 +1077,9 @@ Partial Public Class EditDocument
             SyntaxBoxControl1.infoTipCount = 1
             SyntaxBoxControl1.infotipimage = Me.ImageListAuto.Images(12)
             SyntaxBoxControl1.infoTipPosition = New Compona.SourceCode.TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
-        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*RND*" Then
+        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*RND*" AndAlso Not (SyntaxBoxControl1.Selection.Text.ToString Like "*SRnd*") Then
             ' Three letters suffice, so Rnd(10) and any later word containing rnd that got past
-            ' the earlier tests stop here.
+            ' the earlier tests stop here, except SRnd, which the condition excludes.
             SyntaxBoxControl1.InfoTipText = "<b>Rnd(Range)</b> Returns a pseudo random number"
             SyntaxBoxControl1.infotipvisible = True
             SyntaxBoxControl1.infoTipCount = 1
@@ -1376,7 +1376,7 @@ Partial Public Class EditDocument
         ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*TRIM*" Then
             ' Any selection containing trim but neither ltrim nor rtrim, such as Trim($s), arrives
             ' here after those two earlier tests fail.
-            SyntaxBoxControl1.InfoTipText = "<b>Trim(""string"")</b> Day of the month (1-31)"
+            SyntaxBoxControl1.InfoTipText = "<b>Trim(""string"")</b> Strips leading and trailing spaces from an input string and returns the result"
             SyntaxBoxControl1.infotipvisible = True
             SyntaxBoxControl1.infoTipCount = 1
             SyntaxBoxControl1.infotipimage = Me.ImageListAuto.Images(12)
@@ -1402,7 +1402,7 @@ Partial Public Class EditDocument
             SyntaxBoxControl1.infoTipCount = 1
             SyntaxBoxControl1.infotipimage = Me.ImageListAuto.Images(12)
             SyntaxBoxControl1.infoTipPosition = New Compona.SourceCode.TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
-        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*USERID*" Then
+        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*USERID*" AndAlso Not (SyntaxBoxControl1.Selection.Text.ToString Like "*WUserID*") Then
             ' UserID must come before USE, since userid contains use. Tracing @UserID, this test
             ' succeeds first.
             SyntaxBoxControl1.InfoTipText = "<b>@USERID</b> Current user's Windows NT user ID"
@@ -1418,7 +1418,7 @@ Partial Public Class EditDocument
             SyntaxBoxControl1.infoTipCount = 1
             SyntaxBoxControl1.infotipimage = Me.ImageListAuto.Images(12)
             SyntaxBoxControl1.infoTipPosition = New Compona.SourceCode.TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
-        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*USE*" Then
+        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*USE*" AndAlso Not (SyntaxBoxControl1.Selection.Text.ToString Like "*WUserID*") Then
             ' Any selection containing use but neither userid nor userlang, such as Use H:
             ' "\\srv\home", lands here.
             SyntaxBoxControl1.InfoTipText = "<b>Use [""device""] <""resource""&gt;</b> [/USER:user] [/PASSWORD:password] [/PERSISTENT]</b> Enables you to list the current connections. Also enables you to connect a device, such as a drive or a printer, to a network resource; or to disconnect a device from a network resource."
@@ -1426,9 +1426,9 @@ Partial Public Class EditDocument
             SyntaxBoxControl1.infoTipCount = 1
             SyntaxBoxControl1.infotipimage = Me.ImageListAuto.Images(12)
             SyntaxBoxControl1.infoTipPosition = New Compona.SourceCode.TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
-        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*VAL*" Then
+        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*VAL*" AndAlso Not (SyntaxBoxControl1.Selection.Text.ToString Like "*WriteValue*") Then
             ' Any selection with val that got past the DelValue, EnumValue and ReadValue tests
-            ' above, such as Val("12"), lands here.
+            ' above, such as Val("12"), lands here; WriteValue is excluded by the condition.
             SyntaxBoxControl1.InfoTipText = "<b>Val(""string"")</b> Returns the numeric value of a string"
             SyntaxBoxControl1.infotipvisible = True
             SyntaxBoxControl1.infoTipCount = 1

@@ -213,7 +213,7 @@ Public Class EditingTests
     Public Sub DefineKeywordAndHoverShowTheHelpOfTheSelectedKeyword()
         Dim ed As Compona.Windows.Forms.SyntaxBoxControl = Editor()
         ChooseSyntax("KiXtart", False)
-        ed.SelectedText = "AddKey(""x"") Abs(1)"
+        ed.SelectedText = "AddKey(""x"") Abs(1) ReDim"
         ed.Select(0, 6)
         Member(form.ActiveMdiChild, "MenuItem38").PerformClick()
         Assert.True(ed.InfoTipVisible)
@@ -221,6 +221,9 @@ Public Class EditingTests
         ed.Select(ed.Text.IndexOf("Abs"), 3)
         Raise(ed, "OnMouseHover", EventArgs.Empty)
         Assert.Contains("Abs(expression)", ed.InfoTipText)
+        ed.Select(ed.Text.IndexOf("ReDim"), 5)
+        Raise(ed, "OnMouseHover", EventArgs.Empty)
+        Assert.Contains("ReDim [PRESERVE]", ed.InfoTipText)
     End Sub
 
     <Fact>
