@@ -79,7 +79,7 @@ Partial Public Class EditDocument
             Me.SyntaxBoxControl1.InfoTipImage = ImageListAuto.Images(13)
             Me.SyntaxBoxControl1.InfoTipPosition = New Compona.SourceCode.TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
 
-        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*byte*" Then
+        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*byte*" AndAlso Not (SyntaxBoxControl1.Selection.Text.ToString Like "*sbyte*") Then
             ' ByteArray or bytes reach this branch. It is tested early in the chain, before every
             ' later keyword whose pattern contains the letters byte.
             Me.SyntaxBoxControl1.InfoTipText = "The <b>byte</b> keyword denotes an integral type that stores values as <br>size:<b> Unsigned 8-bit integer</b> and<br>range:<b> 0-255.</b> <br><font color=red><b>System.Byte</b></font>"
@@ -116,7 +116,7 @@ Partial Public Class EditDocument
             Me.SyntaxBoxControl1.InfoTipImage = ImageListAuto.Images(13)
             Me.SyntaxBoxControl1.InfoTipPosition = New Compona.SourceCode.TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
 
-        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*checked*" Then
+        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*checked*" AndAlso Not (SyntaxBoxControl1.Selection.Text.ToString Like "*unchecked*") Then
             ' The text shows two forms, a checked block and a parenthesized checked expression. A
             ' selection such as checkedListBox lands here, even though it also contains is, which
             ' is tested later.
@@ -339,10 +339,10 @@ Partial Public Class EditDocument
             Me.SyntaxBoxControl1.InfoTipImage = ImageListAuto.Images(13)
             Me.SyntaxBoxControl1.InfoTipPosition = New Compona.SourceCode.TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
 
-        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*is*" Then
+        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*is*" AndAlso Not (SyntaxBoxControl1.Selection.Text.ToString Like "*this*") Then
             ' Matches the letters is anywhere, so list, IsEmpty, Visible, IsNull and IsTrue all
-            ' show this tip. Keywords tested later that contain is can only be reached by
-            ' selections that don't contain it.
+            ' show this tip. Apart from the this keyword, which the condition excludes, keywords
+            ' tested later that contain is can only be reached by selections that don't contain it.
             Me.SyntaxBoxControl1.InfoTipText = "<b><i>expression</i> is <i>type</i></b><br><hr>The <b>is</b> operator is used to check whether the run-time type of an object is compatible with a given type."
             Me.SyntaxBoxControl1.InfoTipVisible = True
             Me.SyntaxBoxControl1.InfoTipCount = 1
@@ -502,7 +502,7 @@ Partial Public Class EditDocument
 
         ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*return*" Then
             ' Return and ReturnValue land here. return new Foo() stops earlier at the new branch.
-            Me.SyntaxBoxControl1.InfoTipText = "<b>return <i>[expression];</i></b> <br><hr>The <b>return</b> method parameter keyword on a method parameter causes a method to refer to the same variable that was passed into the method."
+            Me.SyntaxBoxControl1.InfoTipText = "<b>return <i>[expression];</i></b> <br><hr>The <b>return</b> statement terminates execution of the method in which it appears and returns control to the calling method. <br>It can also return the value of the optional <i>expression</i>."
             Me.SyntaxBoxControl1.InfoTipVisible = True
             Me.SyntaxBoxControl1.InfoTipCount = 1
 
@@ -675,7 +675,7 @@ Partial Public Class EditDocument
             ' comparison ignores case.
             Me.SyntaxBoxControl1.InfoTipText = "The <b>ushort</b> keyword denotes an integral data type that stores values according to the <br>size:<b> Unsigned 16-bit integer</b> and range:<b> 0 to 65,535.</b> <br><b><font color=red>System.UInt16</b></font>"
             Me.SyntaxBoxControl1.InfoTipVisible = True
-            Me.SyntaxBoxControl1.InfoTipCount = 2
+            Me.SyntaxBoxControl1.InfoTipCount = 1
             Me.SyntaxBoxControl1.InfoTipImage = ImageListAuto.Images(13)
             Me.SyntaxBoxControl1.InfoTipPosition = New Compona.SourceCode.TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
 
