@@ -386,7 +386,6 @@ Partial Public Class EditDocument
         SyntaxBoxControl1.AutoListAdd("_properties", 8)
         SyntaxBoxControl1.AutoListAdd("_properties_by_list", 8)
         SyntaxBoxControl1.AutoListAdd("_properties_by_regexp", 8)
-        SyntaxBoxControl1.AutoListAdd("_info", 8)
         SyntaxBoxControl1.AutoListEndLoad()
 
         SyntaxBoxControl1.AutoListPosition = New TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
@@ -410,7 +409,7 @@ Partial Public Class EditDocument
         SyntaxBoxControl1.AutoListBeginLoad()
         SyntaxBoxControl1.AutoListAdd("_child_terminate", 8)
         SyntaxBoxControl1.AutoListAdd("_lookup_uri", 8)
-        SyntaxBoxControl1.AutoListAdd(".apache_note", 8)
+        SyntaxBoxControl1.AutoListAdd("_note", 8)
         SyntaxBoxControl1.AutoListAdd("_request_headers", 8)
         SyntaxBoxControl1.AutoListAdd("_response_headers", 8)
         SyntaxBoxControl1.AutoListAdd("_setenv", 8)
