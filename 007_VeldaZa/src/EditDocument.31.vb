@@ -98,10 +98,10 @@ Partial Public Class EditDocument
             SyntaxBoxControl1.InfoTipPosition = New Compona.SourceCode.TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
 
 
-        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*align*" Then
+        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*align*" AndAlso Not (SyntaxBoxControl1.Selection.Text.ToString Like "*__alignof*") Then
 
-            ' Any selection containing align reaches this branch, including __declspec(align(16))
-            ' int x. That text also contains __declspec, but the align test comes much earlier in
+            ' Any selection containing align but not __alignof reaches this branch, including
+            ' __declspec(align(16)) int x. That text also contains __declspec, but the align test comes much earlier in
             ' the chain, so the align tip wins over the general __declspec tip. The hash sign in
             ' this tip is only string content and plays no part in any Like pattern.
             SyntaxBoxControl1.InfoTipText = "<b>__declspec(align(#))<i> declarator</i></b><br><hr>" & _
@@ -355,7 +355,7 @@ Partial Public Class EditDocument
             SyntaxBoxControl1.InfoTipPosition = New Compona.SourceCode.TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
 
 
-        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*class*" Then
+        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*class*" AndAlso Not (SyntaxBoxControl1.Selection.Text.ToString Like "*coclass*") Then
 
             ' A selection such as class Widget : public Base stops here, before the later public
             ' test, because class is tested first. The tag, base-list and member-list forms are
@@ -772,8 +772,8 @@ Partial Public Class EditDocument
             "The <b>inline</b> and <b>__inline</b> specifiers instruct the compiler to insert a copy of the function body into each place the function is called. " & _
             "<br>The insertion (called ""inline expansion"" or ""inlining"") occurs only if the compiler's cost/benefit analysis show it to be profitable. " & _
             "<br>Inline expansion alleviates the function-call overhead at the potential cost of larger code size." & _
-            "<br><br>The <b>__forceinline</b> loop executes statement and loop-expression repeatedly until cond-expression becomes false. " & _
-            "<br>Use the for statement to construct loops that must execute a specified number of times."
+            "<br><br>The <b>__forceinline</b> keyword overrides the compiler's cost/benefit analysis " & _
+            "<br>and relies on the judgment of the programmer instead."
 
             SyntaxBoxControl1.InfoTipVisible = True
             SyntaxBoxControl1.InfoTipCount = 1
@@ -842,7 +842,7 @@ Partial Public Class EditDocument
             SyntaxBoxControl1.InfoTipImage = ImageListAuto.Images(14)
             SyntaxBoxControl1.InfoTipPosition = New Compona.SourceCode.TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
 
-        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*inline*" Then
+        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*inline*" AndAlso Not (SyntaxBoxControl1.Selection.Text.ToString Like "*noinline*") Then
 
 
             ' Reached by inline without the leading underscores, for example inline int square(int
@@ -1125,7 +1125,7 @@ Partial Public Class EditDocument
 
         ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*novtable*" Then
 
-            SyntaxBoxControl1.InfoTipText = "<b><font color=red>nothrow</font></b><br><hr>" & _
+            SyntaxBoxControl1.InfoTipText = "<b><font color=red>novtable</font></b><br><hr>" & _
             "This form of <b>__declspec</b> can be applied to any class declaration, but should only be applied to pure interface classes, " & _
             "<br>that is classes that will never be instantiated on their own. " & _
             "<br>The <b>__declspec</b> stops the compiler from generating code to initialize the vfptr in the constructor(s) and destructor of the class. " & _
@@ -1257,7 +1257,7 @@ Partial Public Class EditDocument
             ' return false; stops at false, and return new T(); stops at new, both of which are
             ' tested before return.
             SyntaxBoxControl1.InfoTipText = "<b><font color=red>return </font><i>[expression]</i></b><br><hr>" & _
-            "The <b>reinterpret_cast</b> statement terminates the execution of a function and returns control to the calling function " & _
+            "The <b>return</b> statement terminates the execution of a function and returns control to the calling function " & _
             "<br>(or, in the case of the main function, transfers control back to the operating system). " & _
             "<br>Execution resumes in the calling function at the point immediately following the call."
 
@@ -1375,9 +1375,9 @@ Partial Public Class EditDocument
             ' A selection such as struct Point { int x, y; }; matches here. A word like
             ' constructor also contains struct, but it stops at the earlier const test.
             SyntaxBoxControl1.InfoTipText = "<b><font color=red>struct </font><i>[tag] { member-list } [declarators];</i><br>or<br><font color=red>[struct] </font><i>tag declarators;</i></b><br><hr>" & _
-            "The <b>__stdcall</b> calling convention is used to call Win32 API functions. <b>The callee cleans the stack, so the compiler makes vararg functions <b>__cdecl</b>. " & _
-            "<br>Functions that use this calling convention require a function prototype. " & _
-            "<br>The following list shows the implementation of this calling convention."
+            "The <b>struct</b> keyword defines a structure type and/or a variable of a structure type. " & _
+            "<br>A structure type is a user-defined composite type composed of members that can have different types. " & _
+            "<br>In C++, a structure is the same as a class except that its members are public by default."
 
             SyntaxBoxControl1.InfoTipVisible = True
             SyntaxBoxControl1.InfoTipCount = 1
@@ -1509,8 +1509,8 @@ Partial Public Class EditDocument
             ' __try contains try, so it sits before the plain try test. A selection such as __try
             ' { ... } stops here.
             SyntaxBoxControl1.InfoTipText = "<b><font color=red>__try </font></b><br><hr>" & _
-            "This keyword is one of the two values for a variable of type <b>bool</b> or a conditional expression " & _
-            "<br>(a conditional expression is now a <b>true</b> boolean expression). If i is of type bool, then the statement i=true; assigns true to i."
+            "The <b>__try</b> keyword begins the guarded section of a <b>try-except</b> or <b>try-finally</b> statement. " & _
+            "<br>The guarded section is followed by an <b>__except</b> handler or a <b>__finally</b> termination handler."
 
             SyntaxBoxControl1.InfoTipVisible = True
             SyntaxBoxControl1.InfoTipCount = 1
