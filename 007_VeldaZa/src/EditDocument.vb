@@ -352,7 +352,7 @@ Partial Public Class EditDocument
             '
             'ProcessIE
             '
-            Me.ProcessIE.StartInfo.FileName = "Iexplorer.exe"
+            Me.ProcessIE.StartInfo.FileName = "iexplore.exe"
             Me.ProcessIE.SynchronizingObject = Me
             '
             'SyntaxBoxControl1
