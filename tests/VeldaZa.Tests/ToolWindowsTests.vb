@@ -681,12 +681,16 @@ Public Class ToolWindowsTests
             Assert.False(Member(ui.Form, "Label33").Visible)
 
             File.WriteAllText(a, "Hello hello HELLO")
+            Dim ansi As Encoding = Encoding.GetEncoding(1252)
+            Dim c As String = Path.Combine(top, "sub", "c.txt")
+            File.WriteAllBytes(c, ansi.GetBytes("café hello"))
             Member(ui.Form, "chkCase").Checked = True
             Member(ui.Form, "chkSubdirectories").Checked = True
             ui.Answer("Yes", "OK")
             ui.Press(ui.Form, "btnReplace")
             Assert.Equal("Hello bye HELLO", File.ReadAllText(a))
             Assert.Equal("bye", File.ReadAllText(b))
+            Assert.Equal(ansi.GetBytes("café bye"), File.ReadAllBytes(c))
 
             ui.Press(ui.Form, "Push3DButtonClearAll")
             Assert.Equal("||", Member(ui.Form, "buttonEdit2").TextBox.Text & "|" & Member(ui.Form, "txtSearch").Text & "|" & Member(ui.Form, "txtReplace").Text)

@@ -1,5 +1,6 @@
 Imports System
 Imports System.IO
+Imports System.Text
 Imports System.Text.RegularExpressions
 
 Namespace FileWorx
@@ -83,7 +84,8 @@ Namespace FileWorx
         Public Sub ProcessFile(ByVal path As String)
             Dim strFile As String = path
             Try
-                Dim sr As StreamReader = File.OpenText(strFile)
+                Dim enc As Encoding = DetectEncoding(strFile)
+                Dim sr As StreamReader = New StreamReader(strFile, enc, True)
                 Dim input As String = sr.ReadToEnd
                 sr.Close()
                 Dim search As Regex
@@ -100,7 +102,7 @@ Namespace FileWorx
                 ' keep their content. A matched file is overwritten whole.
                 If Regex.IsMatch(input, mstrSearch, options) Then
                     Dim result As String = Regex.Replace(input, mstrSearch, mstrReplace, options)
-                    Dim sw As StreamWriter = New StreamWriter(strFile)
+                    Dim sw As StreamWriter = New StreamWriter(strFile, False, enc)
                     sw.Write(result)
                     sw.Close()
                 End If
@@ -111,6 +113,17 @@ Namespace FileWorx
             End Try
             RaiseEvent UpdateDisplay(strFile)
         End Sub
+
+        Private Shared Function DetectEncoding(ByVal fileName As String) As Encoding
+            Try
+                Using reader As New StreamReader(fileName, New UTF8Encoding(False, True), True)
+                    reader.ReadToEnd()
+                    Return reader.CurrentEncoding
+                End Using
+            Catch ex As DecoderFallbackException
+                Return Encoding.GetEncoding(System.Globalization.CultureInfo.CurrentCulture.TextInfo.ANSICodePage)
+            End Try
+        End Function
 
 
     End Class
