@@ -578,7 +578,7 @@ Partial Class HTML
         'menuItemPrinterDialog
         '
         Me.menuItemPrinterDialog.Index = 2
-        Me.menuItemPrinterDialog.Shortcut = System.Windows.Forms.Shortcut.CtrlShiftT
+        Me.menuItemPrinterDialog.Shortcut = System.Windows.Forms.Shortcut.CtrlShiftV
         Me.menuItemPrinterDialog.Text = "Pre&view Templates"
         '
         'menuItem160
