@@ -74,7 +74,7 @@ Partial Public Class MBox
     ''' Turns the message text into a Visual Basic string expression. Each line becomes a quoted
     ''' literal joined by "&amp; vbCrLf" and a line continuation. Example: "A" vbCrLf "B" splits
     ''' into two pieces and comes back as "A" &amp; vbCrLf _, then a new tab-indented line &amp;
-    ''' "B". The text is inserted between the quotes as it is.
+    ''' "B". The text is inserted between the quotes with each double quote doubled.
     ''' </summary>
     Function QuoteStringForVBCoding(ByVal sString As String) As String
         Dim sText As String, iTotal As Integer, i As Integer, sQuoteString As String
@@ -99,7 +99,7 @@ Partial Public Class MBox
                         ' tab, "& "). The Substring after the loop depends on that length.
                         ' btnCopy_Click trims trailing line breaks before generating, so the last
                         ' piece is a quoted line and has this exact tail.
-                        sQuoteString = sQuoteString & ControlChars.Quote & sArray(i) & ControlChars.Quote & " & vbCrLf _" & vbCrLf & vbTab & "& "
+                        sQuoteString = sQuoteString & ControlChars.Quote & Replace(sArray(i), ControlChars.Quote, ControlChars.Quote & ControlChars.Quote) & ControlChars.Quote & " & vbCrLf _" & vbCrLf & vbTab & "& "
                     End If
                 Next i
                 ' Remove the trailing " & vbCrLf _" line break added after the last line
@@ -107,7 +107,7 @@ Partial Public Class MBox
             Else
                 ' Example: Hello becomes "Hello", wrapped in the ControlChars.Quote character on
                 ' each side.
-                Return ControlChars.Quote & sString & ControlChars.Quote
+                Return ControlChars.Quote & Replace(sString, ControlChars.Quote, ControlChars.Quote & ControlChars.Quote) & ControlChars.Quote
             End If
         Catch
             ' Any exception during splitting or cutting only raises this notice. No string is
@@ -267,8 +267,8 @@ Partial Public Class MBox
 
         ' Form validation here
         If txtMessage.Text = "" Then
-            ' btnCopy_Click checks emptiness before trimming. So a message made only of line
-            ' breaks reaches this point empty and is reported here.
+            ' btnCopy_Click checks emptiness on the trimmed text. So a message made only of line
+            ' breaks is stopped there before reaching this point.
             MessageBox.Show("Must have a message to continue", "Enter Text For Message Box", _
                 MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
             txtMessage.Focus()
@@ -308,7 +308,7 @@ Partial Public Class MBox
         If rdoServiceNotification.Checked = True Then sMsgBoxOption = "MessageBoxOptions.ServiceNotification"
 
         ' Change caption of MessageBox depending on the chosen response
-        If rdoCustomTitle.Checked = True Then sMsgBoxTitle = ControlChars.Quote & txtTitle.Text & ControlChars.Quote
+        If rdoCustomTitle.Checked = True Then sMsgBoxTitle = ControlChars.Quote & Replace(txtTitle.Text, ControlChars.Quote, ControlChars.Quote & ControlChars.Quote) & ControlChars.Quote
         ' Unlike the preview, this writes the Application.ProductName expression into the
         ' generated code, so the caller's program fills in its own name at run time.
         If rdoApplicationName.Checked = True Then sMsgBoxTitle = "Application.ProductName"
@@ -442,8 +442,8 @@ Partial Public Class MBox
     ''' </summary>
     Private Sub btnCopy_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCopy.Click
         ' Form validation here
-        If txtMessage.Text = "" Then
-            ' Stops before any trimming or generation when the message box text is empty.
+        If TrimAllBlankLinesLeftAndRightOfString(txtMessage.Text) = "" Then
+            ' Stops before generation when the message box text is empty or only line breaks.
             MessageBox.Show("Must have a message to continue", "Enter Text For Message Box", _
                 MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
             txtMessage.Focus()
