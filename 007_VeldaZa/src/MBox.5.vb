@@ -253,7 +253,7 @@ Partial Public Class MBox
             End If
             ' retrieve default value for InputBox
             If Len(txtDefaultValue.Text) > 0 Then ' if a default is in, then add it
-                sDefault = """" & txtDefaultValue.Text & """"
+                sDefault = """" & Replace(txtDefaultValue.Text, """", """""") & """"
             Else
                 ' Nothing compares equal to "" in VB string comparison, so the test below treats a
                 ' missing default as empty.
@@ -265,13 +265,13 @@ Partial Public Class MBox
                 ' written. With title "Name", no default, X 100 and Y 200, this gives:
                 ' InputBox(<msg>, "Name", , 100, 200). The empty slot between the commas keeps X
                 ' and Y in their own places.
-                txtCode.Document.Text = sInputBox & sMsg & ", """ & txtInputTitle.Text & """, " & sDefault & ", " & txtXAxis.Text & ", " & txtYAxis.Text & ")"
+                txtCode.Document.Text = sInputBox & sMsg & ", """ & Replace(txtInputTitle.Text, """", """""") & """, " & sDefault & ", " & txtXAxis.Text & ", " & txtYAxis.Text & ")"
             Else
                 ' this logic ensures that the position is ALL either used or not used otherwise will fail
                 If sDefault = "" Then
-                    txtCode.Document.Text = sInputBox & sMsg & ", """ & txtInputTitle.Text & """" & ")"
+                    txtCode.Document.Text = sInputBox & sMsg & ", """ & Replace(txtInputTitle.Text, """", """""") & """" & ")"
                 Else
-                    txtCode.Document.Text = sInputBox & sMsg & ", """ & txtInputTitle.Text & """" & ", " & sDefault & ")"
+                    txtCode.Document.Text = sInputBox & sMsg & ", """ & Replace(txtInputTitle.Text, """", """""") & """" & ", " & sDefault & ")"
                 End If
             End If
             ' The Select Case block tests the length of the return variable, so it is only offered
