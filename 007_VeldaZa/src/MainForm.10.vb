@@ -49,6 +49,7 @@ Partial Public Class MainForm
 			' FileMode.Create overwrites any earlier test.rexx, so each run replaces the previous
 			' script text rather than appending to it.
 			atfile = New FileStream(atempfile, FileMode.Create, FileAccess.Write)
+			If Err.Number <> 0 Then MsgBox(Err.Description) : Return
 			' Create a new stream to write to the file
 			atwriter = New StreamWriter(atfile)
 			' Text to be written to the file
@@ -57,6 +58,10 @@ Partial Public Class MainForm
 			' Close flushes the writer and closes the underlying FileStream. It must run before
 			' the process starts, or the interpreter could find a partly written or locked file.
 			atwriter.Close()
+			If Err.Number <> 0 Then
+				MsgBox(Err.Description)
+				Return
+			End If
 
 			Dim myProcess As New System.Diagnostics.Process()
 			' Opens test.rexx (MY_REXX) with its program.
@@ -92,6 +97,7 @@ Partial Public Class MainForm
 			' FileMode.Create truncates an existing test.php, so every run starts from the active
 			' editor's current text.
 			atfile = New FileStream(atempfile, FileMode.Create, FileAccess.Write)
+			If Err.Number <> 0 Then MsgBox(Err.Description) : Return
 			' Create a new stream to write to the file
 			atwriter = New StreamWriter(atfile)
 			' Text to be written to the file
@@ -100,6 +106,10 @@ Partial Public Class MainForm
 			' The writer must be closed, and the file flushed and released, before MY_PHP is
 			' started.
 			atwriter.Close()
+			If Err.Number <> 0 Then
+				MsgBox(Err.Description)
+				Return
+			End If
 
 			Dim myProcess As New System.Diagnostics.Process()
 			' Only the MY_PHP command string is launched. The handler neither waits for the
@@ -499,6 +509,7 @@ Partial Public Class MainForm
 			Dim atwriter As StreamWriter
 
 			atfile = New FileStream(atempfile, FileMode.Create, FileAccess.Write)
+			If Err.Number <> 0 Then MsgBox(Err.Description) : Return
 			' Create a new stream to write to the file
 			atwriter = New StreamWriter(atfile)
 			' Text to be written to the file
@@ -506,6 +517,10 @@ Partial Public Class MainForm
 			atwriter.Write(ActiveDoc.SyntaxBoxControl1.Document.Text)
 			' The writer is closed so the whole script is on disk before MY_VBS is launched.
 			atwriter.Close()
+			If Err.Number <> 0 Then
+				MsgBox(Err.Description)
+				Return
+			End If
 
 			Dim myProcess As New System.Diagnostics.Process()
 			' The launch gets only the MY_VBS command string and does not wait for the process to
@@ -534,12 +549,17 @@ Partial Public Class MainForm
 			Dim atwriter As StreamWriter
 
 			atfile = New FileStream(atempfile, FileMode.Create, FileAccess.Write)
+			If Err.Number <> 0 Then MsgBox(Err.Description) : Return
 			' Create a new stream to write to the file
 			atwriter = New StreamWriter(atfile)
 			' Text to be written to the file
 
 			atwriter.Write(ActiveDoc.SyntaxDocument1.Text)
 			atwriter.Close()
+			If Err.Number <> 0 Then
+				MsgBox(Err.Description)
+				Return
+			End If
 
 			Dim myProcess As New System.Diagnostics.Process()
 			' The file is closed before MY_JS starts, so the process sees the complete text.
