@@ -794,7 +794,7 @@ Partial Public Class MainForm
             & "        Me.Controls.AddRange(New System.Windows.Forms.Control() {Me.TabControl1})" & vbCrLf _
             & "        Me.TabControl1.ResumeLayout(False)" _
             , cp.X, cp.Y, True)
-            ActiveDoc.SyntaxBoxControl1.Caret.MoveDown(44, True)
+            ActiveDoc.SyntaxBoxControl1.Caret.MoveDown(45, True)
             ActiveDoc.SyntaxBoxControl1.Caret.MoveEnd(False)
             ' Closes the undo group this branch opened, after both caret moves.
             ActiveDoc.SyntaxBoxControl1.Document.EndUndoCapture()
@@ -849,13 +849,13 @@ Partial Public Class MainForm
             ' Container. The text goes in with the lines in the order shown.
             ActiveDoc.SyntaxBoxControl1.Document.InsertText("    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip 'Place this line in the delcaration section." & vbCrLf _
             & "        '" & vbCrLf _
-            & "        Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)" & vbCrLf _
+            & "        Me.components = New System.ComponentModel.Container()" & vbCrLf _
             & "        '" & vbCrLf _
             & "        'ToolTip1" & vbCrLf _
             & "        '" & vbCrLf _
-            & "        Me.components = New System.ComponentModel.Container()" _
+            & "        Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)" _
             , cp.X, cp.Y, True)
-            ' Six steps put the caret on the Container line.
+            ' Six steps put the caret on the ToolTip line.
             ActiveDoc.SyntaxBoxControl1.Caret.MoveDown(6, True)
             ActiveDoc.SyntaxBoxControl1.Caret.MoveEnd(False)
             ActiveDoc.SyntaxBoxControl1.Document.EndUndoCapture()
