@@ -51,13 +51,13 @@ Partial Public Class MainForm
 			"			this.axWebBrowser1.OcxState = ((System.Windows.Forms.AxHost.State)(resources.GetObject(""axWebBrowser1.OcxState"")));" & vbCrLf & _
 			"			this.axWebBrowser1.Size = new System.Drawing.Size(500, 400);" & vbCrLf & _
 			"			this.axWebBrowser1.TabIndex = 0;" & vbCrLf & _
-			"			this.Controls.AddRange(new System.Windows.Forms.Control[] {" & vbCrLf & _
+			"			this.Controls.AddRange(new System.Windows.Forms.Control[] {this.axWebBrowser1});" & vbCrLf & _
 			"			((System.ComponentModel.ISupportInitialize)(this.axWebBrowser1)).EndInit();", cp.X, cp.Y, True)
 			' With its second argument True, MoveDown extends a selection from the caret downward
 			' by the given number of lines. The count therefore decides how far the highlighted
 			' block reaches into the pasted text, and it has to be kept in step with the number of
 			' vbCrLf in the literal whenever a snippet is edited.
-			ActiveDoc.SyntaxBoxControl1.Caret.MoveDown(13, True)
+			ActiveDoc.SyntaxBoxControl1.Caret.MoveDown(14, True)
 			' MoveEnd then takes the caret to the end of the line that MoveDown reached, instead
 			' of leaving it at the column where the insertion began.
 			ActiveDoc.SyntaxBoxControl1.Caret.MoveEnd(False)
@@ -139,7 +139,7 @@ Partial Public Class MainForm
 			"			this.checkedListBox1.Name = ""checkedListBox1"";" & vbCrLf & _
 			"			this.checkedListBox1.Size = new System.Drawing.Size(184, 64);" & vbCrLf & _
 			"			this.checkedListBox1.TabIndex = 0;", cp.X, cp.Y, True)
-			ActiveDoc.SyntaxBoxControl1.Caret.MoveDown(13, True)
+			ActiveDoc.SyntaxBoxControl1.Caret.MoveDown(14, True)
 			ActiveDoc.SyntaxBoxControl1.Caret.MoveEnd(False)
 			ActiveDoc.SyntaxBoxControl1.Document.EndUndoCapture()
 			ActiveDoc.SyntaxBoxControl1.Focus()
@@ -327,7 +327,7 @@ Partial Public Class MainForm
 			"			this.groupBox1.Text = ""groupBox1"";" & vbCrLf & _
 			"			this.Controls.AddRange(new System.Windows.Forms.Control[] {" & vbCrLf & _
 			"										     this.groupBox1}); ", cp.X, cp.Y, True)
-			ActiveDoc.SyntaxBoxControl1.Caret.MoveDown(12, True)
+			ActiveDoc.SyntaxBoxControl1.Caret.MoveDown(13, True)
 			ActiveDoc.SyntaxBoxControl1.Caret.MoveEnd(False)
 			ActiveDoc.SyntaxBoxControl1.Document.EndUndoCapture()
 			ActiveDoc.SyntaxBoxControl1.Focus()
@@ -1050,7 +1050,7 @@ Partial Public Class MainForm
 			"			this.treeView1.TabIndex = 0;" & vbCrLf & _
 			"			this.Controls.AddRange(new System.Windows.Forms.Control[] {" & vbCrLf & _
 			"											  this.treeView1});", cp.X, cp.Y, True)
-			ActiveDoc.SyntaxBoxControl1.Caret.MoveDown(12, True)
+			ActiveDoc.SyntaxBoxControl1.Caret.MoveDown(13, True)
 			ActiveDoc.SyntaxBoxControl1.Caret.MoveEnd(False)
 			ActiveDoc.SyntaxBoxControl1.Focus()
 			ActiveDoc.SyntaxBoxControl1.Document.EndUndoCapture()
