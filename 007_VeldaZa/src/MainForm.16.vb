@@ -126,7 +126,7 @@ Partial Public Class MainForm
                 ActiveDoc.SyntaxBoxControl1.Document.EndUndoCapture()
             Case "Underscore"
                 ActiveDoc.SyntaxBoxControl1.Document.StartUndoCapture()
-                ActiveDoc.SyntaxBoxControl1.Document.InsertText("&nbsp;", cp.X, cp.Y, True)
+                ActiveDoc.SyntaxBoxControl1.Document.InsertText("&#95;", cp.X, cp.Y, True)
 
                 ActiveDoc.SyntaxBoxControl1.Caret.MoveEnd(False)
 
@@ -138,7 +138,7 @@ Partial Public Class MainForm
             ' holds for the ® and © labels that follow.
             Case "™ Trademark"
                 ActiveDoc.SyntaxBoxControl1.Document.StartUndoCapture()
-                ActiveDoc.SyntaxBoxControl1.Document.InsertText("&#153;", cp.X, cp.Y, True)
+                ActiveDoc.SyntaxBoxControl1.Document.InsertText("&#8482;", cp.X, cp.Y, True)
 
                 ActiveDoc.SyntaxBoxControl1.Caret.MoveEnd(False)
 
@@ -784,7 +784,7 @@ Partial Public Class MainForm
                 ' This label is a single character typed directly into the source, so a match
                 ' needs the list to hold exactly the same character. The numeric reference beside
                 ' it is a fixed literal.
-                ActiveDoc.SyntaxBoxControl1.Document.InsertText("&#128;", cp.X, cp.Y, True)
+                ActiveDoc.SyntaxBoxControl1.Document.InsertText("&#8364;", cp.X, cp.Y, True)
 
                 ActiveDoc.SyntaxBoxControl1.Caret.MoveEnd(False)
 
