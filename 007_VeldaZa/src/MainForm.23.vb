@@ -77,7 +77,7 @@ Partial Public Class MainForm
                 ' Date, Now, Reset, Time and Timer are added the same way; each is a keyword
                 ' written without arguments.
                 .AutoListAdd("Beep", "Beep", 9)
-                .AutoListAdd("CallByName", "CallByName", "CallByName(object, procname, calltype,[arg]", 9)
+                .AutoListAdd("CallByName", "CallByName", "CallByName(object, procname, calltype,[arg])", 9)
                 .AutoListAdd("CBool", "CBool", "CBool(expression)", 9)
                 .AutoListAdd("CByte", "CByte", "CByte(expression)", 9)
                 .AutoListAdd("CCur", "CCur", "CCur(expression)", 9)
@@ -129,7 +129,7 @@ Partial Public Class MainForm
                 .AutoListAdd("DefVar", "DefVar", "DefVar letterrange[, letterrange] ...", 9)
                 .AutoListAdd("DeleteSetting", "DeleteSetting", "DeleteSetting appname, section[, key]", 9)
                 ' Dir shows both its path and attributes as optional, nested in brackets.
-                .AutoListAdd("Dir", "Dir", "Dir[(pathname[, attributes])", 9)
+                .AutoListAdd("Dir", "Dir", "Dir[(pathname[, attributes])]", 9)
                 .AutoListAdd("Environ", "Environ", "Environ({envstring | number})", 9)
                 .AutoListAdd("EOF", "EOF", "EOF(filenumber)", 9)
                 .AutoListAdd("Erase", "Erase", "Erase arraylist", 9)
@@ -172,7 +172,7 @@ Partial Public Class MainForm
                 .AutoListAdd("InStrRev", "InStrRev", "InStrRev(string1,string2[,start[,compare]])", 9)
                 .AutoListAdd("Int", "Int", "Int(number)", 9)
                 .AutoListAdd("IPmt", "IPmt", "IPmt(rate, per, nper, pv[, fv[, type]])", 9)
-                .AutoListAdd("IRR", "IRR", "IRR(values)[, guess])", 9)
+                .AutoListAdd("IRR", "IRR", "IRR(values()[, guess])", 9)
                 .AutoListAdd("IsArray", "IsArray", "IsArray(varname)", 9)
                 .AutoListAdd("IsDate", "IsDate", "IsDate(expression)", 9)
                 .AutoListAdd("IsEmpty", "IsEmpty", "IsEmpty(expression)", 9)
@@ -203,7 +203,7 @@ Partial Public Class MainForm
                 .AutoListAdd("Mid", "Mid", "Mid(string, start[, length])", 9)
                 .AutoListAdd("MkDir", "MkDir", "MkDir path", 9)
                 .AutoListAdd("Minute", "Minute", "Minute(time)", 9)
-                .AutoListAdd("MIRR", "MIRR", "MIRR(values)finance_rate, reinvest_rate)", 9)
+                .AutoListAdd("MIRR", "MIRR", "MIRR(values(), finance_rate, reinvest_rate)", 9)
                 .AutoListAdd("Month", "Month", "Month(date)", 9)
                 .AutoListAdd("MonthName", "MonthName", "MonthName(month[, abbreviate])", 9)
                 .AutoListAdd("MsgBox", "MsgBox", "MsgBox(prompt[, buttons][, title][, helpfile, context])", 9)
