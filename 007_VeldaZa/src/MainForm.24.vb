@@ -243,7 +243,7 @@ Partial Public Class MainForm
             ActiveDoc.SyntaxBoxControl1.AutoListAdd("seek", "seek", "seek(FILEHANDLE,POSITION,WHENCE)", 10)
             ActiveDoc.SyntaxBoxControl1.AutoListAdd("seekdir", "seekdir", "seekdir(DIRHANDLE,POS)", 10)
             ActiveDoc.SyntaxBoxControl1.AutoListAdd("select", "select", "select([FILEHANDLE])", 10)
-            ActiveDoc.SyntaxBoxControl1.AutoListAdd("semctl", "semctl", "semctl(ID,SEMNU(CMD,ARG)", 10)
+            ActiveDoc.SyntaxBoxControl1.AutoListAdd("semctl", "semctl", "semctl(ID,SEMNUM,CMD,ARG)", 10)
             ActiveDoc.SyntaxBoxControl1.AutoListAdd("semget", "semget", "semget(KEY,NSEMS,FLAGS)", 10)
             ActiveDoc.SyntaxBoxControl1.AutoListAdd("semop", "semop", "semop(KEY,OPSTRING)", 10)
             ActiveDoc.SyntaxBoxControl1.AutoListAdd("send", "send", "send(SOCKET,MSG,FLAGS[,TO])", 10)
@@ -296,7 +296,7 @@ Partial Public Class MainForm
 
             ActiveDoc.SyntaxBoxControl1.AutoListAdd("tell", "tell", "tell([FILEHANDLE])", 10)
             ActiveDoc.SyntaxBoxControl1.AutoListAdd("telldir", "telldir", "telldir(DIRHANDLE)", 10)
-            ActiveDoc.SyntaxBoxControl1.AutoListAdd("tie", "tie ", "tie(VARIABLE,CLASSNAME,LIST)", 10)
+            ActiveDoc.SyntaxBoxControl1.AutoListAdd("tie", "tie", "tie(VARIABLE,CLASSNAME,LIST)", 10)
             ActiveDoc.SyntaxBoxControl1.AutoListAdd("tied", "tied", "tied(VARIABLE)", 10)
             ' time and times use the two-string form because they take no arguments.
             ActiveDoc.SyntaxBoxControl1.AutoListAdd("time", "time()", 10)
@@ -324,7 +324,7 @@ Partial Public Class MainForm
             ActiveDoc.SyntaxBoxControl1.AutoListAdd("waitpid", "waitpid", "waitpid(PID,FLAGS)", 10)
             ActiveDoc.SyntaxBoxControl1.AutoListAdd("wantarray", "wantarray", "wantarray()", 10)
             ActiveDoc.SyntaxBoxControl1.AutoListAdd("warn", "warn", "warn(LIST)", 10)
-            ActiveDoc.SyntaxBoxControl1.AutoListAdd("write", "write", "write([FILEHANDLE | EXPR)", 10)
+            ActiveDoc.SyntaxBoxControl1.AutoListAdd("write", "write", "write([FILEHANDLE | EXPR])", 10)
 
             ' Closes the batch opened by AutoListBeginLoad. The list is positioned and shown only
             ' after this, once every entry is in.
