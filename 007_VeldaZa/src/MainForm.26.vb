@@ -186,9 +186,6 @@ Partial Public Class MainForm
             ActiveDoc.SyntaxBoxControl1.AutoListAdd("UBound", "UBound(", "Returns the largest available subscript for the indicated dimension of an array", 1)
             ActiveDoc.SyntaxBoxControl1.AutoListAdd("UCase", "UCase(", "Returns a string that has been converted to uppercase", 1)
             ActiveDoc.SyntaxBoxControl1.AutoListAdd("Unescape", "Unescape(", "Decodes a string encoded with the Escape function", 1)
-            ' Two entries share both the name Value and the text ".Value" and differ only in their
-            ' descriptions. Each AutoListAdd call adds its own entry.
-            ActiveDoc.SyntaxBoxControl1.AutoListAdd("Value", ".Value", "Returns or sets the name of the object or application that originally generated the error", 2)
             ActiveDoc.SyntaxBoxControl1.AutoListAdd("Value", ".Value", "Returns the value or text of a match found in a search string", 2)
             ActiveDoc.SyntaxBoxControl1.AutoListAdd("VarType", "VarType(", "Returns a value indicating the subtype of a variable", 1)
             ActiveDoc.SyntaxBoxControl1.AutoListAdd("Weekday", "Weekday(", "Returns a whole number representing the day of the week", 1)
