@@ -129,7 +129,7 @@ Partial Public Class MainForm
             .AutoListAdd("DelTree", "DelTree()", "Delete key from registry, including subkeys", 12)
             .AutoListAdd("DelValue", "DelValue()", "Delete value of key from registry", 12)
             .AutoListAdd("Dim", "Dim", "Dimension a variable", 13)
-            .AutoListAdd("Dir", "Dir", "Enumerates directories", 12)
+            .AutoListAdd("Dir", "Dir()", "Enumerates directories", 12)
             .AutoListAdd("Display", "Display", "Display contents of a text file", 13)
             .AutoListAdd("Domain", "@Domain", "Domain or workgroup the computer belongs to", 14)
             .AutoListAdd("DOS", "@DOS", "Version of Windows NT", 14)
@@ -189,7 +189,7 @@ Partial Public Class MainForm
             .AutoListAdd("KiX", "@KiX", "Version of KiXtart", 14)
 
             .AutoListAdd("LanRoot", "@LanRoot", "  Directory where network software resides (usually %Systemroot%\System32)", 14)
-            .AutoListAdd("LCase", "LCase", "Returns string in lower case", 12)
+            .AutoListAdd("LCase", "LCase()", "Returns string in lower case", 12)
             .AutoListAdd("LDomain", "@LDomain", "Logon (authenticating) domain", 14)
             ' Visual Basic strings have no escape sequences, so the two backslashes before
             ' logonserver appear in the description exactly as written.
