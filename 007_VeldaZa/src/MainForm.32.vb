@@ -49,7 +49,7 @@ Partial Public Class MainForm
                 Else
 
                     'Copy file with new extension
-                    FileSystem.FileCopy(rFile, CurDir & "\" & OldFileName1 & "." & newFileName)
+                    System.IO.File.Copy(rFile, CurDir & "\" & OldFileName1 & "." & newFileName, False)
 
                     'Delete old file
                     FileSystem.Kill(rFile)

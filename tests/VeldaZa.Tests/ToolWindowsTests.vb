@@ -745,6 +745,15 @@ Public Class ToolWindowsTests
             ui.Press(ui.Form, "ButtonRenameExt")
             Assert.StartsWith("Remove the period", ui.Messages.Last())
             Assert.True(File.Exists(Path.Combine(ui.Dir, "a.log")))
+
+            ' a.txt would become a.log, which another file holds: both files are kept.
+            File.WriteAllText(Path.Combine(ui.Dir, "a.txt"), "new a")
+            Member(ui.Form, "ExtTextBox").Text = "log"
+            ui.Answer("OK")
+            ui.Press(ui.Form, "ButtonRenameExt")
+            Assert.StartsWith("ERROR:", ui.Messages.Last())
+            Assert.Equal("a.txt", File.ReadAllText(Path.Combine(ui.Dir, "a.log")))
+            Assert.Equal("new a", File.ReadAllText(Path.Combine(ui.Dir, "a.txt")))
         End Using
     End Sub
 
