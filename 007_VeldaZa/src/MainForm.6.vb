@@ -169,15 +169,22 @@ Partial Public Class MainForm
         Dim SelectedPath As String = CType(sender, MenuItem).Text
         If System.IO.File.Exists(SelectedPath) Then
             ' From here on, any runtime error is skipped and execution continues with the next
-            ' statement, so a failed read can still leave a child window shown.
+            ' statement; a failed read is checked through Err before any child window is made.
             On Error Resume Next
             LSText = "Document Loading"
-            Dim NewNetrixChild As New EditDocument
-            NewNetrixChild.MdiParent = Me
             ' The second argument turns on byte-order-mark detection, so Unicode files with a
             ' BOM are decoded correctly and files without one are read as UTF-8.
+            Err.Clear()
             Dim r As IO.StreamReader = New IO.StreamReader(SelectedPath, True)
-            NewNetrixChild.SyntaxDocument1.Text = r.ReadToEnd()
+            Dim FileText As String = If(Err.Number = 0, r.ReadToEnd(), "")
+            If Err.Number <> 0 Then
+                MsgBox("File (" & SelectedPath & ") could not be read: " & Err.Description)
+                If r IsNot Nothing Then r.Close()
+                Exit Sub
+            End If
+            Dim NewNetrixChild As New EditDocument
+            NewNetrixChild.MdiParent = Me
+            NewNetrixChild.SyntaxDocument1.Text = FileText
             NewNetrixChild.filename = SelectedPath
             NewNetrixChild.Show()
             ' The reader is closed only after the child is shown, so the file stays open until
