@@ -115,7 +115,7 @@ Public Class RecentFiles
 		End Get
 		Set(ByVal Value As Integer)
             ' Rejects zero and negative limits; the list is not trimmed when the limit changes,
-            ' because Add drops an entry only when Count equals the limit.
+            ' but the next Add of a new file drops the oldest entries down to the limit.
             If (Value > 0) Then
                 m_MaxCount = Value
             Else
@@ -215,9 +215,9 @@ Public Class RecentFiles
         ' is full, so c is dropped and the result is [d, a, b].
         Dim Index As Integer = FileList.IndexOf(Filename)
         If (Index = -1) Then
-            If (Count = MaxCount) Then
+            While (Count >= MaxCount)
                 FileList.RemoveAt(Count - 1)
-            End If
+            End While
         Else
             FileList.RemoveAt(Index)
         End If
