@@ -14,14 +14,14 @@ Module mdMain
 
     Public Declare Function GetWindowsDirectory Lib "kernel32" _
     Alias "GetWindowsDirectoryA" (ByVal lpBuffer As String, _
-    ByVal nSize As Long) As Long
+    ByVal nSize As Integer) As Integer
 
     Public Declare Function GetSystemDirectory Lib "kernel32" _
     Alias "GetSystemDirectoryA" (ByVal lpBuffer As String, _
     ByVal nSize As Long) As Long
 
     Public Declare Function ExitWindowsEx Lib "user32" _
-      (ByVal uFlags As Long, ByVal dwReserved As Long) As Long
+      (ByVal uFlags As Integer, ByVal dwReserved As Integer) As Integer
 
     ''' <summary>
     ''' One shared FileSystemObject serves all the helpers below.
@@ -62,7 +62,7 @@ Module mdMain
         On Error Resume Next
 
         ' The last argument, False, creates an ASCII text file rather than a Unicode one.
-        mFso.CreateTextFile(sFileName, bOverwrite, False)
+        mFso.CreateTextFile(sFileName, bOverwrite, False).Close()
 
     End Sub
 

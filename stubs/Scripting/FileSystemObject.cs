@@ -1,4 +1,4 @@
-// Stand-in for the COM Scripting runtime's FileSystemObject and File: the same calls, done with System.IO.
+// Stand-in for the COM Scripting runtime's FileSystemObject, File and TextStream: the same calls, done with System.IO.
 // Paths written with "\" are taken with this system's separator; a destination ending in a separator
 // names the folder to copy or move into.
 using System.IO;
@@ -10,6 +10,14 @@ namespace Scripting
     public class File
     {
         internal File() { }
+    }
+
+    /// <summary>The text file CreateTextFile opens; the program only closes it.</summary>
+    public class TextStream
+    {
+        readonly FileStream stream;
+        internal TextStream(FileStream stream) { this.stream = stream; }
+        public void Close() { stream.Dispose(); }
     }
 
     [ProgId("Scripting.FileSystemObject")]
@@ -56,10 +64,10 @@ namespace Scripting
             Directory.CreateDirectory(Norm(path));
         }
 
-        // Creates an empty text file (the program asks for an ANSI one, so no byte-order mark).
-        public void CreateTextFile(string fileName, bool overwrite, bool unicode)
+        // Creates an empty text file (the program asks for an ANSI one, so no byte-order mark), open until closed.
+        public TextStream CreateTextFile(string fileName, bool overwrite, bool unicode)
         {
-            new FileStream(Norm(fileName), overwrite ? FileMode.Create : FileMode.CreateNew).Dispose();
+            return new TextStream(new FileStream(Norm(fileName), overwrite ? FileMode.Create : FileMode.CreateNew));
         }
 
         // Without force (the program never forces) a read-only file is refused.
