@@ -58,6 +58,7 @@ Module modMain
 				saveSettings()
 			End If
 		End With
+		cForm.Dispose()
 
 	End Sub
 
@@ -76,6 +77,7 @@ Module modMain
 			.SetValue("gBlnStopOnDif", gBlnStopOnDif)
 			.SetValue("gBlnDispBitDifMap", gBlnDispBitDifMap)
 		End With
+		cKey.Close()
 		cKey = Nothing
 	End Sub
 
@@ -88,6 +90,7 @@ Module modMain
 			gBlnStopOnDif = CBool(.GetValue("gBlnStopOnDif", False))
 			gBlnDispBitDifMap = CBool(.GetValue("gBlnDispBitDifMap", False))
 		End With
+		cKey.Close()
 		cKey = Nothing
 	End Sub
 
