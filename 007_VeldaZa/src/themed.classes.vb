@@ -97,6 +97,7 @@ Public Class FileIcons
     ''' psfi.
     ''' </summary>
     Private Declare Auto Function SHGetFileInfo Lib "shell32.dll" (ByVal pszPath As String, ByVal dwFileAttributes As Integer, ByRef psfi As SHFileInfo, ByVal cbFileInfo As Integer, ByVal uFlags As Integer) As IntPtr
+    Private Declare Function DestroyIcon Lib "user32.dll" (ByVal hIcon As IntPtr) As Boolean
 
     Private FileTypes() As typFileType
 
@@ -272,7 +273,7 @@ Public Class FileIcons
         For I = 0 To lst.Items.Count - 1
             ' Element 0 is the extension and element 1 is the path, in the order they were joined
             ' above.
-            vListFileTypes = Split(LCase(lst.Items(I)), ",")
+            vListFileTypes = Split(LCase(lst.Items(I)), ",", 2)
             If vListFileTypes(0) = ".exe" Or vListFileTypes(0) = ".ico" Or vListFileTypes(0) = ".lnk" Then
 
                 Flag = UBound(FileTypes) + 1 ' : new filetype to add
@@ -364,9 +365,9 @@ Public Class FileIcons
     End Sub
 
     ''' <summary>
-    ''' Searches linearly from slot 0 up, comparing case-insensitively with Filename for "file" or
-    ''' with Ext for "ext"; the first match wins, and no match or any other SearchType returns -1,
-    ''' which leaves the item without an image.
+    ''' Searches linearly, comparing case-insensitively with Filename for "file" (from slot 0) or
+    ''' with Ext for "ext" (from slot 1, past the empty placeholder); the first match wins, and no
+    ''' match or any other SearchType returns -1, which leaves the item without an image.
     ''' </summary>
     Private Function FileTypeImageIndex(ByVal strSearch As String, ByVal SearchType As String) As Integer
         Dim x As Integer
@@ -378,7 +379,7 @@ Public Class FileIcons
                 End If
             Next
         ElseIf SearchType = "ext" Then 'file extension
-            For x = LBound(FileTypes) To UBound(FileTypes)
+            For x = LBound(FileTypes) + 1 To UBound(FileTypes)
                 If LCase(strSearch) = LCase(FileTypes(x).Ext) Then
                     Return FileTypes(x).ImageIndex
                 End If
@@ -405,9 +406,10 @@ Public Class FileIcons
         End If
 
         Dim myIcon As Icon
-        ' The shell returns the icon as a handle in Info.hIcon, and Icon.FromHandle wraps that
-        ' handle in a managed Icon for the image lists.
-        myIcon = Icon.FromHandle(Info.hIcon)
+        ' The shell returns the icon as a handle in Info.hIcon; a managed copy is kept for the
+        ' image lists and the shell's handle is then destroyed.
+        myIcon = CType(Icon.FromHandle(Info.hIcon).Clone(), Icon)
+        DestroyIcon(Info.hIcon)
         Return myIcon
     End Function
 
