@@ -152,7 +152,7 @@ namespace TorvaTo.Engine
 				String s = o.TrimStart(' ');
 				// Only spaces are trimmed, so a line indented with a tab counts as script code and
 				// ends the header.
-				if (s[0] != '\'' && !s.StartsWith("option "))
+				if (s.Length > 0 && s[0] != '\'' && !s.StartsWith("option "))
 					break;
 
 				// continue at the next position
