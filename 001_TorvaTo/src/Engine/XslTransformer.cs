@@ -71,8 +71,15 @@ namespace TorvaTo.Engine
 				// are not fetched.
 				readerSettings.XmlResolver = null;
 				XmlReader sourceReader = XmlReader.Create(strSource, readerSettings);
-				XPathDocument xpath = new XPathDocument(sourceReader);
-				sourceReader.Close();
+				XPathDocument xpath;
+				try
+				{
+					xpath = new XPathDocument(sourceReader);
+				}
+				finally
+				{
+					sourceReader.Close();
+				}
 
 				// Get targetstream
 				xsltStream = File.Open(strWSFTarget,FileMode.Create,FileAccess.Write);
@@ -80,16 +87,21 @@ namespace TorvaTo.Engine
 				// the writer uses UTF-8 by default.
 				StreamWriter xsltWriter = new StreamWriter(xsltStream);
 
-				// Convert data
-				xsltTransform.Transform(
-					xpath,
-					null,
-					xsltWriter,
-					null);
-
-				// Close the file
-				xsltWriter.Close();
-				xsltStream.Close();
+				try
+				{
+					// Convert data
+					xsltTransform.Transform(
+						xpath,
+						null,
+						xsltWriter,
+						null);
+				}
+				finally
+				{
+					// Close the file
+					xsltWriter.Close();
+					xsltStream.Close();
+				}
 			}
 			catch (XsltException e)
 			{
