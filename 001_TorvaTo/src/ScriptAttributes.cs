@@ -363,7 +363,9 @@ namespace TorvaTo
 			id.ShowDialog();
 			// ShowDialog blocks until the form closes, whether by OK, Enter, Escape or the close
 			// box; the close box keeps whatever was typed.
-			return id._richInput;
+			string result = id._richInput;
+			id.Dispose();
+			return result;
 		}
 
 		#endregion
