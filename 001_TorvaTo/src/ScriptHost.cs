@@ -155,10 +155,16 @@ namespace TorvaTo
 			// Each call opens a new EventLog and closes it after one entry, so no handle is kept
 			// between calls.
 			EventLog el = new EventLog();
-			el.Log = "Application";
-			el.Source = "TorvaTo .NET";
-			el.WriteEntry(message, EventLogEntryType.Information, eventID);
-			el.Close();
+			try
+			{
+				el.Log = "Application";
+				el.Source = "TorvaTo .NET";
+				el.WriteEntry(message, EventLogEntryType.Information, eventID);
+			}
+			finally
+			{
+				el.Close();
+			}
 		}
 	}
 }
