@@ -122,10 +122,16 @@ namespace TorvaTo.WinHost
 			if (ScriptHost.IsWinNT) 
             {
 				EventLog el = new EventLog();
-				el.Log = "Application";
-				el.Source = "TorvaTo .NET";
-				el.WriteEntry(message, type, eventID);
-				el.Close();
+				try
+				{
+					el.Log = "Application";
+					el.Source = "TorvaTo .NET";
+					el.WriteEntry(message, type, eventID);
+				}
+				finally
+				{
+					el.Close();
+				}
 			}
 		}
 
@@ -143,6 +149,7 @@ namespace TorvaTo.WinHost
 			// Window sizes are kept as text such as 600, 350 and are not parsed here.
 			cWin = Convert.ToString(r.GetValue("ConsoleWin","600, 350"));
 			iWin = Convert.ToString(r.GetValue("InfoWin","664, 240"));
+			r.Close();
 
 		}
 
