@@ -55,6 +55,7 @@ namespace TorvaTo.WinHost
 			cbShowNotification.Checked = Convert.ToBoolean(rKey.GetValue("ShowNotification", true));
 			cbShowConsoleMessages.Checked = Convert.ToBoolean(rKey.GetValue("ShowConsole", true));
 			cbCreateLogEntry.Checked = Convert.ToBoolean(rKey.GetValue("CreateLogEntry", false));
+			rKey.Close();
 
 			if (TorvaTo.ScriptHost.IsWin98) {
 				// .NET Framework in Windows 98 does not support creating logs
@@ -292,6 +293,7 @@ namespace TorvaTo.WinHost
 			rKey.SetValue("ShowNotification", cbShowNotification.Checked);
 			rKey.SetValue("ShowConsole", cbShowConsoleMessages.Checked);
 			rKey.SetValue("CreateLogEntry", cbCreateLogEntry.Checked);
+			rKey.Close();
 		}
 
 		/// <summary>
