@@ -107,7 +107,7 @@ namespace FileCompareNetC
 		/// <summary>
 		/// Byte size of each unmanaged buffer allocated in BrowseForFolder.
 		/// </summary>
-		public const int MAX_PATH =  256;
+		public const int MAX_PATH =  260;
 
 		/// <summary>
 		/// Builds a fixed five-character column with one slot each for Archive, ReadOnly, System,
@@ -156,6 +156,11 @@ namespace FileCompareNetC
 			catch
 			{
 				strResult = "N/A";
+			}
+			finally
+			{
+				if(oFileStream != null)
+					oFileStream.Close();
 			}
 			return strResult;
 		}
@@ -226,12 +231,15 @@ namespace FileCompareNetC
 			browseInfo.pszDisplayName = buffer;
 			
 			IntPtr pidlRet =  SHBrowseForFolder (ref browseInfo);
+			Marshal.FreeHGlobal(buffer);
 			if(pidlRet == IntPtr.Zero)
 				return "";
 
 			IntPtr buffer2 = Marshal.AllocHGlobal(MAX_PATH); 
 			SHGetPathFromIDList (pidlRet, buffer2);
 			string strRet = Marshal.PtrToStringAnsi( buffer2 );
+			Marshal.FreeHGlobal(buffer2);
+			Marshal.FreeCoTaskMem(pidlRet);
 
 			return strRet;
 		}
