@@ -59,6 +59,7 @@ namespace FileCompareNetC
 			confirmReplace=((int)rk.GetValue("ConfirmReplace",1)==1);
 
 			backupReplaced=(int)rk.GetValue("BackupReplacedFiles",eBackupReplaced.eAddBakExtension);
+			rk.Close();
 			#endregion
 		}
 
@@ -74,6 +75,7 @@ namespace FileCompareNetC
 			rk.SetValue("ConfirmEveryDelete",confirmEveryDelete?1:0);
 			rk.SetValue("ConfirmReplace",confirmReplace?1:0);
 			rk.SetValue("BackupReplacedFiles",backupReplaced);
+			rk.Close();
 		}
 
 		public int MaxCRCFileSize

@@ -227,6 +227,7 @@ namespace FileCompareNetC.Tests
 			}
 			finally
 			{
+				key = Registry.CurrentUser.CreateSubKey(KEY);   // Mono drops every open key of a path that the program closes
 				foreach (string n in key.GetValueNames())
 					key.DeleteValue(n);
 				foreach (var v in saved)
