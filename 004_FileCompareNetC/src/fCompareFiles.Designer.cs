@@ -79,6 +79,11 @@ namespace FileCompareNetC {
         if (components != null) {
           components.Dispose();
         }
+        theFont.Dispose();
+        numFont.Dispose();
+        if (addedBrush != null) addedBrush.Dispose();
+        if (deletedBrush != null) deletedBrush.Dispose();
+        if (fillBrush != null) fillBrush.Dispose();
       }
       base.Dispose( disposing );
     }
