@@ -283,11 +283,22 @@ namespace FileCompareNetC
 
 		private void btnOK_Click(object sender, System.EventArgs e)
 		{
-			// Text that is not a whole number makes Convert.ToInt32 throw here, before any option
+			// Text that is not a whole number is reported and the dialog stays open, before any option
 			// is changed or written; with no unit selected, index -1 reaches SetMaxCRCFileSize and
 			// the old limit is kept.
 			string maxCrcSize=txtCRCSize.Text;
-			userOptions.SetMaxCRCFileSize(System.Convert.ToInt32(maxCrcSize),cbCRCSize.SelectedIndex);
+			int maxCrcUnits;
+			try
+			{
+				maxCrcUnits=System.Convert.ToInt32(maxCrcSize);
+			}
+			catch (Exception ex)
+			{
+				MessageBox.Show(this,ex.Message);
+				txtCRCSize.Focus();
+				return;
+			}
+			userOptions.SetMaxCRCFileSize(maxCrcUnits,cbCRCSize.SelectedIndex);
 			userOptions.SetConfirmOption(UserOptions.ConfirmOption.eConfirmCopy,chkCopy.Checked);
 			userOptions.SetConfirmOption(UserOptions.ConfirmOption.eConfirmDelete,chkDelete.Checked);
 			userOptions.SetConfirmOption(UserOptions.ConfirmOption.eConfirmEveryDelete,chkEveryDelete.Checked);

@@ -205,6 +205,10 @@ namespace FileCompareNetC.Tests
 					ui.OpenBoth();
 					ui.WhenShown(f => f is fUserOptions, d =>
 					{
+						Ui.Field<TextBox>(d, "txtCRCSize").Text = "";
+						ui.AnswerMessageBox("OK");
+						Ui.Field<Button>(d, "btnOK").PerformClick();                           // no number: reported, the dialog stays
+						Assert.True(d.Visible);
 						Ui.Field<TextBox>(d, "txtCRCSize").Text = "2";
 						Ui.Field<ComboBox>(d, "cbCRCSize").SelectedIndex = 1;                 // KB
 						Ui.Field<CheckBox>(d, "chkReplace").Checked = true;
