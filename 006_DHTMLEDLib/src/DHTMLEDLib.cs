@@ -303,7 +303,7 @@ namespace DHTMLEDLib {
             try {
                 // len is read before the loop. It stays usable only because the loop breaks right
                 // after RemoveAt shortens the list.
-                int len = this.m_aEventSinkHelpers.Count;
+                int len = ((this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count);
                 for (int i = 0; (i < len); i = (i + 1)) {
                     DHTMLEDLib._DHTMLEditEvents_SinkHelper helper = ((DHTMLEDLib._DHTMLEditEvents_SinkHelper)(this.m_aEventSinkHelpers[i]));
                     // Helpers created for other events have null here and are skipped. Delegate
@@ -363,7 +363,7 @@ namespace DHTMLEDLib {
         public void remove_onblur(DHTMLEDLib._DHTMLEditEvents_onblurEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                int len = this.m_aEventSinkHelpers.Count;
+                int len = ((this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count);
                 for (int i = 0; (i < len); i = (i + 1)) {
                     DHTMLEDLib._DHTMLEditEvents_SinkHelper helper = ((DHTMLEDLib._DHTMLEditEvents_SinkHelper)(this.m_aEventSinkHelpers[i]));
                     if (((helper.m_onblurDelegate != null) 
@@ -412,7 +412,7 @@ namespace DHTMLEDLib {
         public void remove_onkeyup(DHTMLEDLib._DHTMLEditEvents_onkeyupEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                int len = this.m_aEventSinkHelpers.Count;
+                int len = ((this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count);
                 for (int i = 0; (i < len); i = (i + 1)) {
                     DHTMLEDLib._DHTMLEditEvents_SinkHelper helper = ((DHTMLEDLib._DHTMLEditEvents_SinkHelper)(this.m_aEventSinkHelpers[i]));
                     if (((helper.m_onkeyupDelegate != null) 
@@ -462,7 +462,7 @@ namespace DHTMLEDLib {
         public void remove_onkeypress(DHTMLEDLib._DHTMLEditEvents_onkeypressEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                int len = this.m_aEventSinkHelpers.Count;
+                int len = ((this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count);
                 for (int i = 0; (i < len); i = (i + 1)) {
                     DHTMLEDLib._DHTMLEditEvents_SinkHelper helper = ((DHTMLEDLib._DHTMLEditEvents_SinkHelper)(this.m_aEventSinkHelpers[i]));
                     if (((helper.m_onkeypressDelegate != null) 
@@ -511,7 +511,7 @@ namespace DHTMLEDLib {
         public void remove_onkeydown(DHTMLEDLib._DHTMLEditEvents_onkeydownEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                int len = this.m_aEventSinkHelpers.Count;
+                int len = ((this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count);
                 for (int i = 0; (i < len); i = (i + 1)) {
                     DHTMLEDLib._DHTMLEditEvents_SinkHelper helper = ((DHTMLEDLib._DHTMLEditEvents_SinkHelper)(this.m_aEventSinkHelpers[i]));
                     if (((helper.m_onkeydownDelegate != null) 
@@ -560,7 +560,7 @@ namespace DHTMLEDLib {
         public void remove_ondblclick(DHTMLEDLib._DHTMLEditEvents_ondblclickEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                int len = this.m_aEventSinkHelpers.Count;
+                int len = ((this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count);
                 for (int i = 0; (i < len); i = (i + 1)) {
                     DHTMLEDLib._DHTMLEditEvents_SinkHelper helper = ((DHTMLEDLib._DHTMLEditEvents_SinkHelper)(this.m_aEventSinkHelpers[i]));
                     if (((helper.m_ondblclickDelegate != null) 
@@ -609,7 +609,7 @@ namespace DHTMLEDLib {
         public void remove_onclick(DHTMLEDLib._DHTMLEditEvents_onclickEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                int len = this.m_aEventSinkHelpers.Count;
+                int len = ((this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count);
                 for (int i = 0; (i < len); i = (i + 1)) {
                     DHTMLEDLib._DHTMLEditEvents_SinkHelper helper = ((DHTMLEDLib._DHTMLEditEvents_SinkHelper)(this.m_aEventSinkHelpers[i]));
                     if (((helper.m_onclickDelegate != null) 
@@ -657,7 +657,7 @@ namespace DHTMLEDLib {
         public void remove_onmouseover(DHTMLEDLib._DHTMLEditEvents_onmouseoverEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                int len = this.m_aEventSinkHelpers.Count;
+                int len = ((this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count);
                 for (int i = 0; (i < len); i = (i + 1)) {
                     DHTMLEDLib._DHTMLEditEvents_SinkHelper helper = ((DHTMLEDLib._DHTMLEditEvents_SinkHelper)(this.m_aEventSinkHelpers[i]));
                     if (((helper.m_onmouseoverDelegate != null) 
@@ -705,7 +705,7 @@ namespace DHTMLEDLib {
         public void remove_onmouseout(DHTMLEDLib._DHTMLEditEvents_onmouseoutEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                int len = this.m_aEventSinkHelpers.Count;
+                int len = ((this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count);
                 for (int i = 0; (i < len); i = (i + 1)) {
                     DHTMLEDLib._DHTMLEditEvents_SinkHelper helper = ((DHTMLEDLib._DHTMLEditEvents_SinkHelper)(this.m_aEventSinkHelpers[i]));
                     if (((helper.m_onmouseoutDelegate != null) 
@@ -753,7 +753,7 @@ namespace DHTMLEDLib {
         public void remove_onmouseup(DHTMLEDLib._DHTMLEditEvents_onmouseupEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                int len = this.m_aEventSinkHelpers.Count;
+                int len = ((this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count);
                 for (int i = 0; (i < len); i = (i + 1)) {
                     DHTMLEDLib._DHTMLEditEvents_SinkHelper helper = ((DHTMLEDLib._DHTMLEditEvents_SinkHelper)(this.m_aEventSinkHelpers[i]));
                     if (((helper.m_onmouseupDelegate != null) 
@@ -800,7 +800,7 @@ namespace DHTMLEDLib {
         public void remove_onmousemove(DHTMLEDLib._DHTMLEditEvents_onmousemoveEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                int len = this.m_aEventSinkHelpers.Count;
+                int len = ((this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count);
                 for (int i = 0; (i < len); i = (i + 1)) {
                     DHTMLEDLib._DHTMLEditEvents_SinkHelper helper = ((DHTMLEDLib._DHTMLEditEvents_SinkHelper)(this.m_aEventSinkHelpers[i]));
                     if (((helper.m_onmousemoveDelegate != null) 
@@ -848,7 +848,7 @@ namespace DHTMLEDLib {
         public void remove_onmousedown(DHTMLEDLib._DHTMLEditEvents_onmousedownEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                int len = this.m_aEventSinkHelpers.Count;
+                int len = ((this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count);
                 for (int i = 0; (i < len); i = (i + 1)) {
                     DHTMLEDLib._DHTMLEditEvents_SinkHelper helper = ((DHTMLEDLib._DHTMLEditEvents_SinkHelper)(this.m_aEventSinkHelpers[i]));
                     if (((helper.m_onmousedownDelegate != null) 
@@ -895,7 +895,7 @@ namespace DHTMLEDLib {
         public void remove_ContextMenuAction(DHTMLEDLib._DHTMLEditEvents_ContextMenuActionEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                int len = this.m_aEventSinkHelpers.Count;
+                int len = ((this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count);
                 for (int i = 0; (i < len); i = (i + 1)) {
                     DHTMLEDLib._DHTMLEditEvents_SinkHelper helper = ((DHTMLEDLib._DHTMLEditEvents_SinkHelper)(this.m_aEventSinkHelpers[i]));
                     if (((helper.m_ContextMenuActionDelegate != null) 
@@ -943,7 +943,7 @@ namespace DHTMLEDLib {
         public void remove_ShowContextMenu(DHTMLEDLib._DHTMLEditEvents_ShowContextMenuEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                int len = this.m_aEventSinkHelpers.Count;
+                int len = ((this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count);
                 for (int i = 0; (i < len); i = (i + 1)) {
                     DHTMLEDLib._DHTMLEditEvents_SinkHelper helper = ((DHTMLEDLib._DHTMLEditEvents_SinkHelper)(this.m_aEventSinkHelpers[i]));
                     if (((helper.m_ShowContextMenuDelegate != null) 
@@ -990,7 +990,7 @@ namespace DHTMLEDLib {
         public void remove_DisplayChanged(DHTMLEDLib._DHTMLEditEvents_DisplayChangedEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                int len = this.m_aEventSinkHelpers.Count;
+                int len = ((this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count);
                 for (int i = 0; (i < len); i = (i + 1)) {
                     DHTMLEDLib._DHTMLEditEvents_SinkHelper helper = ((DHTMLEDLib._DHTMLEditEvents_SinkHelper)(this.m_aEventSinkHelpers[i]));
                     if (((helper.m_DisplayChangedDelegate != null) 
@@ -1038,7 +1038,7 @@ namespace DHTMLEDLib {
         public void remove_DocumentComplete(DHTMLEDLib._DHTMLEditEvents_DocumentCompleteEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                int len = this.m_aEventSinkHelpers.Count;
+                int len = ((this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count);
                 for (int i = 0; (i < len); i = (i + 1)) {
                     DHTMLEDLib._DHTMLEditEvents_SinkHelper helper = ((DHTMLEDLib._DHTMLEditEvents_SinkHelper)(this.m_aEventSinkHelpers[i]));
                     if (((helper.m_DocumentCompleteDelegate != null) 

@@ -33,6 +33,7 @@ public class EventProviderTests
         var events = new _DHTMLEditEvents_EventProvider(control);
         var seen = new List<string>();
         _DHTMLEditEvents_onclickEventHandler click = () => seen.Add("click");
+        events.remove_onclick(click);       // none added yet: nothing to remove
         events.add_onclick(click);
         events.add_ShowContextMenu((x, y) => seen.Add($"menu {x},{y}"));
         control.Fire(e => e.onclick());
@@ -52,6 +53,7 @@ public class EventProviderTests
         var events = new _DHTMLSafeEvents_EventProvider(control);
         var seen = new List<string>();
         _DHTMLSafeEvents_DocumentCompleteEventHandler loaded = () => seen.Add("loaded");
+        events.remove_DocumentComplete(loaded);
         events.add_DocumentComplete(loaded);
         events.add_ContextMenuAction(i => seen.Add($"item {i}"));
         control.Fire(e => e.DocumentComplete());
