@@ -278,7 +278,7 @@ namespace DHTMLEDLib {
                 int count;
                 // count is taken before any removal. It includes helpers of every event kind, not
                 // just this one.
-                count = m_aEventSinkHelpers.Count;
+                count = ((m_aEventSinkHelpers == null) ? 0 : m_aEventSinkHelpers.Count);
                 int i;
                 i = 0;
                 // The loop ends at the first match. RemoveAt shifts later items down, but no index
@@ -349,7 +349,7 @@ namespace DHTMLEDLib {
             System.Threading.Monitor.Enter(this);
             try {
                 int count;
-                count = m_aEventSinkHelpers.Count;
+                count = ((m_aEventSinkHelpers == null) ? 0 : m_aEventSinkHelpers.Count);
                 int i;
                 i = 0;
                 for (
@@ -406,7 +406,7 @@ namespace DHTMLEDLib {
             System.Threading.Monitor.Enter(this);
             try {
                 int count;
-                count = m_aEventSinkHelpers.Count;
+                count = ((m_aEventSinkHelpers == null) ? 0 : m_aEventSinkHelpers.Count);
                 int i;
                 i = 0;
                 for (
@@ -463,7 +463,7 @@ namespace DHTMLEDLib {
             System.Threading.Monitor.Enter(this);
             try {
                 int count;
-                count = m_aEventSinkHelpers.Count;
+                count = ((m_aEventSinkHelpers == null) ? 0 : m_aEventSinkHelpers.Count);
                 int i;
                 i = 0;
                 for (
@@ -520,7 +520,7 @@ namespace DHTMLEDLib {
             System.Threading.Monitor.Enter(this);
             try {
                 int count;
-                count = m_aEventSinkHelpers.Count;
+                count = ((m_aEventSinkHelpers == null) ? 0 : m_aEventSinkHelpers.Count);
                 int i;
                 i = 0;
                 for (
@@ -576,7 +576,7 @@ namespace DHTMLEDLib {
             System.Threading.Monitor.Enter(this);
             try {
                 int count;
-                count = m_aEventSinkHelpers.Count;
+                count = ((m_aEventSinkHelpers == null) ? 0 : m_aEventSinkHelpers.Count);
                 int i;
                 i = 0;
                 for (
@@ -633,7 +633,7 @@ namespace DHTMLEDLib {
             System.Threading.Monitor.Enter(this);
             try {
                 int count;
-                count = m_aEventSinkHelpers.Count;
+                count = ((m_aEventSinkHelpers == null) ? 0 : m_aEventSinkHelpers.Count);
                 int i;
                 i = 0;
                 for (
@@ -690,7 +690,7 @@ namespace DHTMLEDLib {
             System.Threading.Monitor.Enter(this);
             try {
                 int count;
-                count = m_aEventSinkHelpers.Count;
+                count = ((m_aEventSinkHelpers == null) ? 0 : m_aEventSinkHelpers.Count);
                 int i;
                 i = 0;
                 for (
@@ -747,7 +747,7 @@ namespace DHTMLEDLib {
             System.Threading.Monitor.Enter(this);
             try {
                 int count;
-                count = m_aEventSinkHelpers.Count;
+                count = ((m_aEventSinkHelpers == null) ? 0 : m_aEventSinkHelpers.Count);
                 int i;
                 i = 0;
                 for (
@@ -804,7 +804,7 @@ namespace DHTMLEDLib {
             System.Threading.Monitor.Enter(this);
             try {
                 int count;
-                count = m_aEventSinkHelpers.Count;
+                count = ((m_aEventSinkHelpers == null) ? 0 : m_aEventSinkHelpers.Count);
                 int i;
                 i = 0;
                 for (
@@ -861,7 +861,7 @@ namespace DHTMLEDLib {
             System.Threading.Monitor.Enter(this);
             try {
                 int count;
-                count = m_aEventSinkHelpers.Count;
+                count = ((m_aEventSinkHelpers == null) ? 0 : m_aEventSinkHelpers.Count);
                 int i;
                 i = 0;
                 for (
@@ -918,7 +918,7 @@ namespace DHTMLEDLib {
             System.Threading.Monitor.Enter(this);
             try {
                 int count;
-                count = m_aEventSinkHelpers.Count;
+                count = ((m_aEventSinkHelpers == null) ? 0 : m_aEventSinkHelpers.Count);
                 int i;
                 i = 0;
                 for (
@@ -975,7 +975,7 @@ namespace DHTMLEDLib {
             System.Threading.Monitor.Enter(this);
             try {
                 int count;
-                count = m_aEventSinkHelpers.Count;
+                count = ((m_aEventSinkHelpers == null) ? 0 : m_aEventSinkHelpers.Count);
                 int i;
                 i = 0;
                 for (
@@ -1032,7 +1032,7 @@ namespace DHTMLEDLib {
             System.Threading.Monitor.Enter(this);
             try {
                 int count;
-                count = m_aEventSinkHelpers.Count;
+                count = ((m_aEventSinkHelpers == null) ? 0 : m_aEventSinkHelpers.Count);
                 int i;
                 i = 0;
                 for (
@@ -1089,7 +1089,7 @@ namespace DHTMLEDLib {
             System.Threading.Monitor.Enter(this);
             try {
                 int count;
-                count = m_aEventSinkHelpers.Count;
+                count = ((m_aEventSinkHelpers == null) ? 0 : m_aEventSinkHelpers.Count);
                 int i;
                 i = 0;
                 for (
@@ -1146,7 +1146,7 @@ namespace DHTMLEDLib {
             System.Threading.Monitor.Enter(this);
             try {
                 int count;
-                count = m_aEventSinkHelpers.Count;
+                count = ((m_aEventSinkHelpers == null) ? 0 : m_aEventSinkHelpers.Count);
                 int i;
                 i = 0;
                 for (
