@@ -358,7 +358,7 @@ Partial Public Class EditDocument
         SyntaxBoxControl1.AutoListAdd("max", ".max(", "Returns the greater of zero or more supplied numeric expressions", 1)
         SyntaxBoxControl1.AutoListAdd("min", ".min(", "Returns the lesser of zero or more supplied numeric expressions", 1)
         SyntaxBoxControl1.AutoListAdd("PI", ".PI", "Returns the ratio of the circumference of a circle to its diameter, approximately 3.141592653589793.", 2)
-        SyntaxBoxControl1.AutoListAdd("pow", ".pow", "Returns the value of a base expression taken to a specified power", 1)
+        SyntaxBoxControl1.AutoListAdd("pow", ".pow(", "Returns the value of a base expression taken to a specified power", 1)
         ' random takes no arguments, so its snippet is complete with both parentheses.
         SyntaxBoxControl1.AutoListAdd("random", ".random()", "Returns a pseudorandom number between 0 and 1", 1)
         SyntaxBoxControl1.AutoListAdd("round", ".round(", "Returns a supplied numeric expression rounded to the nearest integer", 1)
@@ -412,7 +412,7 @@ Partial Public Class EditDocument
         SyntaxBoxControl1.AutoListAdd("max", ".max(", "Returns the greater of zero or more supplied numeric expressions", 1)
         SyntaxBoxControl1.AutoListAdd("min", ".min(", "Returns the lesser of zero or more supplied numeric expressions", 1)
         SyntaxBoxControl1.AutoListAdd("PI", ".PI", "Returns the ratio of the circumference of a circle to its diameter, approximately 3.141592653589793.", 2)
-        SyntaxBoxControl1.AutoListAdd("pow", ".pow", "Returns the value of a base expression taken to a specified power", 1)
+        SyntaxBoxControl1.AutoListAdd("pow", ".pow(", "Returns the value of a base expression taken to a specified power", 1)
         SyntaxBoxControl1.AutoListAdd("random", ".random()", "Returns a pseudorandom number between 0 and 1", 1)
         SyntaxBoxControl1.AutoListAdd("round", ".round(", "Returns a supplied numeric expression rounded to the nearest integer", 1)
         SyntaxBoxControl1.AutoListAdd("sin", ".sin(", "Returns the sine of a number ", 1)
