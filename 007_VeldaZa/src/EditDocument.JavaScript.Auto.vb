@@ -67,8 +67,7 @@ Partial Public Class EditDocument
     End Function
 
     ''' <summary>
-    ''' Same steps for navigator members; properties use icon 2 and the method entries use icons 1
-    ''' and 11.
+    ''' Same steps for navigator members; properties use icon 2 and the method entries use icon 1.
     ''' </summary>
     Public Function JavaScriptNavigationTip()
         On Error Resume Next
@@ -90,10 +89,8 @@ Partial Public Class EditDocument
         ' The display text itself contains a dot, so selecting this entry inserts a two-level
         ' path: plugins, then refresh followed by an opening parenthesis.
         SyntaxBoxControl1.AutoListAdd("plugins.refresh", ".plugins.refresh(", "Makes newly-installed plugins available and updates relevent arrays such as the plugins array.", 1)
-        ' preference and taintEnabled are methods but use icon 11, the same number the image list
-        ' gives its event handlers, so they show that image rather than icon 1.
-        SyntaxBoxControl1.AutoListAdd("preference", ".preference(", "allows a signed script to get and set certain Navigator preferences.", 11)
-        SyntaxBoxControl1.AutoListAdd("taintEnabled", ".taintEnabled()", "Determines whether or not data tainting is enabled returning true if it is, and false if not.", 11)
+        SyntaxBoxControl1.AutoListAdd("preference", ".preference(", "allows a signed script to get and set certain Navigator preferences.", 1)
+        SyntaxBoxControl1.AutoListAdd("taintEnabled", ".taintEnabled()", "Determines whether or not data tainting is enabled returning true if it is, and false if not.", 1)
         SyntaxBoxControl1.AutoListEndLoad()
         SyntaxBoxControl1.AutoListPosition = _
             New TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
