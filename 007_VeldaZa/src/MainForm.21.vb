@@ -55,6 +55,7 @@ Partial Public Class MainForm
                     ' FileMode.Create truncates an existing file, so each run replaces the
                     ' previous temporary script rather than appending to it.
                     Dim tmyFileStream As New System.IO.FileStream(tmyScriptFile, IO.FileMode.Create)
+                    If Err.Number <> 0 Then MsgBox(Err.Description) : Exit Sub
                     Dim tmyStreamWriter As New System.IO.StreamWriter(tmyFileStream)
 
                     tmyStreamWriter.Write(ActiveDoc.SyntaxBoxControl1.Document.Text)
@@ -62,14 +63,17 @@ Partial Public Class MainForm
                     ' The full editor text is therefore on disk before the process start that
                     ' follows.
                     tmyStreamWriter.Close()
+                    If Err.Number <> 0 Then MsgBox(Err.Description) : Exit Sub
 
                     ShellOpen(MY_VBS)
                 ElseIf ComboBoxScripts.SelectedItem Is "WScript" Then
                     Dim tmyScriptFile As String = Appath + ".\bin\Temp\" + "test.vbs"
                     Dim tmyFileStream As New System.IO.FileStream(tmyScriptFile, IO.FileMode.Create)
+                    If Err.Number <> 0 Then MsgBox(Err.Description) : Exit Sub
                     Dim tmyStreamWriter As New System.IO.StreamWriter(tmyFileStream)
                     tmyStreamWriter.Write(ActiveDoc.SyntaxBoxControl1.Document.Text)
                     tmyStreamWriter.Close()
+                    If Err.Number <> 0 Then MsgBox(Err.Description) : Exit Sub
 
                     ShellOpen(MY_VBS)
 
@@ -95,20 +99,24 @@ Partial Public Class MainForm
                 If ComboBoxScripts.SelectedItem Is "CScript" Then
                     Dim tmyScriptFile As String = Appath + ".\bin\Temp\" + "test.js"
                     Dim tmyFileStream As New System.IO.FileStream(tmyScriptFile, IO.FileMode.Create)
+                    If Err.Number <> 0 Then MsgBox(Err.Description) : Exit Sub
                     Dim tmyStreamWriter As New System.IO.StreamWriter(tmyFileStream)
 
                     tmyStreamWriter.Write(ActiveDoc.SyntaxBoxControl1.Document.Text)
                     tmyStreamWriter.Close()
+                    If Err.Number <> 0 Then MsgBox(Err.Description) : Exit Sub
 
                     ShellOpen(MY_JS)
 
                 ElseIf ComboBoxScripts.SelectedItem Is "WScript" Then
                     Dim tmyScriptFile As String = Appath + ".\bin\Temp\" + "test.js"
                     Dim tmyFileStream As New System.IO.FileStream(tmyScriptFile, IO.FileMode.Create)
+                    If Err.Number <> 0 Then MsgBox(Err.Description) : Exit Sub
                     Dim tmyStreamWriter As New System.IO.StreamWriter(tmyFileStream)
 
                     tmyStreamWriter.Write(ActiveDoc.SyntaxBoxControl1.Document.Text)
                     tmyStreamWriter.Close()
+                    If Err.Number <> 0 Then MsgBox(Err.Description) : Exit Sub
 
                     ShellOpen(MY_JS)
                 Else : MsgBox("You must select a ""Script Type"" before execution")
