@@ -681,12 +681,16 @@ Public Class ToolWindowsTests
             Assert.False(Member(ui.Form, "Label33").Visible)
 
             File.WriteAllText(a, "Hello hello HELLO")
+            Dim ansi As Encoding = Encoding.GetEncoding(1252)
+            Dim c As String = Path.Combine(top, "sub", "c.txt")
+            File.WriteAllBytes(c, ansi.GetBytes("café hello"))
             Member(ui.Form, "chkCase").Checked = True
             Member(ui.Form, "chkSubdirectories").Checked = True
             ui.Answer("Yes", "OK")
             ui.Press(ui.Form, "btnReplace")
             Assert.Equal("Hello bye HELLO", File.ReadAllText(a))
             Assert.Equal("bye", File.ReadAllText(b))
+            Assert.Equal(ansi.GetBytes("café bye"), File.ReadAllBytes(c))
 
             ui.Press(ui.Form, "Push3DButtonClearAll")
             Assert.Equal("||", Member(ui.Form, "buttonEdit2").TextBox.Text & "|" & Member(ui.Form, "txtSearch").Text & "|" & Member(ui.Form, "txtReplace").Text)
@@ -741,6 +745,15 @@ Public Class ToolWindowsTests
             ui.Press(ui.Form, "ButtonRenameExt")
             Assert.StartsWith("Remove the period", ui.Messages.Last())
             Assert.True(File.Exists(Path.Combine(ui.Dir, "a.log")))
+
+            ' a.txt would become a.log, which another file holds: both files are kept.
+            File.WriteAllText(Path.Combine(ui.Dir, "a.txt"), "new a")
+            Member(ui.Form, "ExtTextBox").Text = "log"
+            ui.Answer("OK")
+            ui.Press(ui.Form, "ButtonRenameExt")
+            Assert.StartsWith("ERROR:", ui.Messages.Last())
+            Assert.Equal("a.txt", File.ReadAllText(Path.Combine(ui.Dir, "a.log")))
+            Assert.Equal("new a", File.ReadAllText(Path.Combine(ui.Dir, "a.txt")))
         End Using
     End Sub
 
