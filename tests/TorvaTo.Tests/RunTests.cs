@@ -1,4 +1,4 @@
-// Issue 7: Launcher.Main runs a script file named on its command line.
+// Launcher.Main runs a script file named on its command line.
 using System;
 using System.IO;
 using System.Windows.Forms;

@@ -1,4 +1,4 @@
-// Issue 8: the settings dialog, the tray menu, portable scripts and the script API.
+// The settings dialog, the tray menu, portable scripts and the script API.
 using System;
 using System.IO;
 using System.Linq;

@@ -2,7 +2,7 @@ Imports System.ComponentModel
 Imports System.Net
 
 ''' <summary>
-''' Issue 17: the preview of the document in the internal browser and the external one, the browser
+''' The preview of the document in the internal browser and the external one, the browser
 ''' toolbar, the help tree, web site, purchase, About and Register, from the main window.
 ''' </summary>
 Public Class BrowserHelpTests

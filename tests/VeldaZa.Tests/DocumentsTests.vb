@@ -61,7 +61,7 @@ Public MustInherit Class EditorWindowTest
 
 End Class
 
-''' <summary>Issue 15's documents: new, from a template, open, recent files, file panel, save, close, print, exit.</summary>
+''' <summary>The documents: new, from a template, open, recent files, file panel, save, close, print, exit.</summary>
 Public Class DocumentsTests
     Inherits EditorWindowTest
 

@@ -1,6 +1,6 @@
 Imports System.Drawing
 
-''' <summary>Issue 15's editing of the active document, from the main window's toolbars and panels and the document's menus.</summary>
+''' <summary>The editing of the active document, from the main window's toolbars and panels and the document's menus.</summary>
 Public Class EditingTests
     Inherits EditorWindowTest
 

@@ -1,5 +1,5 @@
 ''' <summary>
-''' The main window's events of issue 14: the file list's context menu, the task manager, services and
+''' The main window's events: the file list's context menu, the task manager, services and
 ''' regular-expression pages, the editor-tools toolbar and the system-tools tree.
 ''' </summary>
 Public Class MainWindowEventsTests

@@ -1,7 +1,7 @@
 Imports System.Threading
 
 ''' <summary>
-''' The main window for one test of issue 16, as Window17 answers its dialogs, with a document to
+''' The main window for one test, as Window17 answers its dialogs, with a document to
 ''' write the script in. Once per run the machine is set up as README says: vbnc on the PATH and, in a
 ''' folder of the tests' own, the file associations of stubs/hosts/associate, naming the TorvaTo host
 ''' of this folder; the Windows hosts' stand-ins note each start in HostLog.

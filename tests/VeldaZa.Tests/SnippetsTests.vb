@@ -1,4 +1,4 @@
-''' <summary>Issue 15's snippet library: the My Code panel's folder list, its snippet editor and their context menu.</summary>
+''' <summary>The snippet library: the My Code panel's folder list, its snippet editor and their context menu.</summary>
 Public Class SnippetsTests
     Inherits EditorWindowTest
 

@@ -4,7 +4,7 @@ Imports System.Reflection
 Imports System.Text
 
 ''' <summary>
-''' The main window for one test of issue 17, in a fresh folder, with a timer that answers the
+''' The main window for one test, in a fresh folder, with a timer that answers the
 ''' program's modal dialogs in turn as a user would: a caption presses that button (on a message box
 ''' or an input box), a path is typed into a file dialog and opened or saved, an action does what it
 ''' says. A dialog nobody queued an answer for is closed, so no test blocks on it.
@@ -201,7 +201,7 @@ Friend NotInheritable Class LocalWeb
 End Class
 
 ''' <summary>
-''' Issue 17: the tool windows the main window opens (binary compare, class generator, MessageBox
+''' The tool windows the main window opens (binary compare, class generator, MessageBox
 ''' wizard, XML editor), each from its command.
 ''' </summary>
 Public Class ToolWindowsTests

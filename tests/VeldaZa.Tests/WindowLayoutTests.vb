@@ -1,5 +1,5 @@
 ''' <summary>
-''' Issue 17: the window layout from the main window's Window and View menus and its window toolbar:
+''' The window layout from the main window's Window and View menus and its window toolbar:
 ''' tile, cascade, arrange, tabbed windows on and off, each docked panel and toolbar shown and hidden,
 ''' the docking layout restored.
 ''' </summary>
