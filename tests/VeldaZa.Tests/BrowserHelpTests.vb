@@ -13,7 +13,7 @@ Public Class BrowserHelpTests
 
     <Fact>
     Public Sub PreviewShowsTheDocumentInTheInternalBrowserAndHandsItToTheExternalOne()
-        Using ui As New Window17
+        Using ui As New AnsweringWindow
             Dim opened As String = ui.FakeOpener()
             Member(ui.Form.ActiveMdiChild, "SyntaxDocument1").Text = "<html><body><h1>Preview me</h1></body></html>"
 
@@ -32,7 +32,7 @@ Public Class BrowserHelpTests
 
     <Fact>
     Public Sub BrowserToolbarGoesBackForwardHomeRefreshesAndStops()
-        Using ui As New Window17, web As New LocalWeb
+        Using ui As New AnsweringWindow, web As New LocalWeb
             Dim address As ComboBox = Member(ui.Form, "ComboBoxNav")
             ui.Menu(ui.Form, "MenuItem140")
             address.Text = web.Url & "one"
@@ -65,7 +65,7 @@ Public Class BrowserHelpTests
 
     <Fact>
     Public Sub AnAddressTooShortToBeAUrlIsRefused()
-        Using ui As New Window17
+        Using ui As New AnsweringWindow
             ui.Menu(ui.Form, "MenuItem92")
             Dim address As ComboBox = Member(ui.Form, "ComboBoxNav")
             address.Text = "localhost/a"
@@ -79,7 +79,7 @@ Public Class BrowserHelpTests
     <Fact>
     Public Sub HelpTreeShowsItsLocalPagesAndWebAddresses()
         Dim proxy As IWebProxy = WebRequest.DefaultWebProxy
-        Using ui As New Window17, web As New LocalWeb
+        Using ui As New AnsweringWindow, web As New LocalWeb
             WebRequest.DefaultWebProxy = New WebProxy(web.Url)
             Try
                 Dim tree As TreeView = CType(Member(ui.Form, "UltraTreeHelp"), Control).Controls(0)
@@ -100,7 +100,7 @@ Public Class BrowserHelpTests
     <Fact>
     Public Sub HelpMenuOpensTheSiteAndPurchasePageShowsAboutAndRegistersAKeyTheNextStartStillRefuses()
         Dim licence As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "VeldaZa.MainForm.lic")
-        Using ui As New Window17
+        Using ui As New AnsweringWindow
             Dim opened As String = ui.FakeOpener()
             ui.Menu(ui.Form, "MenuItem32")
             ui.Menu(ui.Form, "MenuItem33")

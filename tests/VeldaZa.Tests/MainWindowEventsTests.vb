@@ -8,9 +8,9 @@ Public Class MainWindowEventsTests
     <Fact>
     Public Sub FileListMenuOpensTheChosenFileAndRunsItWithItsProgram()
         ' A document that is not itself executable, run by the program the desktop's opener has for it
-        ' (the associations Scripts16 sets up).
+        ' (the associations ScriptWindow sets up).
         Dim script As String = Save("words.pl", "open(F, '>', '" & Path.Combine(dir, "ran") & "'); print F 'ran'; close(F);" & vbLf)
-        Dim associations As String = Scripts16.Setup
+        Dim associations As String = ScriptWindow.Setup
         Dim files = Member(form, "FileListBox1")
         files.Folder = dir
         files.SelectedItem = "words.pl"
@@ -111,7 +111,7 @@ Public Class MainWindowEventsTests
         Assert.StartsWith("ERROR: ", Member(form, "TextBox3").Text)
     End Sub
 
-    ' Sort and Normalize (MySortX, AutoCaseParser) are tried through this toolbar by EditorToolsTests16.
+    ' Sort and Normalize (MySortX, AutoCaseParser) are tried through this toolbar by EditorToolsTests.
     <Fact>
     Public Sub EditorToolsMarkAndClearBookmarksAndPageThroughTheDocument()
         Dim doc = form.ActiveMdiChild

@@ -1,16 +1,16 @@
 Imports System.Threading
 
 ''' <summary>
-''' The main window for one test, as Window17 answers its dialogs, with a document to
+''' The main window for one test, as AnsweringWindow answers its dialogs, with a document to
 ''' write the script in. Once per run the machine is set up as README says: vbnc on the PATH and, in a
 ''' folder of the tests' own, the file associations of stubs/hosts/associate, naming the TorvaTo host
 ''' of this folder; the Windows hosts' stand-ins note each start in HostLog.
 ''' </summary>
-Friend NotInheritable Class Scripts16
-    Inherits Window17
+Friend NotInheritable Class ScriptWindow
+    Inherits AnsweringWindow
 
     Public Shared ReadOnly Root As String = FindRoot(AppDomain.CurrentDomain.BaseDirectory)
-    Public Shared ReadOnly Setup As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "vz16-" & Guid.NewGuid().ToString("N"))).FullName
+    Public Shared ReadOnly Setup As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "vz-scripts-" & Guid.NewGuid().ToString("N"))).FullName
     Public Shared ReadOnly HostLog As String = Path.Combine(Setup, "hosts.log")
 
     Shared Sub New()
@@ -98,7 +98,7 @@ Public Class ScriptsTests
 
     <Fact>
     Public Sub CSharpDocument_IsBuiltToAnExeAndRun()
-        Using w As New Scripts16
+        Using w As New ScriptWindow
             w.Document("hello.cs", String.Format(ExeNote, Path.Combine(w.Dir, "ran.txt")))
             w.Choose("ComboBoxComType", "C#Sharp")
             w.Tool("ToolBarNet", "ToolBarButtonExecute")
@@ -110,7 +110,7 @@ Public Class ScriptsTests
 
     <Fact>
     Public Sub VisualBasicDocument_IsBuiltToAnExe()
-        Using w As New Scripts16
+        Using w As New ScriptWindow
             w.Document("hello.vb", "Module Hello" & vbLf & "Sub Main()" & vbLf & "End Sub" & vbLf & "End Module" & vbLf)
             w.Choose("ComboBoxComType", "VB.Net")
             w.Tool("ToolBarNet", "ToolBarButtonBuild")
@@ -122,7 +122,7 @@ Public Class ScriptsTests
 
     <Fact>
     Public Sub CompileErrors_AreListedInTheOutputPanel_AndNothingRuns()
-        Using w As New Scripts16
+        Using w As New ScriptWindow
             w.Document("bad.cs", "class Bad { static void Main() { int x = ""text""; } }")
             w.Choose("ComboBoxComType", "C#Sharp")
             w.Tool("ToolBarNet", "ToolBarButtonExecute")
@@ -136,7 +136,7 @@ Public Class ScriptsTests
 
     <Fact>
     Public Sub CompileType_MustMatchTheFile_AndAnUntitledFileIsSavedFirst()
-        Using w As New Scripts16
+        Using w As New ScriptWindow
             w.Document("hello.vb", "Module Hello : End Module")
             w.Choose("ComboBoxComType", "C#Sharp")
             w.Tool("ToolBarNet", "ToolBarButtonBuild")
@@ -153,18 +153,18 @@ Public Class ScriptsTests
     Public Sub PerlScript_SavedAndRun_WithTheNoticeOnce()
         Dim marker As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "bin", "Config", "PerlChk.chk")
         File.Delete(marker)
-        Using w As New Scripts16
+        Using w As New ScriptWindow
             Dim script As String = "open(F, '>>', '" & Path.Combine(w.Dir, "perl.txt") & "'); print F ""perl ran\n""; close(F);"
             w.Document("hello.pl", script)
-            Scripts16.Editor(w.Form.ActiveMdiChild).Document.Modified = True
+            ScriptWindow.Editor(w.Form.ActiveMdiChild).Document.Modified = True
             w.Answer("OK", "Yes")
             w.Tool("ToolBarScripts", "ToolBarButtonRunPerl")
             Assert.Equal("perl ran", w.ReadWhenWritten("perl.txt"))
             Assert.Equal(script, File.ReadAllText(Path.Combine(w.Dir, "hello.pl")))
-            Scripts16.Editor(w.Form.ActiveMdiChild).Document.Modified = False
+            ScriptWindow.Editor(w.Form.ActiveMdiChild).Document.Modified = False
             w.Tool("ToolBarScripts", "ToolBarButtonRunPerl")
 
-            Assert.True(WaitFor(Function() Scripts16.Lines(Path.Combine(w.Dir, "perl.txt")).Length = 2))
+            Assert.True(WaitFor(Function() ScriptWindow.Lines(Path.Combine(w.Dir, "perl.txt")).Length = 2))
             Assert.Equal(2, w.Messages.Count)
             Assert.StartsWith("VeldaZa will attempt to execute the current file. You must have Perl", w.Messages(0))
             Assert.Equal("Would you like to save changes before executing?", w.Messages(1))
@@ -174,11 +174,11 @@ Public Class ScriptsTests
 
     <Fact>
     Public Sub RexxAndPhp_TemporaryScriptsRun()
-        Using w As New Scripts16
+        Using w As New ScriptWindow
             w.Document(Nothing, "call lineout '" & Path.Combine(w.Dir, "rexx.txt") & "', 'rexx ran'")
             w.Menu("MenuItem187")
             Assert.Equal("rexx ran", w.ReadWhenWritten("rexx.txt"))
-            Scripts16.Editor(w.Form.ActiveMdiChild).Document.Text = "<?php file_put_contents('" & Path.Combine(w.Dir, "php.txt") & "', 'php ran');"
+            ScriptWindow.Editor(w.Form.ActiveMdiChild).Document.Text = "<?php file_put_contents('" & Path.Combine(w.Dir, "php.txt") & "', 'php ran');"
             w.Menu("MenuItem188")
 
             Assert.Equal("php ran", w.ReadWhenWritten("php.txt"))
@@ -190,13 +190,13 @@ Public Class ScriptsTests
         For Each marker As String In {"PHPChk.chk", "RexxChk.chk"}
             File.Delete(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "bin", "Config", marker))
         Next
-        Using w As New Scripts16
+        Using w As New ScriptWindow
             w.Document("notes.txt", "<?php file_put_contents('" & Path.Combine(w.Dir, "php.txt") & "', 'php ran');")
             w.Answer("OK", "OK", "OK", "OK", "No", "OK")
             w.Tool("ToolBarScripts", "ToolBarButtonRunPHP")
             w.Tool("ToolBarScripts", "ToolBarButtonRunRexx")
             CallByName(w.Form.ActiveMdiChild, "filename", CallType.Let, Path.Combine(w.Dir, "hello.php"))
-            Scripts16.Editor(w.Form.ActiveMdiChild).Document.Modified = True
+            ScriptWindow.Editor(w.Form.ActiveMdiChild).Document.Modified = True
             w.Tool("ToolBarScripts", "ToolBarButtonRunPHP")
             Thread.Sleep(1000)
             Application.DoEvents()
@@ -211,9 +211,9 @@ Public Class ScriptsTests
 
     <Fact>
     Public Sub GeneralExecute_RunsTheSavedFileWithItsAssociatedProgram()
-        Using w As New Scripts16
+        Using w As New ScriptWindow
             w.Document("hello.cgi", "open(F, '>', '" & Path.Combine(w.Dir, "cgi.txt") & "'); print F 'perl ran'; close(F);")
-            File.WriteAllText(Path.Combine(w.Dir, "hello.cgi"), Scripts16.Editor(w.Form.ActiveMdiChild).Document.Text)
+            File.WriteAllText(Path.Combine(w.Dir, "hello.cgi"), ScriptWindow.Editor(w.Form.ActiveMdiChild).Document.Text)
             w.Tool("ToolBarScripts", "ToolBarButtonGeneralExecute")
 
             Assert.Equal("perl ran", w.ReadWhenWritten("cgi.txt"))
@@ -222,8 +222,8 @@ Public Class ScriptsTests
 
     <Fact>
     Public Sub WindowsScriptHosts_AreHandedTheirScripts()
-        Dim before As Integer = Scripts16.Lines(Scripts16.HostLog).Length
-        Using w As New Scripts16
+        Dim before As Integer = ScriptWindow.Lines(ScriptWindow.HostLog).Length
+        Using w As New ScriptWindow
             w.Document(Nothing, "WScript.Echo ""hello""")
             w.Choose("ComboBoxScriptType", "C#Sharp")
             w.Tool("ToolBarNetScripts", "ToolBarButtonNScript")
@@ -234,33 +234,33 @@ Public Class ScriptsTests
             w.Menu("MenuItem185")
 
             Dim temp As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "bin", "Temp")
-            Assert.Equal({"cmd.exe", "kix32.exe", "nscript.exe", "wscript.exe", "wscript.exe"}, Scripts16.HostsStarted(before, 5).Select(Function(l) l.Split(" "c)(0)).OrderBy(Function(h) h))
-            Assert.All(Scripts16.HostsStarted(before, 5), Sub(l) Assert.StartsWith(temp, Path.GetFullPath(l.Substring(l.LastIndexOf(" with ") + 6))))
+            Assert.Equal({"cmd.exe", "kix32.exe", "nscript.exe", "wscript.exe", "wscript.exe"}, ScriptWindow.HostsStarted(before, 5).Select(Function(l) l.Split(" "c)(0)).OrderBy(Function(h) h))
+            Assert.All(ScriptWindow.HostsStarted(before, 5), Sub(l) Assert.StartsWith(temp, Path.GetFullPath(l.Substring(l.LastIndexOf(" with ") + 6))))
             Assert.Equal("WScript.Echo ""hello""", File.ReadAllText(Path.Combine(temp, "test.vbs")))
         End Using
     End Sub
 
     <Fact>
     Public Sub CompareAndXmlZip_StartTheirParts_AndTheOtherXmlToolsTheirStandIns()
-        Dim before As Integer = Scripts16.Lines(Scripts16.HostLog).Length
-        Using w As New Scripts16
+        Dim before As Integer = ScriptWindow.Lines(ScriptWindow.HostLog).Length
+        Using w As New ScriptWindow
             w.Tool("ToolBarToolBox", "ToolBarButtonDirFileCompare")
             w.Tool("ToolBarXML", "ToolBarButtonXMLZip")
             w.Tool("ToolBarXML", "ToolBarButtonXMLQuery")
 
             Dim parts As Integer() = {}
             Assert.True(WaitFor(Function()
-                                    parts = Scripts16.Running("bin/Utilities/FileDirCom.exe").Concat(Scripts16.Running("bin/Utilities/XMLZip.exe")).ToArray()
+                                    parts = ScriptWindow.Running("bin/Utilities/FileDirCom.exe").Concat(ScriptWindow.Running("bin/Utilities/XMLZip.exe")).ToArray()
                                     Return parts.Length = 2
                                 End Function))
             Array.ForEach(parts, Sub(id) Process.GetProcessById(id).Kill())
-            Assert.StartsWith("XMLQuery.exe is a Windows program", Scripts16.HostsStarted(before, 1).Single())
+            Assert.StartsWith("XMLQuery.exe is a Windows program", ScriptWindow.HostsStarted(before, 1).Single())
         End Using
     End Sub
 
     <Fact>
     Public Sub NetScript_RunsInTorvaTo_BeforeItsTemporaryFileIsCleared()
-        Using w As New Scripts16
+        Using w As New ScriptWindow
             w.Document(Nothing, "public class Script : TorvaTo.ScriptBase { public static void Main() { System.IO.File.WriteAllText(""" & Path.Combine(w.Dir, "torvato.txt") & """, ""TorvaTo ran""); } }")
             w.Choose("ComboBoxScriptType", "C#Sharp")
             w.Tool("ToolBarNetScripts", "ToolBarButtonEldator")
@@ -279,31 +279,31 @@ Public Class ScriptsTests
 
 End Class
 
-Public Class EditorToolsTests16
+Public Class EditorToolsTests
 
     <Fact>
     Public Sub SortButton_ShowsTheDocumentsLinesSorted()
-        Using w As New Scripts16
+        Using w As New ScriptWindow
             w.Document(Nothing, "pear" & vbCrLf & "apple" & vbCrLf & "fig")
             w.Tool("ToolBarEditorTools", "ToolBarButtonSort")
 
             Assert.StartsWith("Results ", w.Form.ActiveMdiChild.Text)
-            Assert.Equal("apple" & vbCrLf & "fig" & vbCrLf & "pear" & vbCrLf, Scripts16.Editor(w.Form.ActiveMdiChild).Document.Text)
+            Assert.Equal("apple" & vbCrLf & "fig" & vbCrLf & "pear" & vbCrLf, ScriptWindow.Editor(w.Form.ActiveMdiChild).Document.Text)
         End Using
     End Sub
 
     <Fact>
     Public Sub NormalizeButton_WritesTheKeywordsInTheirCase_AndTurnsItOffAgain()
-        Using w As New Scripts16
+        Using w As New ScriptWindow
             Dim doc As Form = w.Document(Nothing, "public module hello" & vbCrLf & "  dim DIM_X as string = ""end if""" & vbCrLf & "end module")
             Dim view As TreeView = CType(Member(w.Form, "UltraTreeSyntax"), Control).Controls.OfType(Of TreeView)().First()
             view.SelectedNode = Nodes(view.Nodes).First(Function(n) "VB.Net".Equals(n.Tag))
             w.Tool("ToolBarEditorTools", "ToolBarButtonNormalize")
 
-            Assert.EndsWith("AC\VBNet.syn", Scripts16.Editor(doc).Document.SyntaxFile)
-            Assert.Equal("Public Module hello" & vbCrLf & "  Dim DIM_X As String = ""end if""" & vbCrLf & "End Module", Scripts16.Editor(doc).Document.Text)
+            Assert.EndsWith("AC\VBNet.syn", ScriptWindow.Editor(doc).Document.SyntaxFile)
+            Assert.Equal("Public Module hello" & vbCrLf & "  Dim DIM_X As String = ""end if""" & vbCrLf & "End Module", ScriptWindow.Editor(doc).Document.Text)
             w.Tool("ToolBarEditorTools", "ToolBarButtonNormalize")
-            Assert.EndsWith("Syntax\VBNet.syn", Scripts16.Editor(doc).Document.SyntaxFile)
+            Assert.EndsWith("Syntax\VBNet.syn", ScriptWindow.Editor(doc).Document.SyntaxFile)
         End Using
     End Sub
 

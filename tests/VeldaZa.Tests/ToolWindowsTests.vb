@@ -9,11 +9,11 @@ Imports System.Text
 ''' or an input box), a path is typed into a file dialog and opened or saved, an action does what it
 ''' says. A dialog nobody queued an answer for is closed, so no test blocks on it.
 ''' </summary>
-Friend Class Window17
+Friend Class AnsweringWindow
     Implements IDisposable
 
     Public ReadOnly Form As TestMainForm = NewWindow()
-    Public ReadOnly Dir As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "vz17-" & Guid.NewGuid().ToString("N"))).FullName
+    Public ReadOnly Dir As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "vz-window-" & Guid.NewGuid().ToString("N"))).FullName
     ''' <summary>The texts of the message boxes shown, in order.</summary>
     Public ReadOnly Messages As New List(Of String)
     Private ReadOnly answers As New Queue(Of Object)
@@ -206,18 +206,18 @@ End Class
 ''' </summary>
 Public Class ToolWindowsTests
 
-    Private Shared Sub Settings(ui As Window17, bytes As Integer, noMap As Boolean)
+    Private Shared Sub Settings(ui As AnsweringWindow, bytes As Integer, noMap As Boolean)
         ui.Answer(New Action(Of Form)(Sub(f)
                                           CType(Member(f, "mnuBytes"), MenuItem).PerformClick()
                                           CType(Member(f, "numBufferSize"), NumericUpDown).Value = bytes
                                           CType(Member(f, "chkDispBitMap"), CheckBox).Checked = noMap
-                                          Window17.Click(f, "OK")
+                                          AnsweringWindow.Click(f, "OK")
                                       End Sub))
     End Sub
 
     <Fact>
     Public Sub FileCompareFindsTheDifferenceAndMapsItWithItsSettingsKeptInTheRegistry()
-        Using ui As New Window17
+        Using ui As New AnsweringWindow
             Dim a As String = Path.Combine(ui.Dir, "a.bin"), b As String = Path.Combine(ui.Dir, "b.bin")
             File.WriteAllText(a, "ABCDEFGH")
             File.WriteAllText(b, "ABXDEFGZ")
@@ -249,7 +249,7 @@ Public Class ToolWindowsTests
 
     <Fact>
     Public Sub FileCompareByMd5PerBufferTellsMatchFromMismatchAndKeepsTheFileOnACancelledBrowse()
-        Using ui As New Window17
+        Using ui As New AnsweringWindow
             Dim a As String = Path.Combine(ui.Dir, "a.bin"), b As String = Path.Combine(ui.Dir, "b.bin"), c As String = Path.Combine(ui.Dir, "c.bin")
             File.WriteAllText(a, "ABCDEFGH")
             File.WriteAllText(b, "ABCDEFGH")
@@ -287,13 +287,13 @@ Public Class ToolWindowsTests
                    Member(f, "txtName").Text = name
                    Member(f, "cbTypes").SelectedIndex = type
                    Member(f, If(withProperty, "RbYesProperty", "RbNoProperty")).Checked = True
-                   Window17.Click(f, button)
+                   AnsweringWindow.Click(f, button)
                End Sub
     End Function
 
     <Fact>
     Public Sub ClassGeneratorAddsAndEditsFieldsAndSavesTheClass()
-        Using ui As New Window17
+        Using ui As New AnsweringWindow
             ui.Menu(ui.Form, "MenuItem163")
             Dim gen As VeldaZa.ClassGen = ui.Child(Of VeldaZa.ClassGen)()
             Dim fields As ListBox = Member(gen, "lbFields"), props As ListBox = Member(gen, "lbProperties")
@@ -328,7 +328,7 @@ Public Class ToolWindowsTests
 
     <Fact>
     Public Sub ClassGeneratorRefusesASecondFieldOfOneNameAndASaveWithoutAClassName()
-        Using ui As New Window17
+        Using ui As New AnsweringWindow
             ui.Menu(ui.Form, "MenuItem163")
             Dim gen As VeldaZa.ClassGen = ui.Child(Of VeldaZa.ClassGen)()
             ui.Answer(New Action(Of Form)(Sub(f)
@@ -344,7 +344,7 @@ Public Class ToolWindowsTests
 
     <Fact>
     Public Sub MessageBoxWizardPreviewsGeneratesAndCopiesTheCodeAndResets()
-        Using ui As New Window17
+        Using ui As New AnsweringWindow
             ui.Tool(ui.Form, "ToolBarToolBox", "ToolBarButtonMsgWiz")
             Dim wiz As VeldaZa.MBox = ui.Child(Of VeldaZa.MBox)()
             Member(wiz, "txtTitle").Text = "save changes"
@@ -354,7 +354,7 @@ Public Class ToolWindowsTests
             Dim preview As String = ""
             ui.Answer(New Action(Of Form)(Sub(f)
                                               preview = f.Text & ": " & String.Join(",", Descendants(f).OfType(Of Button)().Select(Function(b) b.Text))
-                                              Window17.Click(f, "No")
+                                              AnsweringWindow.Click(f, "No")
                                           End Sub))
             ui.Press(wiz, "btnPreview")
             Assert.Equal("Hello" & vbCrLf & "World", ui.Messages.Single())
@@ -388,7 +388,7 @@ Public Class ToolWindowsTests
 
     <Fact>
     Public Sub MessageBoxWizardWantsAMessageForEitherBox()
-        Using ui As New Window17
+        Using ui As New AnsweringWindow
             ui.Menu(ui.Form, "MenuItem149")
             Dim wiz As VeldaZa.MBox = ui.Child(Of VeldaZa.MBox)()
             Member(wiz, "txtCode").Document.Text = "kept"
@@ -402,7 +402,7 @@ Public Class ToolWindowsTests
 
     <Fact>
     Public Sub XmlEditorReadsAFileIntoTheGridShowsItsSchemaAndSavesIt()
-        Using ui As New Window17
+        Using ui As New AnsweringWindow
             Dim books As String = Path.Combine(ui.Dir, "books.xml"), saved As String = Path.Combine(ui.Dir, "saved.xml")
             File.WriteAllText(books, "<books><book><title>Emma</title><price>5</price></book><book><title>Ulysses</title><price>9</price></book></books>")
             ui.Tool(ui.Form, "ToolBarXML", "ToolBarButtonXMLEditor")
@@ -427,7 +427,7 @@ Public Class ToolWindowsTests
 
     <Fact>
     Public Sub XmlEditorsCancelledOpenReadsNoFileNamedAfterItsCaption()
-        Using ui As New Window17
+        Using ui As New AnsweringWindow
             ui.Menu(ui.Form, "MenuItem150")
             Dim editor As VeldaZa.XMLEdit = ui.Child(Of VeldaZa.XMLEdit)()
             ui.Answer("Cancel", "OK")
@@ -439,7 +439,7 @@ Public Class ToolWindowsTests
 
     <Fact>
     Public Sub HtmlDownloadFetchesAPageDirectlyAndThroughTheProxyAndSavesIt()
-        Using ui As New Window17, web As New LocalWeb
+        Using ui As New AnsweringWindow, web As New LocalWeb
             ui.Tool(ui.Form, "ToolBarToolBox", "ToolBarButtonHTML")
             Dim down As VeldaZa.DownHTML = ui.Child(Of VeldaZa.DownHTML)()
             Member(down, "txtAddress").Text = web.Url & "news.html"
@@ -469,7 +469,7 @@ Public Class ToolWindowsTests
     Public Sub HtmlDownloadTakesTheProxyFromTheInternetSettingsSaysWhenThereIsNoneAndWhenAPageCannotBeRead()
         Const settings As String = "Software\Microsoft\Windows\CurrentVersion\Internet Settings"
         Dim existed As Boolean = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(settings) IsNot Nothing
-        Using ui As New Window17, web As New LocalWeb
+        Using ui As New AnsweringWindow, web As New LocalWeb
             ui.Menu(ui.Form, "MenuItem148")
             Dim down As VeldaZa.DownHTML = ui.Child(Of VeldaZa.DownHTML)()
             Dim useProxy As CheckBox = Member(down, "chkUseProxy")
@@ -505,13 +505,13 @@ Public Class ToolWindowsTests
     Private Shared Function Typed(text As String) As Action(Of Form)
         Return Sub(f)
                    Descendants(f).OfType(Of TextBox)().First().Text = text
-                   Window17.Click(f, "OK")
+                   AnsweringWindow.Click(f, "OK")
                End Sub
     End Function
 
     <Fact>
     Public Sub WysiwygEditorMakesAPageFormatsAndEditsItThroughItsToolbarsAndMenusSavesAndOpensIt()
-        Using ui As New Window17
+        Using ui As New AnsweringWindow
             ui.Menu(ui.Form, "MenuItem197")
             Dim page As VeldaZa.DHTML = ui.Child(Of VeldaZa.DHTML)()
             Dim editor As Object = Member(page, "AxDHTMLEdit1")
@@ -592,7 +592,7 @@ Public Class ToolWindowsTests
 
     <Fact>
     Public Sub TheActiveDocumentGoesToTheWysiwygEditorAndWithoutOneAnEmptyPageIsOffered()
-        Using ui As New Window17
+        Using ui As New AnsweringWindow
             Dim saved As String = Path.Combine(ui.Dir, "page.html")
             Member(ui.Form.ActiveMdiChild, "SyntaxDocument1").Text = "<p>hello</p>"
             ui.Answer("OK", saved)
@@ -613,7 +613,7 @@ Public Class ToolWindowsTests
 
     <Fact>
     Public Sub AssemblyBrowserListsTheTypesShowsTheMembersAndInfoAndClears()
-        Using ui As New Window17
+        Using ui As New AnsweringWindow
             ui.ShowToolsPage("Assembly Browser")
             Dim assembly As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "licX.dll")
             ui.Answer(assembly)
@@ -645,7 +645,7 @@ Public Class ToolWindowsTests
 
     <Fact>
     Public Sub AssemblyBrowserSaysWhenAFileIsNotAnAssembly()
-        Using ui As New Window17
+        Using ui As New AnsweringWindow
             ui.ShowToolsPage("Assembly Browser")
             Dim notes As String = Path.Combine(ui.Dir, "notes.dll")
             File.WriteAllText(notes, "not an assembly")
@@ -659,7 +659,7 @@ Public Class ToolWindowsTests
 
     <Fact>
     Public Sub FindAndReplaceInFilesRewritesTheFolderShowingEachFileAndHonoursCaseAndSubfolders()
-        Using ui As New Window17
+        Using ui As New AnsweringWindow
             Dim top As String = Directory.CreateDirectory(Path.Combine(ui.Dir, "top")).FullName
             Dim a As String = Path.Combine(top, "a.txt"), b As String = Path.Combine(Directory.CreateDirectory(Path.Combine(top, "sub")).FullName, "b.txt")
             File.WriteAllText(a, "Hello hello HELLO")
@@ -671,7 +671,7 @@ Public Class ToolWindowsTests
             Dim progress As String = ""
             ui.Answer("Yes", New Action(Of Form)(Sub(f)
                                                      progress = Member(ui.Form, "Label33").Visible & " " & Member(ui.Form, "LblFilename").Text
-                                                     Window17.Click(f, "OK")
+                                                     AnsweringWindow.Click(f, "OK")
                                                  End Sub))
             ui.Press(ui.Form, "btnReplace")
             Assert.Equal("bye bye bye", File.ReadAllText(a))
@@ -699,7 +699,7 @@ Public Class ToolWindowsTests
 
     <Fact>
     Public Sub FindAndReplaceInFilesWantsAllThreeEntriesAnExistingPathAndConsent()
-        Using ui As New Window17
+        Using ui As New AnsweringWindow
             Dim a As String = Path.Combine(ui.Dir, "a.txt")
             File.WriteAllText(a, "hello")
             ui.ShowToolsPage("Find and Replace in Files")
@@ -723,7 +723,7 @@ Public Class ToolWindowsTests
 
     <Fact>
     Public Sub RenameExtensionsGivesEveryFileOfTheFolderTheNewOne()
-        Using ui As New Window17
+        Using ui As New AnsweringWindow
             For Each name As String In {"a.txt", "b.txt", "c.log"}
                 File.WriteAllText(Path.Combine(ui.Dir, name), name)
             Next

@@ -14,7 +14,7 @@ Public Class WindowLayoutTests
 
     <Fact>
     Public Sub WindowMenuTilesCascadesArrangesAndTabsTheDocuments()
-        Using ui As New Window17
+        Using ui As New AnsweringWindow
             ui.Menu(ui.Form, "MenuItem146")
             Application.DoEvents()
             Dim compare As Form = ui.Child(Of VeldaZa.frmMain)()
@@ -65,7 +65,7 @@ Public Class WindowLayoutTests
 
     <Fact>
     Public Sub ViewMenuShowsAndHidesEachPanelAndToolbarAndTheLayoutIsRestored()
-        Using ui As New Window17
+        Using ui As New AnsweringWindow
             Dim docking As Object = Member(ui.Form, "DockingManager1")
             Dim shown = Function(panel As String) CBool(docking.GetDockVisibility(Member(ui.Form, panel)))
             Dim check = Function(item As String) CType(Member(ui.Form, item), MenuItem).Checked
@@ -102,7 +102,7 @@ Public Class WindowLayoutTests
 
     <Fact>
     Public Sub RestorePanelsBringsBackTheLayoutSavedAtTheLastClose()
-        Using ui As New Window17
+        Using ui As New AnsweringWindow
             Dim docking As Object = Member(ui.Form, "DockingManager1")
             Try
                 ui.Menu(ui.Form, "MenuItem20")
