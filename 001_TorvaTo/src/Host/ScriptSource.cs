@@ -13,7 +13,7 @@ using TorvaTo.Engine;
 
 namespace TorvaTo.Host
 {
-	internal class ScriptInfo2 {
+	internal class ScriptDetails {
 		public string Title;
 		public string Copyright;
 		public string Signature;
@@ -33,7 +33,7 @@ namespace TorvaTo.Host
 		protected string Text;
 		protected ScriptLanguage LanguageKind;
 		protected ScriptHostKind ExecutionKind;
-		protected ScriptInfo2 Info;
+		protected ScriptDetails Info;
 		/// <summary>
 		/// DateTime.MinValue means no timestamp; the full constructor and FileScript replace it.
 		/// </summary>
@@ -42,15 +42,15 @@ namespace TorvaTo.Host
 		protected ScriptSource() {}
 		/// <summary>
 		/// A source built without a file: Path stays null, Kind keeps its default, and Info is an
-		/// empty ScriptInfo2.
+		/// empty ScriptDetails.
 		/// </summary>
 		private ScriptSource(ScriptLanguage l, string c) {
 			Text = c;
 			LanguageKind = l;
-			Info = new ScriptInfo2();
+			Info = new ScriptDetails();
 		}
 
-		public ScriptSource(string fn, ScriptLanguage l, ScriptHostKind f, string c, DateTime d, ScriptInfo2 a)
+		public ScriptSource(string fn, ScriptLanguage l, ScriptHostKind f, string c, DateTime d, ScriptDetails a)
 			: this(fn, l, f, c, d) {
 			FilePath = fn;
 			LanguageKind = l;
@@ -80,7 +80,7 @@ namespace TorvaTo.Host
 			get { return Modified; }
 		}
 
-		public ScriptInfo2 Author {
+		public ScriptDetails Author {
 			get { return Info; }
 		}
 
@@ -115,7 +115,7 @@ namespace TorvaTo.Host
 			// table throws here even when DetectKind knows it.
 			LanguageKind = DetectLanguage(fName);
 			ExecutionKind = DetectKind(fName);
-			Info = new ScriptInfo2();
+			Info = new ScriptDetails();
 
 			// Encoding.Default is the system ANSI code page; this StreamReader constructor still
 			// uses a byte order mark when the file has one.

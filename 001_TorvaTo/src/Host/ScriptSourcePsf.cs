@@ -24,8 +24,8 @@ namespace TorvaTo.Host
 		/// </summary>
 		private static ScriptSource ix(ScriptSource first, ScriptSource second)
 		{
-			ScriptInfo2 info = new ScriptInfo2();
-			foreach (FieldInfo fi in typeof(ScriptInfo2).GetFields())
+			ScriptDetails info = new ScriptDetails();
+			foreach (FieldInfo fi in typeof(ScriptDetails).GetFields())
 				fi.SetValue(info, fi.GetValue(first.Info) ?? fi.GetValue(second.Info));
 
 			return new ScriptSource(first.FilePath ?? second.FilePath,
@@ -46,7 +46,7 @@ namespace TorvaTo.Host
 			{
 				foreach (ScriptDetailsAttribute d in t.GetCustomAttributes(typeof(ScriptDetailsAttribute), false))
 				{
-					foreach (FieldInfo fi in typeof(ScriptInfo2).GetFields())
+					foreach (FieldInfo fi in typeof(ScriptDetails).GetFields())
 						fi.SetValue(s.Info, typeof(ScriptDetailsAttribute).GetProperty(fi.Name == "Title" ? "Script" : fi.Name).GetValue(d, null));
 					return s;
 				}
@@ -74,7 +74,7 @@ namespace TorvaTo.Host
 				w.WriteAttributeString("language", s.LanguageKind.ToString());
 				w.WriteAttributeString("kind", s.ExecutionKind.ToString());
 				w.WriteAttributeString("modified", XmlConvert.ToString(s.Modified, XmlDateTimeSerializationMode.Local));
-				foreach (FieldInfo fi in typeof(ScriptInfo2).GetFields())
+				foreach (FieldInfo fi in typeof(ScriptDetails).GetFields())
 					if (fi.GetValue(s.Info) != null)
 						w.WriteElementString(fi.Name, (string)fi.GetValue(s.Info));
 				w.WriteElementString("source", s.Text);
@@ -96,8 +96,8 @@ namespace TorvaTo.Host
 			for (int i = 0; i < nodes.Count; i++)
 			{
 				XmlElement e = (XmlElement)nodes[i];
-				ScriptInfo2 info = new ScriptInfo2();
-				foreach (FieldInfo fi in typeof(ScriptInfo2).GetFields())
+				ScriptDetails info = new ScriptDetails();
+				foreach (FieldInfo fi in typeof(ScriptDetails).GetFields())
 					if (e[fi.Name] != null)
 						fi.SetValue(info, e[fi.Name].InnerText);
 				sources[i] = new ScriptSource(e.GetAttribute("file"),
