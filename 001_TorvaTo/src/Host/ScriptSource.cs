@@ -93,7 +93,7 @@ namespace TorvaTo.Host
 		}
 	
 		public static ScriptSource Merge(ScriptSource first, ScriptSource second) {
-			return ix(first, second);
+			return MergeSources(first, second);
 		}
 	}// ScriptSource
 

@@ -22,7 +22,7 @@ namespace TorvaTo.Host
 		/// <summary>
 		/// Keeps every value the first source has and takes the missing ones from the second.
 		/// </summary>
-		private static ScriptSource ix(ScriptSource first, ScriptSource second)
+		private static ScriptSource MergeSources(ScriptSource first, ScriptSource second)
 		{
 			ScriptDetails info = new ScriptDetails();
 			foreach (FieldInfo fi in typeof(ScriptDetails).GetFields())
