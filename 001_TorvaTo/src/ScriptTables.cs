@@ -5,8 +5,8 @@ using System.Collections;
 
 internal class ScriptTables
 {
-	internal static Hashtable Registry;
-	internal static Hashtable Lookup;
+	internal static Hashtable LanguageExtensions;
+	internal static Hashtable HostKindExtensions;
 	internal static Hashtable Index;
 	internal static Hashtable Store;
 	internal static Hashtable Map;

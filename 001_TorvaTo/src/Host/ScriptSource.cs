@@ -134,8 +134,8 @@ namespace TorvaTo.Host
 
 		public static ScriptLanguage DetectLanguage(string filePath) {
 			// Built once on the first call and shared by every later call through
-			// ScriptTables.Registry.
-			if(ScriptTables.Registry == null) {
+			// ScriptTables.LanguageExtensions.
+			if(ScriptTables.LanguageExtensions == null) {
 				Hashtable ht = new Hashtable(20, 0.5f);
 				// Nine extensions, in pairs or a triple per language; ".vbs" is not among them, so
 				// DetectLanguage rejects it.
@@ -143,14 +143,14 @@ namespace TorvaTo.Host
 				ht.Add(".vb", 2); ht.Add(".vbx", 3);
 				ht.Add(".js", 4); ht.Add(".jsx", 5);
 				ht.Add(".vj", 6); ht.Add(".jsl", 7); ht.Add(".vjx", 8);
-				ScriptTables.Registry = ht;
+				ScriptTables.LanguageExtensions = ht;
 			}
 
 			ScriptLanguage l;
 			string ext = System.IO.Path.GetExtension(filePath).ToLower();
 			// A Hashtable returns null for a missing key, which maps to -1 and the UnknownExt
 			// throw; "Test.JSX" gives ".jsx", then 5, then JScript.
-			object index = ScriptTables.Registry[ext];
+			object index = ScriptTables.LanguageExtensions[ext];
 			switch(index == null ? -1 : (int)index) {
 				case  0 :
 				case  1 : l = ScriptLanguage.CSharp; break;
@@ -170,8 +170,8 @@ namespace TorvaTo.Host
 		public static ScriptHostKind DetectKind(string filePath)
 		{
 			// The same lazy pattern as DetectLanguage, with a separate table in
-			// ScriptTables.Lookup.
-			if(ScriptTables.Lookup == null)
+			// ScriptTables.HostKindExtensions.
+			if(ScriptTables.HostKindExtensions == null)
 			{
 				Hashtable ht = new Hashtable(22, 0.5f);
 				ht.Add(".cs",  0);
@@ -184,12 +184,12 @@ namespace TorvaTo.Host
 				ht.Add(".jsx", 7);
 				ht.Add(".vjx", 8);
 				ht.Add(".vbs", 9);  // vbscript
-				ScriptTables.Lookup = ht;
+				ScriptTables.HostKindExtensions = ht;
 			}
 
 			ScriptHostKind f;
 			string ext = System.IO.Path.GetExtension(filePath).ToLower();
-			object index = ScriptTables.Lookup[ext];
+			object index = ScriptTables.HostKindExtensions[ext];
 			switch(index == null ? -1 : (int)index)
 			{
 				case 0 :
