@@ -57,10 +57,10 @@ namespace TorvaTo.Engine
 		/// Default entry type name, kept until the EntryType option or ConfigureLanguage replaces
 		/// it.
 		/// </summary>
-		private const String section = "Script";
+		private const String defaultEntryType = "Script";
 
 
-		private String strEntryType = section;
+		private String strEntryType = defaultEntryType;
 		private String strEntryMethod = "Main";
 		/// <summary>
 		/// Path.GetTempPath ends with a directory separator, so this names a _cache folder inside
