@@ -82,8 +82,7 @@ namespace TorvaTo
 		{
 			get 
 			{
-				OperatingSystem osInfo = Environment.OSVersion;
-				return osInfo.Version;
+				return Environment.OSVersion.Version;
 			}
 		}
 

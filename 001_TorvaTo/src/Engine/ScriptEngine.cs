@@ -455,10 +455,10 @@ namespace TorvaTo.Engine
 				if (HostOptions.HasFlag(CommandOptions.Arguments))
 				{
 					// Example: script arguments a and b give p = { new string[] { "a", "b" } }.
-					p[0] = (Object[])settings[CommandOptions.Arguments].Arguments;
+					p[0] = settings[CommandOptions.Arguments].Arguments;
 				}
 				else
-					p[0] = (Object[])new string[] { };
+					p[0] = new string[] { };
 
 				// now we can invoke our script entry point
 				type.InvokeMember(
@@ -554,8 +554,7 @@ namespace TorvaTo.Engine
 		{
 			// Loads the file into the current application domain; load failures go to the caller
 			// unchanged.
-			Assembly		asm = Assembly.LoadFrom(path);
-			return DescribeAssembly(asm);
+			return DescribeAssembly(Assembly.LoadFrom(path));
 		}
 
 		/// <summary>

@@ -38,16 +38,11 @@ namespace TorvaTo.Host
 		/// <summary>
 		/// Gets the script arguments that were found
 		/// </summary>
-		/// <param name="arguments">The options to read from</param>
+		/// <param name="options">The options to read from</param>
 		/// <returns>The script arguments</returns>
-		public static String[] GetArguments(HostOptions arguments)
+		public static String[] GetArguments(HostOptions options)
 		{
-			// Retrieve the resource
-			ArgumentList oa = 
-				(ArgumentList)arguments[TorvaTo.Host.CommandOptions.Arguments];
-
-			// return the arguments
-			return oa.Arguments;
+			return options[TorvaTo.Host.CommandOptions.Arguments].Arguments;
 		}
 
 		/// <summary>
