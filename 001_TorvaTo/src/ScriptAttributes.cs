@@ -255,7 +255,7 @@ namespace TorvaTo
         /// <summary>
         /// Gets the entered text
         /// </summary>
-        private string _richInput
+        private string _inputText
         {
             // Read after ShowDialog returns; a modal form is hidden on close, not disposed, so its
             // controls still hold their values.
@@ -363,7 +363,7 @@ namespace TorvaTo
 			id.ShowDialog();
 			// ShowDialog blocks until the form closes, whether by OK, Enter, Escape or the close
 			// box; the close box keeps whatever was typed.
-			string result = id._richInput;
+			string result = id._inputText;
 			id.Dispose();
 			return result;
 		}

@@ -29,8 +29,8 @@ namespace TorvaTo.Engine
 		/// Transform the specified PSF file with the PSF stylesheet.
 		/// </summary>
 		/// <param name="strSource">the path of the psf file</param>
-		/// <param name="strWSFTarget">the path after translation</param>
-		public static String TransformXmlFile(String strSource, String strWSFTarget)
+		/// <param name="strTarget">the path after translation</param>
+		public static String TransformXmlFile(String strSource, String strTarget)
 		{
 			// Check this
 			if (strSource == null)
@@ -82,7 +82,7 @@ namespace TorvaTo.Engine
 				}
 
 				// Get targetstream
-				xsltStream = File.Open(strWSFTarget,FileMode.Create,FileAccess.Write);
+				xsltStream = File.Open(strTarget,FileMode.Create,FileAccess.Write);
 				// The target was opened with FileMode.Create, so an existing file is overwritten;
 				// the writer uses UTF-8 by default.
 				StreamWriter xsltWriter = new StreamWriter(xsltStream);
@@ -112,7 +112,7 @@ namespace TorvaTo.Engine
 			}
 
 			// Return the translated path
-			return strWSFTarget;
+			return strTarget;
 		}
 	}
 }

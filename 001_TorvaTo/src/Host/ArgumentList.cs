@@ -18,12 +18,12 @@ namespace TorvaTo.Host
 		/// <summary>
 		/// The option that must be stored in the selected argument
 		/// </summary>
-		private CommandOptions strOption;
+		private CommandOptions commandOption;
 
 		/// <summary>
 		/// The handler of the arguments.
 		/// </summary>
-		private ArgumentsHandler strList;
+		private ArgumentsHandler handler;
 
 		/// <summary>
 		/// Contains the arguments that are stored in these collection
@@ -35,7 +35,7 @@ namespace TorvaTo.Host
 		/// </summary>
 		public ArgumentList(CommandOptions option, string[] args)
 		{
-			strOption = option;
+			commandOption = option;
 			astrArg = args;
 		}
 
@@ -44,7 +44,7 @@ namespace TorvaTo.Host
 		/// </summary>
 		public CommandOptions Option
 		{
-			get {return strOption;}
+			get {return commandOption;}
 		}
 
 		/// <summary>
@@ -80,7 +80,7 @@ namespace TorvaTo.Host
 		/// </summary>
 		public ArgumentsHandler Group
 		{
-			get {return strList;}
+			get {return handler;}
 		}
 
 		/// <summary>

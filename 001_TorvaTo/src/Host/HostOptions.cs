@@ -33,7 +33,7 @@ namespace TorvaTo.Host
 		/// <summary>
 		/// Contains the options that have been set
 		/// </summary>
-		private static CommandOptions strIDArg;
+		private static CommandOptions givenOptions;
 
 		/// <summary>
 		/// Gets the script arguments that were found
@@ -55,7 +55,7 @@ namespace TorvaTo.Host
 		{
 			// True when any bit of option is in the static set, so a combined value matches as
 			// soon as one of its flags was given.
-			if ((option & strIDArg) == 0) 
+			if ((option & givenOptions) == 0) 
 				return false;
 			else
 				return true;

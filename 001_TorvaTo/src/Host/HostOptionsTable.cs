@@ -12,7 +12,7 @@ namespace TorvaTo.Host
 		public HostOptions()
 		{
 			htbl = new Hashtable();
-			strIDArg = 0;
+			givenOptions = 0;
 		}
 
 		/// <summary>
@@ -36,7 +36,7 @@ namespace TorvaTo.Host
 				known.Arguments = args.Arguments;
 			else if (args.Arguments != null)
 				known.AppendValues(args.Arguments);
-			strIDArg |= args.Option;
+			givenOptions |= args.Option;
 		}
 	}
 }
