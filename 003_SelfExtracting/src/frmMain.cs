@@ -210,7 +210,7 @@ namespace SelfExtracting
 							iRead = 32000;
 							lTotalRead = 0;
 							while (iRead == 32000){
-								iRead = ((XmlTextReader)tr).ReadBinHex(aBuffer, 0, 32000);
+								iRead = tr.ReadBinHex(aBuffer, 0, 32000);
 								for (i =  0; i < iRead ; i++){
 									aData[lTotalRead++] = aBuffer[i];
 								}
