@@ -141,7 +141,7 @@ namespace FileCompareNetC
 
 				int iFileSize = (int) oFileInfo.Length;
 
-				byte[] binaryData = new byte[ (int) iFileSize ];
+				byte[] binaryData = new byte[ iFileSize ];
 
 				oFileStream.Read(binaryData, 0, iFileSize);
 				// The stream is closed before the checksum is computed, so the file handle is

@@ -589,7 +589,7 @@ namespace FileCompareNetC {
     /// and txtPath1 at x 0 give x 396 and y 74.
     /// </summary>
     private void btnBrowseClick(object sender, System.EventArgs e) {
-      bool isLeft = (sender == (object)btnBrowse0);
+      bool isLeft = (sender == btnBrowse0);
       int x = this.Location.X;
       int y = this.Location.Y + panelLeftTop.Size.Height;
       TextBox txtPath;
@@ -624,7 +624,7 @@ namespace FileCompareNetC {
     void txtPathChanged(object sender) {
       TextBox txtPath;
       ListView list;
-      bool isLeft = (sender == (object)txtPath0);
+      bool isLeft = (sender == txtPath0);
       if (isLeft) {
             txtPath = txtPath0;
             list = lvFiles0;
@@ -675,7 +675,7 @@ namespace FileCompareNetC {
     /// ascending order. Example: column 2 ascending, clicked again, becomes descending.
     /// </summary>
     private void lvFilesColClick(object sender, ColumnClickEventArgs e) {
-      int index = (sender == (object)lvFiles0) ? 0 : 1;
+      int index = (sender == lvFiles0) ? 0 : 1;
 
       SortOrder sorter;
       if (fileListManager.SortColumn[index] == e.Column) {
@@ -722,7 +722,7 @@ namespace FileCompareNetC {
 
       ListView listFrom = (ListView)sender;
       ListView listTo;
-      if (listFrom == (object)lvFiles0) {
+      if (listFrom == lvFiles0) {
         listTo = lvFiles1;
         lastHilightLV = 1;
       }
@@ -757,7 +757,7 @@ namespace FileCompareNetC {
     }
 
     private void lvFilesMouseUp(object sender, MouseEventArgs e) {
-      activeList = (sender == (object)lvFiles0) ? 0 : 1;
+      activeList = (sender == lvFiles0) ? 0 : 1;
       // Menu items are enabled from the current state: Compare Both once a highlight has been
       // recorded, Copy/Cut/Toggle when this list has a selection, and Paste whenever the clipboard
       // holds FileDrop data from any source.
@@ -820,7 +820,7 @@ namespace FileCompareNetC {
     }
 
     ListView GetOtherList(ListView sender) {
-      if (sender == (object)lvFiles0)
+      if (sender == lvFiles0)
         return lvFiles1;
       else
         return lvFiles0;
@@ -831,7 +831,7 @@ namespace FileCompareNetC {
     /// </summary>
     string GetFullPath(ListView list, string fileName) {
       string result;
-      if (list == (object)lvFiles0)
+      if (list == lvFiles0)
         result = txtPath0.Text;
       else
         result = txtPath1.Text;
@@ -846,7 +846,7 @@ namespace FileCompareNetC {
     /// in the box.
     /// </summary>
     private void txtPathValidating(object sender, System.ComponentModel.CancelEventArgs e) {
-      bool left = (sender == (object)txtPath0) ? true : false;
+      bool left = (sender == txtPath0) ? true : false;
       if (left)
         leftPathValid = false;
       else
@@ -880,7 +880,7 @@ namespace FileCompareNetC {
         ListView list = (ListView)sender;
         if (list.SelectedItems.Count == 0)
           return;
-        bool isLeft = (sender == (object)lvFiles0) ? true : false;
+        bool isLeft = (sender == lvFiles0) ? true : false;
         switch (e.KeyCode)
         {
         case Keys.Delete:
@@ -944,7 +944,7 @@ namespace FileCompareNetC {
     /// </summary>
     private void lvFilesDragDrop(object sender, System.Windows.Forms.DragEventArgs e) {
       object data = e.Data.GetData(DataFormats.FileDrop);
-      bool isLeft = (sender == (object)lvFiles0) ? true : false;
+      bool isLeft = (sender == lvFiles0) ? true : false;
       DoPaste(data, isLeft);
       dragSourceList = -1;
     }
@@ -956,7 +956,7 @@ namespace FileCompareNetC {
     /// </summary>
     private void lvFilesDragEnter(object sender, System.Windows.Forms.DragEventArgs e) {
       // do not allow drag if path not valid
-      if (sender == (object)lvFiles0) {
+      if (sender == lvFiles0) {
         if (!leftPathValid) {
           e.Effect = DragDropEffects.None;
           return;
@@ -970,8 +970,8 @@ namespace FileCompareNetC {
       }
       if (e.Data.GetDataPresent(DataFormats.FileDrop)) 
           // do not allow drag&drop between the same list
-          if ((dragSourceList == 0 && sender == (object)lvFiles0) ||
-            (dragSourceList == 1 && sender != (object)lvFiles0))
+          if ((dragSourceList == 0 && sender == lvFiles0) ||
+            (dragSourceList == 1 && sender != lvFiles0))
             e.Effect = DragDropEffects.None;
           else
             e.Effect = DragDropEffects.Copy;
@@ -985,7 +985,7 @@ namespace FileCompareNetC {
     /// </summary>
     private void lvFilesItemDrag(object sender, System.Windows.Forms.ItemDragEventArgs e) {
       try {
-        bool isLeft = (sender == (object)lvFiles0) ? true : false;
+        bool isLeft = (sender == lvFiles0) ? true : false;
         System.Windows.Forms.DataObject data = DoCopy(isLeft);
         dragSourceList = isLeft ? 0 : 1;
 
@@ -997,7 +997,7 @@ namespace FileCompareNetC {
     }
 
     private void lvFilesEnter(object sender, System.EventArgs e) {
-      activeList =  (sender == (object)lvFiles0) ? 0 : 1;
+      activeList =  (sender == lvFiles0) ? 0 : 1;
     }
 
     /// <summary>
@@ -1176,7 +1176,7 @@ namespace FileCompareNetC {
         e.CancelEdit = true;
         return;
       }
-      string oldPath = (sender == (object)lvFiles0) ? txtPath0.Text : txtPath1.Text;
+      string oldPath = (sender == lvFiles0) ? txtPath0.Text : txtPath1.Text;
       if (!oldPath.EndsWith(Path.DirectorySeparatorChar.ToString()))
         oldPath += Path.DirectorySeparatorChar;
       string oldFileName = ((ListView)sender).Items[e.Item].Text;
@@ -1192,7 +1192,7 @@ namespace FileCompareNetC {
       }
       // On success the cached entry is renamed instead of rereading the folder, then both sides
       // are recompared and redrawn.
-      int list = (sender == (object)lvFiles0) ? 0 : 1;
+      int list = (sender == lvFiles0) ? 0 : 1;
       fileListManager.RenameFileInCache(list, oldFileName, e.Label);
       fileListManager.CompareLists();
       fileListManager.Refresh(list);    

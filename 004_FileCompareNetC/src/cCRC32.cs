@@ -22,7 +22,7 @@ public class cCRC32
             ulong bufferByte = buffer[i];
             // The low byte of the running value XOR the data byte picks the table entry: a running
             // value of 0xFFFFFFFF and byte 0x41 give index 0xFF ^ 0x41 = 0xBE.
-            ulong tabEntry = (ulong)(crc32Result & 255 /* = one byte */);
+            ulong tabEntry = crc32Result & 255 /* = one byte */;
             tabEntry = tabEntry ^ bufferByte;
             crc32Result = crc32Result >> 8;
             crc32Result ^= crc32Table[tabEntry];

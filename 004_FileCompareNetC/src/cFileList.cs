@@ -161,7 +161,7 @@ namespace FileCompareNetC
 			set
 			{
 				this.userOptions = value;
-				this.maxCRCFileSize = (int)this.userOptions.MaxCRCFileSize;
+				this.maxCRCFileSize = this.userOptions.MaxCRCFileSize;
 			}
 		}
 		public string Path

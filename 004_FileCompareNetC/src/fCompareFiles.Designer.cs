@@ -441,9 +441,7 @@ namespace FileCompareNetC {
     }
 
     float maxStringSizeLength(Graphics g, string str) {
-      System.Drawing.SizeF stringSize = new System.Drawing.SizeF();
-      stringSize = g.MeasureString(str, theFont);
-      return stringSize.Width;
+      return g.MeasureString(str, theFont).Width;
     }
 
     void picPaint(object sender, System.Windows.Forms.PaintEventArgs e) {

@@ -245,12 +245,12 @@ namespace FileCompareNetC
 			//Node to Expand 
 			TreeNode selNode = tree.SelectedNode;	
         
-			if((object)selNode == null) return;
+			if(selNode == null) return;
 			// A single-space text marks the placeholder from popMenuCreateSubdirectory_Click,
 			// which has no directory yet.
 			if(selNode.Text == " ") return;
 			
-			if((object)selNode == rootNode)	// if current node is root node
+			if(selNode == rootNode)	// if current node is root node
 			{
 				rootNode.Expand();
             
