@@ -473,9 +473,9 @@ Partial Public Class MainForm
         FrmEd.MdiParent = Me
         FrmEd.filename = "Results " & Nwindow.ToString()
         Nwindow = Nwindow + 1
-        Dim DestFilePath, SourceFilePath As String
-        SourceFilePath = Appath & "./bin/Temp/temp.txt"
-        DestFilePath = Appath & "./bin/Temp/sort.txt"
+        Dim SortInputPath, SortOutputPath As String
+        SortOutputPath = Appath & "./bin/Temp/temp.txt"
+        SortInputPath = Appath & "./bin/Temp/sort.txt"
 
         Dim SortX As New SortX2NET.SortX
         SortX.DevKey = "YOUR_SORTX_DEVKEY"
@@ -487,14 +487,14 @@ Partial Public Class MainForm
             ' The document text goes to sort.txt, which is passed as Execute's first argument.
             ' temp.txt is created empty and passed second, and after Execute its contents become
             ' the results window text.
-            Dim fs As New StreamWriter(New FileStream(DestFilePath, FileMode.Create))
+            Dim fs As New StreamWriter(New FileStream(SortInputPath, FileMode.Create))
             fs.Write(ActiveDoc.SyntaxDocument1.Text)
             fs.Close()
-            Dim NewFile As StreamWriter = System.IO.File.CreateText(SourceFilePath)
+            Dim NewFile As StreamWriter = System.IO.File.CreateText(SortOutputPath)
             NewFile.Close()
             SortX.ShowProgressForm = False
-            SortX.Execute(DestFilePath, SourceFilePath)
-            Dim SR As New StreamReader(SourceFilePath)
+            SortX.Execute(SortInputPath, SortOutputPath)
+            Dim SR As New StreamReader(SortOutputPath)
             FrmEd.SyntaxDocument1.Text = SR.ReadToEnd()
             FrmEd.Show()
             SR.Close()

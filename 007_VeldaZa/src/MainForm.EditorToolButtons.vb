@@ -246,15 +246,15 @@ Partial Public Class MainForm
     Private Sub ShadowButtonDateSelect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ShadowButtonDateSelect.Click
         On Error Resume Next
         ' Holds the date text inserted at the caret.
-        Dim ColorXD As String
+        Dim dateText As String
         ActiveDoc = ActiveMdiChild
         cp = ActiveDoc.SyntaxBoxControl1.Caret.Position
         ActiveDoc.SyntaxBoxControl1.Document.StartUndoCapture()
         ' Assigning the DateTime to a String uses the implicit Visual Basic conversion, which
         ' follows the current culture; unlike the buttons below, this keeps whatever date the user
         ' picked.
-        ColorXD = DateTimePickerExt1.Value
-        ActiveDoc.SyntaxBoxControl1.Document.InsertText(ColorXD, cp.X, cp.Y, True)
+        dateText = DateTimePickerExt1.Value
+        ActiveDoc.SyntaxBoxControl1.Document.InsertText(dateText, cp.X, cp.Y, True)
         ' Here the capture is closed before focus moves back, the reverse of the order in the
         ' colour handlers; both orders close the capture within the same click.
         ActiveDoc.SyntaxBoxControl1.Document.EndUndoCapture()

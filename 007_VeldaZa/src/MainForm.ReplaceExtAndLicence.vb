@@ -8,12 +8,12 @@ Partial Public Class MainForm
     ''' and then deleted.
     ''' </summary>
     Public Function ReplaceExt()
-        Dim strPath() As String
-        Dim newFileName, OldFileName1, NewFileName1, CurDir, Value As String
+        Dim files() As String
+        Dim newExtension, baseName, fileExtension, CurDir As String
         Dim rFile As Object
         'Get user input
         CurDir = buttonEdit2.TextBox.Text
-        newFileName = ExtTextBox.Text
+        newExtension = ExtTextBox.Text
 
         If buttonEdit2.TextBox.Text = "" Then
             MsgBox("You must a directory first!")
@@ -34,22 +34,22 @@ Partial Public Class MainForm
             ' GetFiles returns full paths for files directly in this folder only, so
             ' subfolders are not touched. A file is skipped when its current extension ends
             ' with the typed text, so with "xt" a ".txt" file is also left alone.
-            strPath = System.IO.Directory.GetFiles(CurDir)
+            files = System.IO.Directory.GetFiles(CurDir)
 
             'Loop through the select directory
-            For Each rFile In strPath
+            For Each rFile In files
                 'Get file with extension only
-                NewFileName1 = System.IO.Path.GetExtension(rFile)
+                fileExtension = System.IO.Path.GetExtension(rFile)
                 'Get File with out extension only
-                OldFileName1 = System.IO.Path.GetFileNameWithoutExtension(rFile)
+                baseName = System.IO.Path.GetFileNameWithoutExtension(rFile)
 
                 'Check if file is  = newExtension
-                If NewFileName1.EndsWith(newFileName) Then
+                If fileExtension.EndsWith(newExtension) Then
                     'if file is = newExtension skip and go to the next file
                 Else
 
                     'Copy file with new extension
-                    System.IO.File.Copy(rFile, CurDir & "\" & OldFileName1 & "." & newFileName, False)
+                    System.IO.File.Copy(rFile, CurDir & "\" & baseName & "." & newExtension, False)
 
                     'Delete old file
                     FileSystem.Kill(rFile)
@@ -61,7 +61,7 @@ Partial Public Class MainForm
             Exit Function
         End Try
 
-        MsgBox("All file extensions have been successfully renamed to" & newFileName)
+        MsgBox("All file extensions have been successfully renamed to" & newExtension)
     End Function
 
     Private Sub ButtonRenameExt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonRenameExt.Click

@@ -19,7 +19,7 @@ Module ScriptCheck
     ''' <summary>
     ''' Shared folder path, overwritten with the same value by every check.
     ''' </summary>
-    Public s As String
+    Public ConfigFolder As String
 
     ''' <summary>
     ''' Opens the VeldaZa subkey under HKEY_CURRENT_USER, creating it if it is absent, and
@@ -44,8 +44,8 @@ Module ScriptCheck
         ' file exists, never the stored value.
         Dim period As TimeSpan = New TimeSpan(30, 0, 0, 0)
         chktime = period
-        s = Appath & "./bin/Config/"
-        Dim fchk As String = s & "GenChk.chk"
+        ConfigFolder = Appath & "./bin/Config/"
+        Dim fchk As String = ConfigFolder & "GenChk.chk"
         Dim binstore As AppStateSerializer
         Dim sw As StreamWriter
         If Not System.IO.File.Exists(fchk) Then
@@ -74,8 +74,8 @@ Module ScriptCheck
         nowTime = Now
         Dim period As TimeSpan = New TimeSpan(30, 0, 0, 0)
         chktime = period
-        s = Appath & "./bin/Config/"
-        Dim fchk As String = s & "PerlChk.chk"
+        ConfigFolder = Appath & "./bin/Config/"
+        Dim fchk As String = ConfigFolder & "PerlChk.chk"
         Dim binstore As AppStateSerializer
         Dim sw As StreamWriter
         If Not System.IO.File.Exists(fchk) Then
@@ -97,8 +97,8 @@ Module ScriptCheck
         nowTime = Now
         Dim period As TimeSpan = New TimeSpan(30, 0, 0, 0)
         chktime = period
-        s = Appath & "./bin/Config/"
-        Dim fchk As String = s & "KiXtartChk.chk"
+        ConfigFolder = Appath & "./bin/Config/"
+        Dim fchk As String = ConfigFolder & "KiXtartChk.chk"
         Dim binstore As AppStateSerializer
         Dim sw As StreamWriter
         If Not System.IO.File.Exists(fchk) Then
@@ -121,8 +121,8 @@ Module ScriptCheck
         nowTime = Now
         Dim period As TimeSpan = New TimeSpan(30, 0, 0, 0)
         chktime = period
-        s = Appath & "./bin/Config/"
-        Dim fchk As String = s & "PHPChk.chk"
+        ConfigFolder = Appath & "./bin/Config/"
+        Dim fchk As String = ConfigFolder & "PHPChk.chk"
         Dim binstore As AppStateSerializer
         Dim sw As StreamWriter
         If Not System.IO.File.Exists(fchk) Then
@@ -145,8 +145,8 @@ Module ScriptCheck
         nowTime = Now
         Dim period As TimeSpan = New TimeSpan(30, 0, 0, 0)
         chktime = period
-        s = Appath & "./bin/Config/"
-        Dim fchk As String = s & "RexxChk.chk"
+        ConfigFolder = Appath & "./bin/Config/"
+        Dim fchk As String = ConfigFolder & "RexxChk.chk"
         Dim binstore As AppStateSerializer
         Dim sw As StreamWriter
         If Not System.IO.File.Exists(fchk) Then
