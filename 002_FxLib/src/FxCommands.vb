@@ -378,8 +378,7 @@ Public Module FxCommands
     Public Function FullPath(ByVal cFileName As String) As String
 
 
-        Dim asstoFi As FileInfo = New FileInfo(cFileName)
-        Return (asstoFi.FullName)
+        Return New FileInfo(cFileName).FullName
 
     End Function
 
@@ -399,15 +398,13 @@ Public Module FxCommands
     Public Function GetExtension(ByVal cFileName As String) As String
 
 
-        Dim asstoFi As FileInfo = New FileInfo(cFileName)
-        Return (asstoFi.Extension)
+        Return New FileInfo(cFileName).Extension
 
     End Function
 
     Public Function GetFileName(ByVal cFileName As String) As String
 
-        Dim asstoFi As FileInfo = New FileInfo(cFileName)
-        Return (asstoFi.Name)
+        Return New FileInfo(cFileName).Name
     End Function
 
     ''' <summary>
