@@ -153,7 +153,6 @@ Public Class ClassGen
     ''' so its changes appear on this form. In edit mode, it also passes the selected field's index.
     ''' </summary>
     Sub ShowFiedlEditor(ByVal isEdit As Boolean)
-        Dim EDIT As Boolean = True
         Dim frmFieldsEditor As New frmFieldsEditor
         With frmFieldsEditor
             .TheList = FieldsList
@@ -161,7 +160,7 @@ Public Class ClassGen
             .PropertiesList = ProperitiesList
             .PropertiesListBox = lbProperties
             .InEdit = isEdit
-            If isEdit = EDIT Then
+            If isEdit Then
                 .EditIndex = lbFields.SelectedIndex
             End If
         End With

@@ -15,15 +15,12 @@ Partial Public Class EditDocument
 #End Region
 
     Private Sub MenuItem72_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem72.Click
-        Dim var As Boolean
-        var = True
-
-        ' Comparing with var (always True) and negating flips the flag, so each click turns line
+        ' Comparing with True and negating flips the flag, so each click turns line
         ' numbers on if they were off and off if they were on.
-        SyntaxBoxControl1.ShowLineNumbers = Not (SyntaxBoxControl1.ShowLineNumbers = var)
+        SyntaxBoxControl1.ShowLineNumbers = Not (SyntaxBoxControl1.ShowLineNumbers = True)
         ' Runs after the toggle, so the check mark reads the new state: a click that turns numbers
         ' on leaves the item checked.
-        MenuItem72.Checked = (SyntaxBoxControl1.ShowLineNumbers = var)
+        MenuItem72.Checked = (SyntaxBoxControl1.ShowLineNumbers = True)
 
     End Sub
     Private Sub MenuItem36_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem36.Click
@@ -55,10 +52,6 @@ Partial Public Class EditDocument
     End Sub
 
     Private Sub SyntaxBoxControl1_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles SyntaxBoxControl1.KeyDown
-        Dim var As Boolean
-
-        var = True
-
         ' From here, a runtime error on any statement, such as inside a completion routine, moves
         ' on to the next statement instead of leaving the handler.
         On Error Resume Next
@@ -112,9 +105,9 @@ Partial Public Class EditDocument
                 End If
 
             Case Keys.OemSemicolon
-                ' var is True, so this only tests whether Shift is held. On US layouts Shift with
+                ' This only tests whether Shift is held. On US layouts Shift with
                 ' this key types a colon.
-                If e.Shift = var Then
+                If e.Shift = True Then
                     ' The asterisks make this a "contains" test: a current word such as "<xsl" or
                     ' "<XSL" matches. The xsl test runs first, so a word containing both "<xsl"
                     ' and "<xsd" opens the XSL list.
@@ -130,11 +123,11 @@ Partial Public Class EditDocument
             Case Keys.Oemcomma
                 ' Shift with the comma key types "<" on US layouts. This opens the HTML list
                 ' whatever the document's syntax.
-                If e.Shift = var Then
+                If e.Shift = True Then
                     HTMLTip()
                 End If
             Case Keys.OemMinus
-                If e.Shift = var Then
+                If e.Shift = True Then
                     ' Shift with the minus key types "_" on US layouts. This opens a list only for
                     ' PHP syntax files, and the exact, case-sensitive suffix rule from the dot key
                     ' applies here too.

@@ -244,16 +244,14 @@ Partial Public Class EditDocument
         End If
     End Sub
     ''' <summary>
-    ''' Prompts only when the document reports unsaved changes, since Modified is compared against a
-    ''' True local. Yes saves through SaveFile, which for an untitled document first shows SFDlg; No
+    ''' Prompts only when the document reports unsaved changes, since Modified is compared with
+    ''' True. Yes saves through SaveFile, which for an untitled document first shows SFDlg; No
     ''' disposes the form. e.Cancel is not set in either branch, so the close continues after the
     ''' prompt.
     ''' </summary>
     Private Sub EditDocument_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
 
-        Dim bolDidUpdate As Boolean = True
-
-        If SyntaxBoxControl1.Document.Modified = bolDidUpdate Then
+        If SyntaxBoxControl1.Document.Modified = True Then
 
             If MessageBox.Show("Would you like to save " & filename & "?", "Save before exiting?", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) = DialogResult.Yes Then
                 SaveFile()
@@ -614,8 +612,7 @@ Partial Public Class EditDocument
     Private Sub SyntaxBoxControl1_RowClick(ByVal sender As Object, ByVal e As Compona.Windows.Forms.SyntaxBox.RowMouseEventArgs) Handles SyntaxBoxControl1.RowClick
 
 
-        Dim tx As Boolean = True
-        If SyntaxBoxControl1.AutoListVisible = tx Then
+        If SyntaxBoxControl1.AutoListVisible = True Then
             SyntaxBoxControl1.AutoListVisible = False
             SyntaxBoxControl1.AutoListEndLoad()
         Else
@@ -624,7 +621,7 @@ Partial Public Class EditDocument
 
         ' The info tip text is cleared, Update repaints the control, and focus returns to the
         ' editor. If no tip is showing, the method returns with nothing further to do.
-        If SyntaxBoxControl1.InfoTipVisible = tx Then
+        If SyntaxBoxControl1.InfoTipVisible = True Then
             SyntaxBoxControl1.InfoTipVisible = False
             SyntaxBoxControl1.InfoTipText = ""
             SyntaxBoxControl1.Update()

@@ -85,10 +85,9 @@ Partial Public Class EditDocument
     ''' is on it is turned off.
     ''' </summary>
     Private Sub MenuItem41_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem41.Click
-        Dim myvar As Boolean = True
         If SyntaxBoxControl1.Document.Folding = False Then
             SyntaxBoxControl1.Document.Folding = True
-        ElseIf SyntaxBoxControl1.Document.Folding = myvar Then
+        ElseIf SyntaxBoxControl1.Document.Folding = True Then
             SyntaxBoxControl1.Document.Folding = False
         End If
     End Sub

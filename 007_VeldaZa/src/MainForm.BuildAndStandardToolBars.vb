@@ -310,9 +310,6 @@ Partial Public Class MainForm
     ''' together, and previews the active buffer as an HTML page.
     ''' </summary>
     Private Sub ToolBarWindows_ButtonClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ToolBarButtonClickEventArgs) Handles ToolBarWindows.ButtonClick
-        ' A local Boolean holding True; the comparisons against it below behave as plain Boolean
-        ' tests.
-        Dim True_Renamed As Boolean = True
         On Error Resume Next
         If e.Button Is Me.ToolBarButtonViewCascade Then
             ' Every classic layout turns tabbed mode off and clears MenuItem30, which the Tabbed
@@ -331,8 +328,8 @@ Partial Public Class MainForm
         ElseIf e.Button Is Me.ToolBarButtonViewTabbed Then
             ' Toggles tabbed mode, so True becomes False and False becomes True, and MenuItem30's
             ' check follows the new value.
-            TabbedMDIOn = Not (TabbedMDIOn = True_Renamed)
-            MenuItem30.Checked = (TabbedMDIOn = True_Renamed)
+            TabbedMDIOn = Not (TabbedMDIOn = True)
+            MenuItem30.Checked = (TabbedMDIOn = True)
         ElseIf e.Button Is Me.ToolBarButtonViewArrange Then
             TabbedMDIOn = False
             LayoutMdi(MdiLayout.ArrangeIcons)

@@ -473,9 +473,7 @@ Partial Public Class MainForm
     ''' converts to False.
     ''' </summary>
     Private Sub ButtonInsertControls_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonInsertControls.Click
-        Dim bypassGood As Boolean
-        bypassGood = True
-        If Me.PopupControlMyCode.Visible = bypassGood Then
+        If Me.PopupControlMyCode.Visible = True Then
             Me.PopupControlMyCode.Visible = 0
         Else
             If Me.PopupControlMyCode.Visible = 0 Then

@@ -185,13 +185,8 @@ Partial Public Class MainForm
 
 	Private Sub MenuItem30_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem30.Click
 
-		' dcvt is simply the constant True. Comparing with "= dcvt" gives the same result as using
-		' the Boolean value directly.
-		Dim dcvt As Boolean = True
-
-
 		' If the tabbed MDI option is on, turn it off. If not, turn it on.
-		If Me.TabbedMDIOn = dcvt Then
+		If Me.TabbedMDIOn = True Then
 			Me.TabbedMDIOn = False
 		Else
 			' Both branches assign the opposite of the current TabbedMDIOn, so each click toggles
@@ -200,7 +195,7 @@ Partial Public Class MainForm
 		End If
 
 		' Set the checked state of this menu to the state of the property.
-		Me.MenuItem30.Checked = Me.TabbedMDIOn = dcvt
+		Me.MenuItem30.Checked = Me.TabbedMDIOn = True
 	End Sub
 
 	''' <summary>
@@ -262,24 +257,23 @@ Partial Public Class MainForm
 	''' unchecks its menu item here.
 	''' </summary>
 	Private Sub DockingManager1_DockVisibilityChanged(ByVal sender As Object, ByVal arg As Syncfusion.Windows.Forms.Tools.DockVisibilityChangedEventArgs) Handles DockingManager1.DockVisibilityChanged
-		Dim dcvt As Boolean = True
 		' PersistState is set to True on every visibility change, not once at startup. This keeps
 		' state persistence enabled whenever panels are shown or hidden.
 		DockingManager1.PersistState = True
 
-		Me.MenuItem15.Checked = Me.DockingManager1.GetDockVisibility(PanelCode) = dcvt
-		Me.MenuItem16.Checked = Me.DockingManager1.GetDockVisibility(PanelControls) = dcvt
-		Me.MenuItem194.Checked = Me.DockingManager1.GetDockVisibility(PanelOutput) = dcvt
-		Me.MenuItem17.Checked = Me.DockingManager1.GetDockVisibility(PanelFiles) = dcvt
-		Me.MenuItem18.Checked = Me.DockingManager1.GetDockVisibility(PanelScripts) = dcvt
-		Me.MenuItem19.Checked = Me.DockingManager1.GetDockVisibility(PanelSymbols) = dcvt
-		Me.MenuItem20.Checked = Me.DockingManager1.GetDockVisibility(PanelSyntax) = dcvt
+		Me.MenuItem15.Checked = Me.DockingManager1.GetDockVisibility(PanelCode) = True
+		Me.MenuItem16.Checked = Me.DockingManager1.GetDockVisibility(PanelControls) = True
+		Me.MenuItem194.Checked = Me.DockingManager1.GetDockVisibility(PanelOutput) = True
+		Me.MenuItem17.Checked = Me.DockingManager1.GetDockVisibility(PanelFiles) = True
+		Me.MenuItem18.Checked = Me.DockingManager1.GetDockVisibility(PanelScripts) = True
+		Me.MenuItem19.Checked = Me.DockingManager1.GetDockVisibility(PanelSymbols) = True
+		Me.MenuItem20.Checked = Me.DockingManager1.GetDockVisibility(PanelSyntax) = True
 		' MenuItem21 and MenuItem173 both mirror XpTaskPaneSysTools. MenuItem21 gets its state
 		' here, and MenuItem173 is set just below through the If block.
-		Me.MenuItem21.Checked = Me.DockingManager1.GetDockVisibility(XpTaskPaneSysTools) = dcvt
-		Me.MenuItem22.Checked = Me.DockingManager1.GetDockVisibility(PanelTools) = dcvt
-		Me.MenuItem23.Checked = Me.DockingManager1.GetDockVisibility(PanelHelp) = dcvt
-		If Me.DockingManager1.GetDockVisibility(XpTaskPaneSysTools) = dcvt Then
+		Me.MenuItem21.Checked = Me.DockingManager1.GetDockVisibility(XpTaskPaneSysTools) = True
+		Me.MenuItem22.Checked = Me.DockingManager1.GetDockVisibility(PanelTools) = True
+		Me.MenuItem23.Checked = Me.DockingManager1.GetDockVisibility(PanelHelp) = True
+		If Me.DockingManager1.GetDockVisibility(XpTaskPaneSysTools) = True Then
 			' The Integer is converted to Boolean, so 1 checks the item and 0 clears it. The
 			' result matches the comparison used for MenuItem21.
 			Me.MenuItem173.Checked = 1
@@ -293,11 +287,9 @@ Partial Public Class MainForm
 	''' opposite, then read it back to set the menu check.
 	''' </summary>
 	Private Sub MenuItem15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem15.Click
-		Dim dcvt As Boolean = True
-
 		' If the panel is visible it is hidden. Otherwise the inner test shows it when the manager
 		' reports it as not visible.
-		If Me.DockingManager1.GetDockVisibility(PanelCode) = dcvt Then
+		If Me.DockingManager1.GetDockVisibility(PanelCode) = True Then
 			Me.DockingManager1.SetDockVisibility(PanelCode, False)
 		Else
 			If Me.DockingManager1.GetDockVisibility(PanelCode) = False Then
@@ -308,13 +300,12 @@ Partial Public Class MainForm
 		' The check mark is read back from the docking manager instead of being taken from the
 		' branch above. It therefore shows the visibility the manager actually reports after the
 		' change.
-		Me.MenuItem15.Checked = Me.DockingManager1.GetDockVisibility(PanelCode) = dcvt
+		Me.MenuItem15.Checked = Me.DockingManager1.GetDockVisibility(PanelCode) = True
 	End Sub
 
 	Private Sub MenuItem16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem16.Click
-		Dim dcvt As Boolean = True
 
-		If Me.DockingManager1.GetDockVisibility(PanelControls) = dcvt Then
+		If Me.DockingManager1.GetDockVisibility(PanelControls) = True Then
 			Me.DockingManager1.SetDockVisibility(PanelControls, False)
 		Else
 			If Me.DockingManager1.GetDockVisibility(PanelControls) = False Then
@@ -323,16 +314,15 @@ Partial Public Class MainForm
 		End If
 		' The check state comes from the docking manager after the toggle, not from the branch
 		' above.
-		Me.MenuItem16.Checked = Me.DockingManager1.GetDockVisibility(PanelControls) = dcvt
+		Me.MenuItem16.Checked = Me.DockingManager1.GetDockVisibility(PanelControls) = True
 	End Sub
 
 	''' <summary>
 	''' The output panel toggle differs from the others: it also empties EditControlOutput.
 	''' </summary>
 	Private Sub MenuItem194_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem194.Click
-		Dim dcvt As Boolean = True
 
-		If Me.DockingManager1.GetDockVisibility(PanelOutput) = dcvt Then
+		If Me.DockingManager1.GetDockVisibility(PanelOutput) = True Then
 			Me.DockingManager1.SetDockVisibility(PanelOutput, False)
 			' Clearing here means that when the panel is shown again it starts blank, instead of
 			' showing text from before it was hidden.
@@ -349,13 +339,12 @@ Partial Public Class MainForm
 			End If
 		End If
 		' The check comes from the visibility the manager reports after the toggle.
-		Me.MenuItem194.Checked = Me.DockingManager1.GetDockVisibility(PanelOutput) = dcvt
+		Me.MenuItem194.Checked = Me.DockingManager1.GetDockVisibility(PanelOutput) = True
 	End Sub
 
 	Private Sub MenuItem17_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem17.Click
-		Dim dcvt As Boolean = True
 
-		If Me.DockingManager1.GetDockVisibility(PanelFiles) = dcvt Then
+		If Me.DockingManager1.GetDockVisibility(PanelFiles) = True Then
 			Me.DockingManager1.SetDockVisibility(PanelFiles, False)
 		Else
 			If Me.DockingManager1.GetDockVisibility(PanelFiles) = False Then
@@ -363,13 +352,12 @@ Partial Public Class MainForm
 			End If
 		End If
 		' The check state is read back from the docking manager after the toggle.
-		Me.MenuItem17.Checked = Me.DockingManager1.GetDockVisibility(PanelFiles) = dcvt
+		Me.MenuItem17.Checked = Me.DockingManager1.GetDockVisibility(PanelFiles) = True
 	End Sub
 
 	Private Sub MenuItem18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem18.Click
-		Dim dcvt As Boolean = True
 
-		If Me.DockingManager1.GetDockVisibility(PanelScripts) = dcvt Then
+		If Me.DockingManager1.GetDockVisibility(PanelScripts) = True Then
 			Me.DockingManager1.SetDockVisibility(PanelScripts, False)
 		Else
 			If Me.DockingManager1.GetDockVisibility(PanelScripts) = False Then
@@ -377,13 +365,12 @@ Partial Public Class MainForm
 			End If
 		End If
 		' The check state is read back from the docking manager after the toggle.
-		Me.MenuItem18.Checked = Me.DockingManager1.GetDockVisibility(PanelScripts) = dcvt
+		Me.MenuItem18.Checked = Me.DockingManager1.GetDockVisibility(PanelScripts) = True
 	End Sub
 
 	Private Sub MenuItem19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem19.Click
-		Dim dcvt As Boolean = True
 
-		If Me.DockingManager1.GetDockVisibility(PanelSymbols) = dcvt Then
+		If Me.DockingManager1.GetDockVisibility(PanelSymbols) = True Then
 			Me.DockingManager1.SetDockVisibility(PanelSymbols, False)
 		Else
 			If Me.DockingManager1.GetDockVisibility(PanelSymbols) = False Then
@@ -392,13 +379,12 @@ Partial Public Class MainForm
 		End If
 
 		' The check state is read back from the docking manager after the toggle.
-		Me.MenuItem19.Checked = Me.DockingManager1.GetDockVisibility(PanelSymbols) = dcvt
+		Me.MenuItem19.Checked = Me.DockingManager1.GetDockVisibility(PanelSymbols) = True
 	End Sub
 
 	Private Sub MenuItem20_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem20.Click
-		Dim dcvt As Boolean = True
 
-		If Me.DockingManager1.GetDockVisibility(PanelSyntax) = dcvt Then
+		If Me.DockingManager1.GetDockVisibility(PanelSyntax) = True Then
 			Me.DockingManager1.SetDockVisibility(PanelSyntax, False)
 		Else
 			If Me.DockingManager1.GetDockVisibility(PanelSyntax) = False Then
@@ -406,7 +392,7 @@ Partial Public Class MainForm
 			End If
 		End If
 		' The check state is read back from the docking manager after the toggle.
-		Me.MenuItem20.Checked = Me.DockingManager1.GetDockVisibility(PanelSyntax) = dcvt
+		Me.MenuItem20.Checked = Me.DockingManager1.GetDockVisibility(PanelSyntax) = True
 	End Sub
 
 	''' <summary>
@@ -414,9 +400,8 @@ Partial Public Class MainForm
 	''' own check here, and the visibility-changed handler brings the other one into line.
 	''' </summary>
 	Private Sub MenuItem21_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem21.Click
-		Dim dcvt As Boolean = True
 
-		If Me.DockingManager1.GetDockVisibility(XpTaskPaneSysTools) = dcvt Then
+		If Me.DockingManager1.GetDockVisibility(XpTaskPaneSysTools) = True Then
 			Me.DockingManager1.SetDockVisibility(XpTaskPaneSysTools, False)
 		Else
 			If Me.DockingManager1.GetDockVisibility(XpTaskPaneSysTools) = False Then
@@ -424,13 +409,12 @@ Partial Public Class MainForm
 			End If
 		End If
 		' The check state is read back from the docking manager after the toggle.
-		Me.MenuItem21.Checked = Me.DockingManager1.GetDockVisibility(XpTaskPaneSysTools) = dcvt
+		Me.MenuItem21.Checked = Me.DockingManager1.GetDockVisibility(XpTaskPaneSysTools) = True
 	End Sub
 
 	Private Sub MenuItem22_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem22.Click
-		Dim dcvt As Boolean = True
 
-		If Me.DockingManager1.GetDockVisibility(PanelTools) = dcvt Then
+		If Me.DockingManager1.GetDockVisibility(PanelTools) = True Then
 			Me.DockingManager1.SetDockVisibility(PanelTools, False)
 		Else
 			If Me.DockingManager1.GetDockVisibility(PanelTools) = False Then
@@ -438,13 +422,12 @@ Partial Public Class MainForm
 			End If
 		End If
 		' The check state is read back from the docking manager after the toggle.
-		Me.MenuItem22.Checked = Me.DockingManager1.GetDockVisibility(PanelTools) = dcvt
+		Me.MenuItem22.Checked = Me.DockingManager1.GetDockVisibility(PanelTools) = True
 	End Sub
 
 	Private Sub MenuItem23_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem23.Click
-		Dim dcvt As Boolean = True
 
-		If Me.DockingManager1.GetDockVisibility(PanelHelp) = dcvt Then
+		If Me.DockingManager1.GetDockVisibility(PanelHelp) = True Then
 			Me.DockingManager1.SetDockVisibility(PanelHelp, False)
 		Else
 			If Me.DockingManager1.GetDockVisibility(PanelHelp) = False Then
@@ -452,7 +435,7 @@ Partial Public Class MainForm
 			End If
 		End If
 		' The check state is read back from the docking manager after the toggle.
-		Me.MenuItem23.Checked = Me.DockingManager1.GetDockVisibility(PanelHelp) = dcvt
+		Me.MenuItem23.Checked = Me.DockingManager1.GetDockVisibility(PanelHelp) = True
 	End Sub
 
 	''' <summary>
@@ -460,16 +443,15 @@ Partial Public Class MainForm
 	''' the MenuItem173 check.
 	''' </summary>
 	Private Sub MenuItem173_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem173.Click
-		Dim dcvt As Boolean = True
 
-		If Me.DockingManager1.GetDockVisibility(XpTaskPaneSysTools) = dcvt Then
+		If Me.DockingManager1.GetDockVisibility(XpTaskPaneSysTools) = True Then
 			Me.DockingManager1.SetDockVisibility(XpTaskPaneSysTools, False)
 		Else
 			If Me.DockingManager1.GetDockVisibility(XpTaskPaneSysTools) = False Then
 				Me.DockingManager1.SetDockVisibility(XpTaskPaneSysTools, True)
 			End If
 		End If
-		Me.MenuItem173.Checked = Me.DockingManager1.GetDockVisibility(XpTaskPaneSysTools) = dcvt
+		Me.MenuItem173.Checked = Me.DockingManager1.GetDockVisibility(XpTaskPaneSysTools) = True
 	End Sub
 
 	Private Sub MenuItem33_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem33.Click

@@ -6,12 +6,6 @@ Partial Public Class MainForm
 
     Private Sub ToolBarScripts_ButtonClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ToolBarButtonClickEventArgs) Handles ToolBarScripts.ButtonClick
 
-        ' The value True is held here so every "Modified = result" test below simply asks whether
-        ' the active document has unsaved changes.
-        Dim result As Boolean
-        result = True
-
-
         ' From here on, any runtime error skips to the next statement instead of leaving the
         ' handler. In the exit branch this means that if one process was never started or has
         ' already ended, the remaining Close, Kill and Dispose calls still run and ClearTemp is
@@ -167,7 +161,7 @@ Partial Public Class MainForm
                 ' When unsaved changes exist, the user chooses between saving and cancelling.
                 ' Choosing No shows "Execution cancelled" and runs nothing, so the shell never
                 ' starts an out-of-date file.
-                If ActiveDoc.SyntaxBoxControl1.Document.Modified = result Then
+                If ActiveDoc.SyntaxBoxControl1.Document.Modified = True Then
                     If MessageBox.Show("Would you like to save changes before executing?", "Save before executing?", MessageBoxButtons.YesNo, _
                                                                MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) = DialogResult.Yes Then
                         ActiveDoc.SaveFile()
@@ -220,7 +214,7 @@ Partial Public Class MainForm
                     ActiveDoc.SFDlg()
                     Exit Sub
                 End If
-                If ActiveDoc.SyntaxBoxControl1.Document.Modified = result Then
+                If ActiveDoc.SyntaxBoxControl1.Document.Modified = True Then
                     If MessageBox.Show("Would you like to save changes before executing?", "Save before executing?", MessageBoxButtons.YesNo, _
                                                                MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) = DialogResult.Yes Then
                         ' After saving, the file starts only if its extension is .php. Otherwise
@@ -264,7 +258,7 @@ Partial Public Class MainForm
                     ActiveDoc.SFDlg()
                     Exit Sub
                 End If
-                If ActiveDoc.SyntaxBoxControl1.Document.Modified = result Then
+                If ActiveDoc.SyntaxBoxControl1.Document.Modified = True Then
                     If MessageBox.Show("Would you like to save changes before executing?", "Save before executing?", MessageBoxButtons.YesNo, _
                                                                MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) = DialogResult.Yes Then
                         ActiveDoc.SaveFile()
@@ -303,7 +297,7 @@ Partial Public Class MainForm
                     ActiveDoc.SavePerlDlg()
                     Exit Sub
                 End If
-                If ActiveDoc.SyntaxBoxControl1.Document.Modified = result Then
+                If ActiveDoc.SyntaxBoxControl1.Document.Modified = True Then
                     If MessageBox.Show("Would you like to save changes before executing?", "Save before executing?", MessageBoxButtons.YesNo, _
                                                                MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) = DialogResult.Yes Then
                         ActiveDoc.SaveFile()
@@ -351,7 +345,7 @@ Partial Public Class MainForm
                     ActiveDoc.SaveFile()
                     Exit Sub
                 End If
-                If ActiveDoc.SyntaxBoxControl1.Document.Modified = result Then
+                If ActiveDoc.SyntaxBoxControl1.Document.Modified = True Then
                     If MessageBox.Show("Would you like to save changes before executing?", "Save before executing?", MessageBoxButtons.YesNo, _
                                                                MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) = DialogResult.Yes Then
                         ' Unlike the typed branches, general execution applies no extension check.

@@ -165,8 +165,6 @@ Public Class XMLEdit
     ''' separator button matches no branch.
     ''' </summary>
     Private Sub ToolBarXML_ButtonClick_1(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ToolBarButtonClickEventArgs) Handles ToolBarXML.ButtonClick
-        Dim result As Boolean = True
-
         If e.Button Is ToolBarButtonReadXML Then
             Dim mds As New DataSet
             Try
@@ -191,10 +189,10 @@ Public Class XMLEdit
             ds.WriteXmlSchema(s)
             txtSchema.Document.Text = s.ToString
         ElseIf e.Button Is ToolBarButtonSaveXML Then
-            ' Because result is True, the dialog opens only when the schema document has been
+            ' The dialog opens only when the schema document has been
             ' modified since it was set up. Otherwise the click does nothing, and the saved
             ' data still comes from ds, not from the editor.
-            If txtSchema.Document.Modified = result Then
+            If txtSchema.Document.Modified = True Then
                 Try
 
                     If dlgSave.ShowDialog() = DialogResult.OK Then
