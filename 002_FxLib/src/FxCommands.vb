@@ -327,10 +327,8 @@ Public Module FxCommands
 
         Dim lnExtPos As Integer
         Dim lnLastpathPos As Integer
-        Dim lnStepMinus As Integer
 
         cFileName = cFileName.Trim()
-        lnStepMinus = cFileName.Length
         ' lnExtPos and lnLastpathPos are 1-based, with 0 meaning not found.
         lnExtPos = cFileName.LastIndexOf("."c) + 1
         If lnExtPos < 1 Then Return (cFileName & "." & cExtension)
@@ -522,9 +520,7 @@ Public Module FxCommands
     End Function
 
     Private Function __GetEnv(ByVal lcEnvironmentVariable As String) As String
-        Dim lcRetVal As String
-        lcRetVal = Environment.GetEnvironmentVariable(lcEnvironmentVariable)
-        Return lcRetVal
+        Return Environment.GetEnvironmentVariable(lcEnvironmentVariable)
     End Function
 
     ''' <summary>
@@ -1136,7 +1132,6 @@ Public Module FxCommands
     Public Function GetLineFromString(ByVal tcString As String, ByVal tnLineNo As Integer) As String
 
 
-        Dim lcString As String = tcString
         Dim loString As String()
         ' Splits on the carriage return, the first character of CrLf; the line feed that follows
         ' it is dropped from the start of the line taken below.
@@ -1144,7 +1139,7 @@ Public Module FxCommands
         Dim lcTextOut As String = ""
 
 
-        loString = lcString.Split(delimStr)
+        loString = tcString.Split(delimStr)
 
         Try
             ' tnLineNo is 1-based; a number outside the lines makes the index fail, and the
@@ -1429,8 +1424,6 @@ Public Module FxCommands
         Dim lnSecondDelim As Integer
         Dim lcRetVal As String = ""
         Dim lcOriginal As String = cSearchExpression
-        Dim lcBeginDelim As String = cBeginDelim
-        Dim lcEndDelim As String = cEndDelim
 
         ' With nFlags 1, the search runs on lower-cased copies, but the text itself is cut
         ' from lcOriginal, so its case is kept.

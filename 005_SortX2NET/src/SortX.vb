@@ -141,10 +141,7 @@
 
         Dim strOrder As String
         Dim strCompareType As String
-        Dim strFieldsDelimiter As String
         Dim strStartFrom As String
-        Dim strRecOffsets As String
-        Dim strFieldOffsets As String
 
         m_iCriteriaCount += 1
         If m_iCriteriaCount > 99 Then
@@ -167,11 +164,10 @@
         If Len(sFieldsDelimiter) > 1 Then
             Err.Raise(sxError.DelimterTooBig, , "Delimiter is too long. Maximum size is 2 characters")
         End If
-        strFieldsDelimiter = sFieldsDelimiter
 
         ' The layout is as for columns, but with the "F" prefix and the delimiter character
         ' appended. For example, "F0000200001sac," is 15 characters before padding to 30.
-        m_sCriteria = m_sCriteria & "F" & lStartField.ToString("D5") & lNumberOfFields.ToString("D5") & strStartFrom & strOrder & strCompareType & strFieldsDelimiter
+        m_sCriteria = m_sCriteria & "F" & lStartField.ToString("D5") & lNumberOfFields.ToString("D5") & strStartFrom & strOrder & strCompareType & sFieldsDelimiter
         m_sCriteria = PadCriteria(m_sCriteria)
 
     End Sub
