@@ -51,8 +51,6 @@ Public Class DHTML
                 ' asks whether unsaved changes should be kept first.
                 AxDHTMLEdit1.NewDocument()
             ElseIf e.Button Is ToolBarButtonHTMLOpen Then
-                Dim sFileName
-                sFileName = ""
                 ' With an empty path and True as the prompt argument, the control shows its own
                 ' file-open dialog and loads the chosen file.
                 AxDHTMLEdit1.LoadDocument("", True)

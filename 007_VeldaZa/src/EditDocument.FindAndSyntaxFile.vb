@@ -116,8 +116,6 @@ Partial Public Class EditDocument
     ''' ".ASPX", which is lower-cased to ".aspx", matches the first branch and loads ASP.syn.
     ''' </summary>
     Public Function SOFX()
-        Dim acform As VeldaZa.EditDocument = Me.ActiveMdiChild
-
         ' GetExtension returns only the last extension, with its dot, or an empty string when
         ' there is none. Lower-casing with the invariant culture makes ".CPP" and ".cpp" reach the
         ' same branch. For "backup.tar.gz" only ".gz" is tested; it matches no named branch and

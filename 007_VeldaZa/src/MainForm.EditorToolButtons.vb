@@ -179,20 +179,14 @@ Partial Public Class MainForm
         On Error Resume Next
         ' Each channel is read as a Byte, so every value lies between 0 and 255.
         Dim R, G, B As Integer
-        Dim colorr As Byte
 
         ActiveDoc = ActiveMdiChild
 
         cp = ActiveDoc.SyntaxBoxControl1.Caret.Position
         ActiveDoc.SyntaxBoxControl1.Document.StartUndoCapture()
-        colorr = UltraColorPicker1.Color.R
-        ' Converting through ToString and back to Integer gives the same number as the Byte, for
-        ' example 128 stays 128.
-        R = CType(colorr.ToString, Integer)
-        colorr = UltraColorPicker1.Color.G
-        G = CType(colorr.ToString, Integer)
-        colorr = UltraColorPicker1.Color.B
-        B = CType(colorr.ToString, Integer)
+        R = UltraColorPicker1.Color.R
+        G = UltraColorPicker1.Color.G
+        B = UltraColorPicker1.Color.B
 
         If UltraColorPicker1.Color.IsEmpty Then
             MsgBox("Please Select a Color from the pallet first.")

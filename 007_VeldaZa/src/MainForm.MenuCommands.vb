@@ -63,7 +63,6 @@ Partial Public Class MainForm
 				Return
 			End If
 
-			Dim myProcess As New System.Diagnostics.Process()
 			' Opens test.rexx (MY_REXX) with its program.
 			ShellOpen(Me.MY_REXX)
 		End If
@@ -111,7 +110,6 @@ Partial Public Class MainForm
 				Return
 			End If
 
-			Dim myProcess As New System.Diagnostics.Process()
 			' Only the MY_PHP command string is launched. The handler neither waits for the
 			' process to exit nor captures its output into EditControlOutput.
 			ShellOpen(Me.MY_PHP)
@@ -203,42 +201,33 @@ Partial Public Class MainForm
 	''' windows. It then unchecks MenuItem30 so the tabbed toggle matches the new state.
 	''' </summary>
 	Private Sub MenuItem25_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem25.Click
-		Dim layoutValue As Integer
 		Me.TabbedMDIOn = False
-		' The MdiLayout value is stored in an Integer and converted back to the enum when
-		' LayoutMdi receives it. TileHorizontal stacks the child windows one above another.
-		layoutValue = MdiLayout.TileHorizontal
-		LayoutMdi(layoutValue)
+		' TileHorizontal stacks the child windows one above another.
+		LayoutMdi(MdiLayout.TileHorizontal)
 		Me.MenuItem30.Checked = False
 	End Sub
 
 	Private Sub MenuItem26_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem26.Click
-		Dim layoutValue As Integer
 		Me.TabbedMDIOn = False
 		' TileVertical places the child windows side by side, after tabbed mode has been turned
 		' off.
-		layoutValue = MdiLayout.TileVertical
-		LayoutMdi(layoutValue)
+		LayoutMdi(MdiLayout.TileVertical)
 		Me.MenuItem30.Checked = False
 	End Sub
 
 	Private Sub MenuItem27_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem27.Click
-		Dim layoutValue As Integer
 		Me.TabbedMDIOn = False
 		' Cascade overlaps the child windows with a diagonal offset, after tabbed mode has been
 		' turned off.
-		layoutValue = MdiLayout.Cascade
-		LayoutMdi(layoutValue)
+		LayoutMdi(MdiLayout.Cascade)
 		Me.MenuItem30.Checked = False
 	End Sub
 
 	Private Sub MenuItem29_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem29.Click
-		Dim layoutValue As Integer
 		Me.TabbedMDIOn = False
 		' ArrangeIcons lines up only minimized children. Windows that are not minimized keep their
 		' size and position.
-		layoutValue = MdiLayout.ArrangeIcons
-		LayoutMdi(layoutValue)
+		LayoutMdi(MdiLayout.ArrangeIcons)
 		Me.MenuItem30.Checked = False
 	End Sub
 
@@ -504,7 +493,6 @@ Partial Public Class MainForm
 				Return
 			End If
 
-			Dim myProcess As New System.Diagnostics.Process()
 			' The launch gets only the MY_VBS command string and does not wait for the process to
 			' exit.
 			ShellOpen(Me.MY_VBS)
@@ -543,7 +531,6 @@ Partial Public Class MainForm
 				Return
 			End If
 
-			Dim myProcess As New System.Diagnostics.Process()
 			' The file is closed before MY_JS starts, so the process sees the complete text.
 			ShellOpen(Me.MY_JS)
 		End If

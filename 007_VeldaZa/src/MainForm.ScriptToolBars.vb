@@ -154,7 +154,6 @@ Partial Public Class MainForm
                 ' and the handler ends, so the user must click run again after saving.
                 If tstr Like "Untitled *" Then
                     MsgBox("You must SAVE the current file as a KiXtart file type before attempting to execute")
-                    Dim kExt As String = ".kix"
                     ActiveDoc.SFDlg()
                     Exit Sub
                 End If
@@ -210,7 +209,6 @@ Partial Public Class MainForm
                 ' the save dialog and this click ends.
                 If tstr Like "Untitled *" Then
                     MsgBox("You must SAVE the current file as a PHP file type before attempting to execute")
-                    Dim pExt As String = ".php"
                     ActiveDoc.SFDlg()
                     Exit Sub
                 End If
@@ -254,7 +252,6 @@ Partial Public Class MainForm
                 ' would therefore fail the check and not run.
                 If tstr Like "Untitled *" Then
                     MsgBox("You must SAVE the current file as a Rexx file type before attempting to execute")
-                    Dim iExt As String = ".rexx"
                     ActiveDoc.SFDlg()
                     Exit Sub
                 End If

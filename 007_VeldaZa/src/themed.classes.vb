@@ -120,23 +120,19 @@ Public Class FileIcons
     ''' </summary>
     Public Sub GetFileIcons(ByVal strPath As String, ByRef lvwFiles As ListView, ByVal ISize As IconSize)
         Dim I As Long, File As String
-        Dim Flag As Integer, lstExt As ListBox, Max As Integer
+        Dim lstExt As ListBox, Max As Integer
         Dim iml As New ImageList, lvwItem As ListViewItem
-
-        Dim s As Size
 
         ' This ListBox is not sorted, so GetUniqueFileTypes sees the entries in list-view order.
         lstExt = New ListBox()
 
         ' Any other IconSize value leaves the ImageList at its default size and colour depth.
         If ISize = IconSize.Small Then
-            s = New Size(16, 16)
-            iml.ImageSize = s
+            iml.ImageSize = New Size(16, 16)
 
             iml.ColorDepth = ColorDepth.Depth32Bit
         ElseIf ISize = IconSize.Large Then
-            s = New Size(32, 32)
-            iml.ImageSize = s
+            iml.ImageSize = New Size(32, 32)
             iml.ColorDepth = ColorDepth.Depth32Bit
         End If
 
@@ -158,8 +154,7 @@ Public Class FileIcons
         If Max = 0 Then Exit Sub
 
         For I = 1 To Max
-            Flag = I
-            File = FileTypes(Flag).Filename ' : Get an icon for the file type
+            File = FileTypes(I).Filename ' : Get an icon for the file type
             iml.Images.Add(GetIcon(File, ISize)) ' : Add it to the list
             FileTypes(I).ImageIndex = I - 1 ' : Give the file type the icon file index within the ImageList
         Next I
@@ -174,7 +169,7 @@ Public Class FileIcons
     ''' </summary>
     Public Sub GetFileIcons(ByVal strPath As String, ByRef lvwFiles As ListView)
         Dim I As Long, File As String
-        Dim Flag As Integer, lstExt As ListBox, Max As Integer
+        Dim lstExt As ListBox, Max As Integer
         Dim imlS As New ImageList, imlL As New ImageList, lvwItem As ListViewItem
 
         ' Sorting the "extension,path" strings puts equal extensions next to each other, which
@@ -202,8 +197,7 @@ Public Class FileIcons
         ' Example: a.txt, b.txt, c.exe and d.doc sort into rows .doc, .exe and .txt (from a.txt),
         ' which land at image positions 0, 1 and 2.
         For I = 1 To Max
-            Flag = I
-            File = FileTypes(Flag).Filename ' : Get an icon for the file type
+            File = FileTypes(I).Filename ' : Get an icon for the file type
             imlS.Images.Add(GetIcon(File, IconSize.Small)) ' : Add it to the list
             imlL.Images.Add(GetIcon(File, IconSize.Large)) ' : Add it to the list
             FileTypes(I).ImageIndex = I - 1 ' : Give the file type the icon file index within the ImageList
@@ -221,7 +215,7 @@ Public Class FileIcons
     ''' </summary>
     Public Sub GetFileIcons(ByRef lvwFiles As ListView)
         Dim I As Long, File As String
-        Dim Flag As Integer, lstExt As ListBox, Max As Integer
+        Dim lstExt As ListBox, Max As Integer
         Dim imlS As New ImageList, imlL As New ImageList
 
         lstExt = New ListBox() : lstExt.Sorted = True
@@ -236,8 +230,7 @@ Public Class FileIcons
         If Max = 0 Then Exit Sub
 
         For I = 1 To Max
-            Flag = I
-            File = FileTypes(Flag).Filename ' : Get an icon for the file type
+            File = FileTypes(I).Filename ' : Get an icon for the file type
             imlS.Images.Add(GetIcon(File, IconSize.Small)) ' : Add it to the list
             imlL.Images.Add(GetIcon(File, IconSize.Large)) ' : Add it to the list
             FileTypes(I).ImageIndex = I - 1 ' : Give the file type the icon file index within the ImageList
@@ -394,15 +387,15 @@ Public Class FileIcons
         ' :   Large = Source icon file (*.ICO), which icon to fetch within source
         ' :   Flags others needed for Listview. Return filename of Small icon file
 
-        Dim Info As SHFileInfo, ret As IntPtr ' : SHFILEINFO struct
+        Dim Info As SHFileInfo ' : SHFILEINFO struct
         '=========================================================================
 
         If iSize = IconSize.Small Then
             ' The flags ask for an icon handle at the requested size; the shell resolves the icon
             ' from the file itself, so .exe and .ico files give their own embedded icon.
-            ret = SHGetFileInfo(Filename, 0, Info, System.Runtime.InteropServices.Marshal.SizeOf(Info), SHGFI_ICON Or SHGFI_SMALLICON) ' : But pass required flags to be used for Listviews
+            SHGetFileInfo(Filename, 0, Info, System.Runtime.InteropServices.Marshal.SizeOf(Info), SHGFI_ICON Or SHGFI_SMALLICON) ' : But pass required flags to be used for Listviews
         ElseIf iSize = IconSize.Large Then
-            ret = SHGetFileInfo(Filename, 0, Info, System.Runtime.InteropServices.Marshal.SizeOf(Info), SHGFI_ICON Or SHGFI_LARGEICON) ' : But pass required flags to be used for Listviews
+            SHGetFileInfo(Filename, 0, Info, System.Runtime.InteropServices.Marshal.SizeOf(Info), SHGFI_ICON Or SHGFI_LARGEICON) ' : But pass required flags to be used for Listviews
         End If
 
         Dim myIcon As Icon

@@ -82,10 +82,9 @@ Namespace FileWorx
         End Sub
 
         Public Sub ProcessFile(ByVal path As String)
-            Dim strFile As String = path
             Try
-                Dim enc As Encoding = DetectEncoding(strFile)
-                Dim sr As StreamReader = New StreamReader(strFile, enc, True)
+                Dim enc As Encoding = DetectEncoding(path)
+                Dim sr As StreamReader = New StreamReader(path, enc, True)
                 Dim input As String = sr.ReadToEnd
                 sr.Close()
                 Dim search As Regex
@@ -102,7 +101,7 @@ Namespace FileWorx
                 ' keep their content. A matched file is overwritten whole.
                 If Regex.IsMatch(input, mstrSearch, options) Then
                     Dim result As String = Regex.Replace(input, mstrSearch, mstrReplace, options)
-                    Dim sw As StreamWriter = New StreamWriter(strFile, False, enc)
+                    Dim sw As StreamWriter = New StreamWriter(path, False, enc)
                     sw.Write(result)
                     sw.Close()
                 End If
@@ -111,7 +110,7 @@ Namespace FileWorx
                 ' caller's loop moves on to the next file.
                 MsgBox(e.ToString)
             End Try
-            RaiseEvent UpdateDisplay(strFile)
+            RaiseEvent UpdateDisplay(path)
         End Sub
 
         Private Shared Function DetectEncoding(ByVal fileName As String) As Encoding
