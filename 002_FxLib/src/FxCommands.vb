@@ -105,10 +105,9 @@ Public Module FxCommands
         loFonts = loInstalledFonts.Families
 
         ReDim aArray(loFonts.Length - 1)
-        ' SetValue writes each family name boxed as Object into the String array, one slot per
-        ' family index.
+        ' SetValue writes each family name into the String array, one slot per family index.
         For lnCount = 0 To loFonts.Length - 1
-            aArray.SetValue(CType(loFonts(lnCount).Name, Object), lnCount)
+            aArray.SetValue(loFonts(lnCount).Name, lnCount)
         Next
 
         ' A Visual Basic For loop leaves its counter one past the last value, so lnCount here
@@ -1336,7 +1335,7 @@ Public Module FxCommands
         If nMode = 1 Then 'it is from left to right
             lnPosition = 0
         Else
-            lnPosition = CType(cSearchIn.Length, Integer)
+            lnPosition = cSearchIn.Length
         End If
 
         ' An nOccurence below 1 skips the loop, so the result is 0.

@@ -995,7 +995,7 @@ RecsProcessed:
         If Filename = "" Then
             IsFile = False
         Else
-            IsFile = IIf(Dir(Filename) <> "", True, False)
+            IsFile = Dir(Filename) <> ""
         End If
 
     End Function

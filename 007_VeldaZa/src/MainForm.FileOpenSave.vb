@@ -189,7 +189,7 @@ Partial Public Class MainForm
         For Each MyFile As EditDocument In tabbedMDIManager.MdiChildren
             ' Saving goes through the shared ActiveDoc field rather than the loop variable, so
             ' ActiveDoc is overwritten on each pass.
-            ActiveDoc = CType(MyFile, EditDocument)
+            ActiveDoc = MyFile
             ActiveDoc.SaveFileAllFiles()
         Next
 

@@ -73,7 +73,7 @@ Public Class XMLEdit
             mds.ReadXml(filename)
             dg1.DataSource = mds
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString, "Exception was caught", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(ex.Message, "Exception was caught", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
         ' This runs even after a caught exception, so a failed read replaces ds with a copy of
         ' the empty mds. Copy gives ds its own tables, which lets mds be disposed below. The
@@ -111,7 +111,7 @@ Public Class XMLEdit
 
             End If
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString, "Exception was caught", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(ex.Message, "Exception was caught", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
         End Try
     End Sub
@@ -204,7 +204,7 @@ Public Class XMLEdit
 
                     End If
                 Catch ex As Exception
-                    MessageBox.Show(ex.Message.ToString, "Exception was caught", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    MessageBox.Show(ex.Message, "Exception was caught", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
                 End Try
             Else
