@@ -1488,12 +1488,11 @@ Public Module FxCommands
     ''' </summary>
     Public Sub StringToFile(ByVal cExpression As String, ByVal cFileName As String)
 
-        Const EXCLUSIVE_OPEN As Boolean = True
         Dim fs As FileStream
         Dim w As StreamWriter
 
 
-        If File.Exists(cFileName) = EXCLUSIVE_OPEN Then
+        If File.Exists(cFileName) Then
             File.Delete(cFileName)
         End If
 

@@ -155,7 +155,7 @@ Public Class DownHTML
                             End If
                         Next i
                     Else
-                        MsgBox("Proxy server not detected!", 48, "Not found!")
+                        MsgBox("Proxy server not detected!", MsgBoxStyle.Exclamation, "Not found!")
                         Exit Sub
                     End If
 
@@ -166,7 +166,7 @@ Public Class DownHTML
                     txtProxyAddress.Text = temp(0)
                     txtProxyPort.Text = temp(1)
                 Else
-                    MsgBox("Proxy server not detected!", 48, "Not found!")
+                    MsgBox("Proxy server not detected!", MsgBoxStyle.Exclamation, "Not found!")
                 End If
             End If
         End If

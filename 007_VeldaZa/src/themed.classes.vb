@@ -64,7 +64,7 @@ Public Class FileIcons
         Public hIcon As IntPtr ' : icon
         Public iIcon As Integer ' : icoIndex
         Public dwAttributes As Integer ' : SFGAO_ flags
-        <MarshalAs(UnmanagedType.ByValTStr, SizeConst:=260)> _
+        <MarshalAs(UnmanagedType.ByValTStr, SizeConst:=MAX_PATH)> _
         Public szDisplayName As String
         <MarshalAs(UnmanagedType.ByValTStr, SizeConst:=80)> _
         Public szTypeName As String
