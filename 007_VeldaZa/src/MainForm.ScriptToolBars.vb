@@ -408,8 +408,8 @@ Partial Public Class MainForm
             ' As in the COM script handler, errors from here on are skipped. A failure to write
             ' the temporary file does not stop the start.
             On Error Resume Next
-            ' The last run's scripts are cleared before this one is written: cleared right after the
-            ' start, the script was gone before its host read it.
+            ' The last run's scripts are cleared before this one is written, not after the start, so
+            ' the host can still read the new script.
             ClearTemp()
             ActiveDoc = ActiveMdiChild
 
