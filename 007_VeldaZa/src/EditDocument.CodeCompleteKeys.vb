@@ -152,7 +152,7 @@ Partial Public Class EditDocument
                     WMLCodeCompleteLang()
                 Else
                     If Me.SyntaxBoxControl1.Caret.CurrentWord.Text Like "String" Then
-                        WMLCodeCompleteLang()
+                        WMLCodeCompleteString()
                     Else
                         If Me.SyntaxBoxControl1.Caret.CurrentWord.Text Like "URL" Then
                             WMLCodeCompleteURL()

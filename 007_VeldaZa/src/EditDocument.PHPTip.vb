@@ -59,10 +59,10 @@ Partial Public Class EditDocument
             ' Return (True) ends the chain at once. The parentheses are only grouping, so the
             ' caller receives a boxed Boolean True through the Object result.
             Return (True)
-        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*acos*" Then
+        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*acos*" AndAlso Not SyntaxBoxControl1.Selection.Text.ToString Like "*acosh*" Then
 
-            ' Reached for selections that contain acos in any case, for example "ACOS(0.5)". None
-            ' of the earlier tests catches that text, since it does not contain abs.
+            ' Reached for selections that contain acos but not acosh, in any case, for example
+            ' "ACOS(0.5)". None of the earlier tests catches that text, since it does not contain abs.
             SyntaxBoxControl1.InfoTipText = "<b>acos(float arg)</b>  Returns the arc cosine of arg in radians.<br>" + vbCrLf + "acos() is the complementary function of cos(), which means that a==cos(acos(a)) for every value of a that is within acos()' range."
 
 
@@ -84,7 +84,7 @@ Partial Public Class EditDocument
             SyntaxBoxControl1.InfoTipPosition = New TextPoint(Me.SyntaxBoxControl1.Caret.Position.X, Me.SyntaxBoxControl1.Caret.Position.Y)
 
             Return (True)
-        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*asin*" Then
+        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*asin*" AndAlso Not SyntaxBoxControl1.Selection.Text.ToString Like "*asinh*" Then
 
             ' Reached for a selection such as "asin(1)". The <br> and vbCrLf fall in the middle of
             ' a sentence, so the tip breaks its line right after "sin(),".

@@ -196,8 +196,18 @@ Public Class EditingTests
         Assert.Contains("System.Collections", Listed(ed))
         Member(form, "ButtonCSharp").PerformClick()
         Assert.Contains("foreach", Listed(ed))
+        Member(form, "ButtonXSD").PerformClick()
+        Assert.Contains("<xsd:all maxOccurs="""" minOccurs="""">", Listed(ed))
+        Member(form, "ButtonHTML").PerformClick()
+        Assert.Contains("<td rowspan="""" colspan="""">", Listed(ed))
+        ed.Text = "<xsd"
+        ed.Select(ed.TextLength, 0)
+        Raise(ed, "OnKeyDown", New KeyEventArgs(Keys.OemSemicolon Or Keys.Shift))
+        Assert.Contains(":all maxOccurs="""" minOccurs="""">", Listed(ed))
+        Raise(ed, "OnKeyDown", New KeyEventArgs(Keys.Oemcomma Or Keys.Shift))
+        Assert.Contains("<img src="""" alt=""""/>", Listed(ed))
 
-        For Each typed As String In {"Text System . .IO", "PHP mysql _ _connect", "JavaScript document . write", "WAP / WML WMLBrowser . getVar"}
+        For Each typed As String In {"Text System . .IO", "PHP mysql _ _connect", "JavaScript document . write", "WAP / WML WMLBrowser . getVar", "WAP / WML String . charAt"}
             Dim item() As String = typed.Split(" "c)
             ChooseSyntax(String.Join(" ", item.Take(item.Length - 3)), False)
             ed.AutoListVisible = False
@@ -224,6 +234,13 @@ Public Class EditingTests
         ed.Select(ed.Text.IndexOf("ReDim"), 5)
         Raise(ed, "OnMouseHover", EventArgs.Empty)
         Assert.Contains("ReDim [PRESERVE]", ed.InfoTipText)
+        ChooseSyntax("PHP", False)
+        For Each name As String In {"acosh", "asinh"}
+            ed.Text = name & "(1)"
+            ed.Select(0, name.Length)
+            Raise(ed, "OnMouseHover", EventArgs.Empty)
+            Assert.Contains("<b>" & name & "(float arg)", ed.InfoTipText)
+        Next
     End Sub
 
     <Fact>
