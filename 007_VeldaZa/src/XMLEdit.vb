@@ -67,17 +67,18 @@ Public Class XMLEdit
                 If dlgOpen.FileNames.Length > 0 Then
                     filename = dlgOpen.FileName
                 End If
+            Else
+                Exit Sub    ' a cancel keeps the data in the grid
             End If
-            ' Runs even when the dialog was cancelled, rereading the last file name. On the
-            ' first cancel it throws and the message box is shown.
             mds.ReadXml(filename)
             dg1.DataSource = mds
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Exception was caught", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub    ' a failed read keeps the data in the grid
         End Try
-        ' This runs even after a caught exception, so a failed read replaces ds with a copy of
-        ' the empty mds. Copy gives ds its own tables, which lets mds be disposed below. The
-        ' grid is rebound to ds so that grid edits land in the DataSet that save writes.
+        ' Reached only after a successful read. Copy gives ds its own tables, which lets mds be
+        ' disposed below. The grid is rebound to ds so that grid edits land in the DataSet that
+        ' save writes.
         ds = mds.Copy()
         dg1.DataSource = ds
         dg1.Refresh()
@@ -168,16 +169,17 @@ Public Class XMLEdit
         If e.Button Is ToolBarButtonReadXML Then
             Dim mds As New DataSet
             Try
-                ' Unlike the menu read, this path skips the FileNames check and swallows
-                ' exceptions without a message. A failed read therefore silently leaves ds as
-                ' an empty copy.
+                ' Unlike the menu read, this path skips the FileNames check.
                 If dlgOpen.ShowDialog() = DialogResult.OK Then
                     filename = dlgOpen.FileName
+                Else
+                    Exit Sub
                 End If
                 mds.ReadXml(filename)
                 dg1.DataSource = mds
             Catch ex As Exception
-
+                MessageBox.Show(ex.Message, "Exception was caught", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
             End Try
             ds = mds.Copy()
             dg1.DataSource = ds

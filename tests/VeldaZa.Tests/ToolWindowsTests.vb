@@ -48,6 +48,8 @@ Friend Class AnsweringWindow
         Dim dialog As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal AndAlso f.Visible AndAlso Not answered.ContainsKey(f))
         If dialog Is Nothing Then Return
         answered(dialog) = Now
+        ' Mono shows a file dialog's same window again at its next use, maybe before the next tick.
+        AddHandler dialog.VisibleChanged, Sub() If Not dialog.Visible Then answered.Remove(dialog)
         Dim text As FieldInfo = dialog.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
         If text IsNot Nothing Then Messages.Add(CStr(text.GetValue(dialog)))
         Dim reply As Object = If(answers.Count > 0, answers.Dequeue(), Nothing)
@@ -418,10 +420,16 @@ Public Class ToolWindowsTests
             Assert.Contains("<xs:element name=""title""", Member(editor, "txtSchema").Document.Text)
 
             data.Tables("book").Rows(0)("price") = "6"
+            ' A cancelled read and a read of a broken file keep the edited data.
+            File.WriteAllText(Path.Combine(ui.Dir, "broken.xml"), "<books><book>")
+            ui.Answer("Cancel", Path.Combine(ui.Dir, "broken.xml"), "OK")
+            ui.Menu(editor, "MenuItem4")
+            ui.Tool(editor, "ToolBarXML", "ToolBarButtonReadXML")
+            Assert.Same(data, Member(editor, "ds"))
+            Assert.Single(ui.Messages)
             ui.Answer(saved)
             ui.Menu(editor, "MenuItem6")
             Assert.Contains("<book><title>Emma</title><price>6</price></book>", RegularExpressions.Regex.Replace(File.ReadAllText(saved), "\s", ""))
-            Assert.Empty(ui.Messages)
         End Using
     End Sub
 
@@ -430,9 +438,9 @@ Public Class ToolWindowsTests
         Using ui As New AnsweringWindow
             ui.Menu(ui.Form, "MenuItem150")
             Dim editor As VeldaZa.XMLEdit = ui.Child(Of VeldaZa.XMLEdit)()
-            ui.Answer("Cancel", "OK")
+            ui.Answer("Cancel")
             ui.Menu(editor, "MenuItem4")
-            Assert.DoesNotContain("XML Editor", ui.Messages.Single())
+            Assert.Empty(ui.Messages)
             Assert.Equal(0, Member(editor, "ds").Tables.Count)
         End Using
     End Sub
@@ -522,6 +530,7 @@ Public Class ToolWindowsTests
             Member(page, "ColorDropDownControl1").SelectedIndex = 3
             Dim colour As String = Member(page, "ColorDropDownControl1").SelectedItem.Color.ToKnownColor().ToString()
             Member(page, "FontComboBox1").SelectedIndex = -1
+            Assert.Equal(1, CType(Member(page, "FontComboBox1"), ComboBox).Items.Cast(Of String)().Count(Function(name) name = "Verdana"))
             Dim applied As New List(Of String)
             Dim apply = Sub(text As String, command As Action)
                             box.Text = text
