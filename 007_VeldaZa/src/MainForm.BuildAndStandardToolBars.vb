@@ -127,9 +127,9 @@ Partial Public Class MainForm
         ' The source is the live editor text rather than the file on disk, so unsaved edits are
         ' what gets compiled.
         Dim myCompilerResults As System.CodeDom.Compiler.CompilerResults = myCodeCompiler.CompileAssemblyFromSource(myCompilerParameters, ActiveDoc.SyntaxBoxControl1.Document.Text)
-        ' The Errors collection also holds warnings, so a build with only warnings still takes
-        ' this branch and the exe is not started.
-        If myCompilerResults.Errors.Count > 0 Then
+        ' The Errors collection also holds warnings; HasErrors counts errors alone, so a build
+        ' with only warnings starts the exe.
+        If myCompilerResults.Errors.HasErrors Then
             EditControlOutput.Text = ("Errors encountered while building " & myCompilerResults.PathToAssembly & ": " & vbCrLf)
             Dim myCompilerError As System.CodeDom.Compiler.CompilerError
             For Each myCompilerError In myCompilerResults.Errors
@@ -159,7 +159,7 @@ Partial Public Class MainForm
         ' Asks the compiler to also write debug symbols for the exe.
         myCompilerParameters.IncludeDebugInformation = True
         Dim myCompilerResults As System.CodeDom.Compiler.CompilerResults = myCodeCompiler.CompileAssemblyFromSource(myCompilerParameters, ActiveDoc.SyntaxBoxControl1.Document.Text)
-        If myCompilerResults.Errors.Count > 0 Then
+        If myCompilerResults.Errors.HasErrors Then
             EditControlOutput.Text = ("Errors encountered while building " & myCompilerResults.PathToAssembly & ": " & vbCrLf)
             Dim myCompilerError As System.CodeDom.Compiler.CompilerError
             For Each myCompilerError In myCompilerResults.Errors

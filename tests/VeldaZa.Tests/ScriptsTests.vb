@@ -94,7 +94,8 @@ End Class
 
 Public Class ScriptsTests
 
-    Private Const ExeNote As String = "class Hello {{ static void Main() {{ System.IO.File.WriteAllText(""{0}"", ""C# ran""); }} }}"
+    ' The unused local gives a warning, which must not stop the run.
+    Private Const ExeNote As String = "class Hello {{ static void Main() {{ int unused; System.IO.File.WriteAllText(""{0}"", ""C# ran""); }} }}"
 
     <Fact>
     Public Sub CSharpDocument_IsBuiltToAnExeAndRun()
