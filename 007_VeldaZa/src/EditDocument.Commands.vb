@@ -420,10 +420,11 @@ Partial Public Class EditDocument
         RichTextBox1.Enabled = False
     End Sub
     ''' <summary>
-    ''' Runs DefaultParser on a newly created thread; each call starts another thread.
+    ''' Starts another thread on each call, which hands DefaultParser to the form's own thread,
+    ''' because DefaultParser changes the form's controls.
     ''' </summary>
     Public Sub NewParserThread()
-        Dim ParserThread As New Threading.Thread(AddressOf Me.DefaultParser)
+        Dim ParserThread As New Threading.Thread(Sub() Me.Invoke(New MethodInvoker(AddressOf Me.DefaultParser)))
         ParserThread.Start()
     End Sub
 

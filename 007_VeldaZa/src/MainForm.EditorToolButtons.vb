@@ -447,7 +447,7 @@ Partial Public Class MainForm
             ' Each pass colours the caret's current row, then moves the caret up one row.
             ActiveDoc.SyntaxBoxControl1.Caret.CurrentRow.BackColor = Color.White
             ActiveDoc.SyntaxBoxControl1.Caret.MoveUp(1, True)
-            If cp.Y = 0 Then Exit Do
+            If ActiveDoc.SyntaxBoxControl1.Caret.Position.Y = 0 Then Exit Do
         Loop
         ' After the loop, the caret jumps to the document's start so the first row is also set to
         ' White.

@@ -8,18 +8,18 @@ Partial Public Class MainForm
 
         ' From here on, any runtime error skips to the next statement instead of leaving the
         ' handler. In the exit branch this means that if one process was never started or has
-        ' already ended, the remaining Close, Kill and Dispose calls still run and ClearTemp is
+        ' already ended, the remaining Kill, Close and Dispose calls still run and ClearTemp is
         ' still reached.
         On Error Resume Next
         ' The stop button works on both host processes at once, whichever one was launched. Each
         ' call's failure is ignored, and the temporary folder is then emptied through ClearTemp.
         If e.Button Is ToolBarButtonExitVBScript Then
-            ProcessWScript.Close()
             ProcessWScript.Kill()
+            ProcessWScript.Close()
             ProcessWScript.CloseMainWindow()
             ProcessWScript.Dispose()
-            ProcessCScript.Close()
             ProcessCScript.Kill()
+            ProcessCScript.Close()
             ProcessCScript.CloseMainWindow()
             ProcessCScript.Dispose()
             ClearTemp()
