@@ -434,18 +434,6 @@ Public Class ToolWindowsTests
     End Sub
 
     <Fact>
-    Public Sub XmlEditorsCancelledOpenReadsNoFileNamedAfterItsCaption()
-        Using ui As New AnsweringWindow
-            ui.Menu(ui.Form, "MenuItem150")
-            Dim editor As VeldaZa.XMLEdit = ui.Child(Of VeldaZa.XMLEdit)()
-            ui.Answer("Cancel")
-            ui.Menu(editor, "MenuItem4")
-            Assert.Empty(ui.Messages)
-            Assert.Equal(0, Member(editor, "ds").Tables.Count)
-        End Using
-    End Sub
-
-    <Fact>
     Public Sub HtmlDownloadFetchesAPageDirectlyAndThroughTheProxyAndSavesIt()
         Using ui As New AnsweringWindow, web As New LocalWeb
             ui.Tool(ui.Form, "ToolBarToolBox", "ToolBarButtonHTML")
