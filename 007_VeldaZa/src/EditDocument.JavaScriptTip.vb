@@ -329,10 +329,11 @@ Partial Public Class EditDocument
             SyntaxBoxControl1.InfoTipCount = 1
             SyntaxBoxControl1.InfoTipImage = ImageListAuto.Images(16)
             SyntaxBoxControl1.InfoTipPosition = New Compona.SourceCode.TextPoint(SyntaxBoxControl1.Caret.Position.X, SyntaxBoxControl1.Caret.Position.Y)
-        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*Math*" AndAlso Not (SyntaxBoxControl1.Selection.Text.ToString Like "*max*" OrElse SyntaxBoxControl1.Selection.Text.ToString Like "*min*") Then
+        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*Math*" AndAlso Not (SyntaxBoxControl1.Selection.Text.ToString Like "*max*" OrElse SyntaxBoxControl1.Selection.Text.ToString Like "*min*" OrElse SyntaxBoxControl1.Selection.Text.ToString Like "*pow*" OrElse SyntaxBoxControl1.Selection.Text.ToString Like "*random*" OrElse SyntaxBoxControl1.Selection.Text.ToString Like "*round*" OrElse SyntaxBoxControl1.Selection.Text.ToString Like "*sin*" OrElse SyntaxBoxControl1.Selection.Text.ToString Like "*sqrt*" OrElse SyntaxBoxControl1.Selection.Text.ToString Like "*tan*") Then
             ' The general Math tip appears only when the selection contains "Math", none of the
-            ' names tested above, and neither max nor min. For example, "Math.PI" reaches here
-            ' because it contains none of those names.
+            ' names tested above, and none of the Math methods tested below (max, min, pow, random,
+            ' round, sin, sqrt, tan). For example, "Math.PI" reaches here because it contains none
+            ' of those names.
             SyntaxBoxControl1.InfoTipText = "<b>Math[.{property | method}]</b>  built-in object that provides basic mathematics functionality and constants"
             SyntaxBoxControl1.InfoTipVisible = True
             SyntaxBoxControl1.InfoTipCount = 1

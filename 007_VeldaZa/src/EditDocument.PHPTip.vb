@@ -157,10 +157,10 @@ Partial Public Class EditDocument
             SyntaxBoxControl1.InfoTipPosition = New TextPoint(Me.SyntaxBoxControl1.Caret.Position.X, Me.SyntaxBoxControl1.Caret.Position.Y)
 
             Return (True)
-        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*cos*" Then
+        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*cos*" AndAlso Not SyntaxBoxControl1.Selection.Text.ToString Like "*cosh*" Then
 
-            ' Selections that contain cos but none of the patterns above it end here, for example
-            ' "cos($t)". A call such as "acos($t)" never gets this far, because the acos test
+            ' Selections that contain cos but not cosh, and none of the patterns above it, end here,
+            ' for example "cos($t)". A call such as "acos($t)" never gets this far, because the acos test
             ' above has already matched it.
             SyntaxBoxControl1.InfoTipText = "<b>cos(float arg)</b>  cos() returns the cosine of the arg parameter. The arg parameter is in radians."
 
@@ -232,7 +232,7 @@ Partial Public Class EditDocument
             SyntaxBoxControl1.InfoTipPosition = New TextPoint(Me.SyntaxBoxControl1.Caret.Position.X, Me.SyntaxBoxControl1.Caret.Position.Y)
 
             Return (True)
-        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*exp*" Then
+        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*exp*" AndAlso Not SyntaxBoxControl1.Selection.Text.ToString Like "*expm1*" Then
 
             ' Reached for selections such as "exp(1)". The <br> and vbCrLf put the sentence about
             ' the return value on its own tip line.
@@ -281,7 +281,7 @@ Partial Public Class EditDocument
             SyntaxBoxControl1.InfoTipPosition = New TextPoint(Me.SyntaxBoxControl1.Caret.Position.X, Me.SyntaxBoxControl1.Caret.Position.Y)
 
             Return (True)
-        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*getrandmax*" Then
+        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*getrandmax*" AndAlso Not SyntaxBoxControl1.Selection.Text.ToString Like "*mt_getrandmax*" Then
 
             ' The signature shows (void) for a function that takes no arguments, and the whole
             ' text fits on one tip line.
@@ -405,7 +405,7 @@ Partial Public Class EditDocument
             SyntaxBoxControl1.InfoTipPosition = New TextPoint(Me.SyntaxBoxControl1.Caret.Position.X, Me.SyntaxBoxControl1.Caret.Position.Y)
 
             Return (True)
-        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*max*" Then
+        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*max*" AndAlso Not SyntaxBoxControl1.Selection.Text.ToString Like "*mt_getrandmax*" Then
 
             ' This is a five-line text. The last piece has no trailing <br>, so the tip ends on
             ' text. A selection such as "max(1, 2, 3)" reaches it.
@@ -511,12 +511,13 @@ Partial Public Class EditDocument
             SyntaxBoxControl1.InfoTipPosition = New TextPoint(Me.SyntaxBoxControl1.Caret.Position.X, Me.SyntaxBoxControl1.Caret.Position.Y)
 
             Return (True)
-        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*rand*" Then
+        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*rand*" AndAlso Not SyntaxBoxControl1.Selection.Text.ToString Like "*srand*" AndAlso Not SyntaxBoxControl1.Selection.Text.ToString Like "*array_rand*" Then
 
             ' This branch sets text, visibility, count and image but neither a position nor a
             ' Return. The tip therefore shows at whatever InfoTipPosition already holds, and
             ' control runs past End If, so the function returns Nothing, as it does when no
-            ' pattern matches. A selection such as "rand(1, 10)" arrives here.
+            ' pattern matches. A selection such as "rand(1, 10)" arrives here; srand and array_rand
+            ' go on to their own tests below.
             SyntaxBoxControl1.InfoTipText = "<b>rand([int min, int max])</b>  Generate a random value<br>" + vbCrLf + "If called without the optional min, max arguments rand() returns a pseudo-random value between 0 and RAND_MAX."
 
             SyntaxBoxControl1.InfoTipVisible = True
@@ -534,10 +535,10 @@ Partial Public Class EditDocument
             SyntaxBoxControl1.InfoTipImage = Me.ImageListAuto.Images(8)
 
 
-        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*sin*" Then
+        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*sin*" AndAlso Not SyntaxBoxControl1.Selection.Text.ToString Like "*sinh*" Then
 
-            ' Reached for a selection such as "sin($a)". The asin test above takes asin selections
-            ' first, since asin contains sin.
+            ' Reached for a selection such as "sin($a)", but not "sinh($a)". The asin test above takes
+            ' asin selections first, since asin contains sin.
             SyntaxBoxControl1.InfoTipText = "<b>sin(float arg)</b>  Returns an approximation of pi.<br>" + vbCrLf + "Returns the sine of the arg parameter. The arg parameter is in radians."
 
             SyntaxBoxControl1.InfoTipVisible = True
@@ -581,7 +582,7 @@ Partial Public Class EditDocument
             SyntaxBoxControl1.InfoTipPosition = New TextPoint(Me.SyntaxBoxControl1.Caret.Position.X, Me.SyntaxBoxControl1.Caret.Position.Y)
 
             Return (True)
-        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*tan*" Then
+        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*tan*" AndAlso Not SyntaxBoxControl1.Selection.Text.ToString Like "*tanh*" Then
 
             ' This is a two-line text. It is reached by "tan($x)" and by any other selection
             ' containing tan that no earlier test caught.

@@ -206,6 +206,10 @@ Public Class EditingTests
         Assert.Contains(":all maxOccurs="""" minOccurs="""">", Listed(ed))
         Raise(ed, "OnKeyDown", New KeyEventArgs(Keys.Oemcomma Or Keys.Shift))
         Assert.Contains("<img src="""" alt=""""/>", Listed(ed))
+        For Each entry As String In {"<base> <base href=""""/>", "<bdo> <bdo dir=""""></bdo>", "<img> <img src="""" alt=""""/>"}
+            Dim item() As String = entry.Split({" "c}, 2)
+            Assert.Equal(item(1), Member(CType(Member(ed, "autoList"), ListBox).Items.Cast(Of Object)().Single(Function(i) Member(i, "Text") = item(0)), "InsertText"))
+        Next
 
         For Each typed As String In {"Text System . .IO", "PHP mysql _ _connect", "JavaScript document . write", "WAP / WML WMLBrowser . getVar", "WAP / WML String . charAt"}
             Dim item() As String = typed.Split(" "c)
@@ -235,11 +239,18 @@ Public Class EditingTests
         Raise(ed, "OnMouseHover", EventArgs.Empty)
         Assert.Contains("ReDim [PRESERVE]", ed.InfoTipText)
         ChooseSyntax("PHP", False)
-        For Each name As String In {"acosh", "asinh"}
+        For Each name As String In {"acosh", "asinh", "cosh", "sinh", "tanh", "expm1", "mt_getrandmax", "srand", "array_rand"}
             ed.Text = name & "(1)"
             ed.Select(0, name.Length)
             Raise(ed, "OnMouseHover", EventArgs.Empty)
-            Assert.Contains("<b>" & name & "(float arg)", ed.InfoTipText)
+            Assert.Contains("<b>" & name & "(", ed.InfoTipText)
+        Next
+        ChooseSyntax("JavaScript", False)
+        For Each name As String In {"Math.max", "Math.min", "Math.pow", "Math.random", "Math.round", "Math.sin", "Math.sqrt", "Math.tan"}
+            ed.Text = name & "(1)"
+            ed.Select(0, name.Length)
+            Raise(ed, "OnMouseHover", EventArgs.Empty)
+            Assert.Contains(name & "(", ed.InfoTipText)
         Next
     End Sub
 
