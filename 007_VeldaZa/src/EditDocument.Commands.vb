@@ -32,7 +32,7 @@ Partial Public Class EditDocument
 	Dim strfileName As String
 	''' <summary>
 	''' Wildcard extension such as "*.php", chosen by ExtParser from the active syntax file; SFDlg
-	''' passes it to the dialog's DefaultExt.
+	''' passes it, without "*.", to the dialog's DefaultExt.
 	''' </summary>
 	Dim SaveExt As String
 	''' <summary>
@@ -119,7 +119,8 @@ Partial Public Class EditDocument
         Dim str As String
         ' The current filename goes into the dialog title before the user picks a new one.
         str = filename
-        SFD.DefaultExt = SaveExt
+        ' DefaultExt takes the bare extension: "*.php" gives "php", and "*.*" gives none.
+        SFD.DefaultExt = SaveExt.Trim("*"c, "."c)
         SFD.InitialDirectory = CurDir
         SFD.Filter = "All Files (*.*)|*.*|Active Server Pages (*.asp,*.asa)|*.asp,*.asa|TorvaTo (*.csx,*.jsx,*.vbx,*.vjx)|*.csx,*.jsx,*.vbx,*.vjx|ActionScript Files (*.as)|*as|ASP.Net (*.aspx,*.asax,*.ascx,*.asmx)|*.aspx,*.asax,*.ascx,*.asmx|AWK (*.awk)|*.awk|Batch (*.bat,*.cmd,*.sys)|*.bat,*.cmd,*.sys|C/C++ Files (*.c,*.cc,*.cpp,*.cxx)|*.c,*.cc,*.cpp,*.cxx |C# Files (*.cs)|*.cs|Cobol Files (*.cbl)|*.cbl|ColdFusion (*.cfm,*.cfml)|*.cfm,*.cfml|CSS Files (*.css)|*.css|DataFlex (*.src)|*.src|Delphi Files (*.pas)|*.pas|Fortran 90 (*.f90)|.f90|FoxPro Files(*.prg)|.*prg|Header Files (*.h,*.hpp,*.inl,*.hxx,*.hcd,*.rh)|*.h,*.hpp,*.inl,*.hxx,*.hcd,*.rh|HTML (*.htm,*.html,*.hta,*.htt,*.dhtml,*.shtm,*.shtml)|*.htm,*.html,*.hta,*.htt,*.dhtml,*.shtm,*.shtml|InstallScript (*.rul)|*.rul|J# Sharp (*.js)|*.js|Java Files (*.java,*.jav)|*.java,*.jav|JavaScript Files (*.js,*.jscript)|*.js,*.jscript|Java Server Pages (*.jsp)|*.jsp|KiXtart (*.kix,*.src)|*.kix,*.src|LotusScript (*.ls,*.lss)|*.ls,*.lss|MSIL (*.il)|*.il|NScript (*.ncs,*.nvb,*.njs,*.nrf)|*.ncs,*.nvb,*.njs,*.nrf|Perl (*.pl,*.perl,*.pls,*.plx,*.pm,*.cgi)|*.pl,*.perl,*.pls,*.plx,*.pm,*.cgi|PHP (*.php,*.php3,*.php4)|*.php,*.php3,*.php4|PovRay Files(*.pov)|*.pov|Python (*.py)|*.py|Rebol (*.r)|*.r|Resource Scripts (*.rc,*.dlg)|*.rc,*.dlg|Rexx (*.rexx,*.rex)|*.rexx,*.rex|Rich Text Format (*.rtf)|*.rtf|Ruby Files (*.rb,*.rbw)|*.rb,*.rbw|SmallTalk (*.sma)|*.sma|SQL Files (*.sql)|*.sql|System Policies (*.adm)|*.adm|Tcl Files (*.tcl)|*.tcl|Turbo Pascal (*.pas)|*.pas|Text Files(*.txt,*.doc)|*.txt,*.doc|VBScript Files (*.vbs)|*.vbs|VB.Net Files (*.vb)|*.vb|VB6 Files (*.bas,*.cls,*.frm)|*.bas,*.cls,*.frm|VRML97 Files (*.wrl)|*.wrl|WinBatch Files (*.wil,*.wbt,*.mnu)|*.wil,*.wbt,*.mnu|XML Files (*.xml,*.xsl,*.xslt,*.xsd,*.res,*.syn,*.csproj,*.config,*.web,*.disco)|*.xml,*.xsl,*.xslt,*.xsd,*.res,*.syn,*.csproj,*.config,*.web,*.disco"
         ' FilterIndex is 1-based, so 1 selects the first entry, All Files.
@@ -246,8 +247,8 @@ Partial Public Class EditDocument
     ''' <summary>
     ''' Prompts only when the document reports unsaved changes, since Modified is compared with
     ''' True. Yes saves through SaveFile, which for an untitled document first shows SFDlg; No
-    ''' disposes the form. e.Cancel is not set in either branch, so the close continues after the
-    ''' prompt.
+    ''' disposes the form. The close continues after the prompt, unless SFDlg was cancelled and
+    ''' the document is still untitled.
     ''' </summary>
     Private Sub EditDocument_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
 
@@ -255,6 +256,7 @@ Partial Public Class EditDocument
 
             If MessageBox.Show("Would you like to save " & filename & "?", "Save before exiting?", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) = DialogResult.Yes Then
                 SaveFile()
+                If strfileName Like "Untitled *" Then e.Cancel = True
             Else
                 Me.Dispose()
             End If

@@ -599,9 +599,9 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub Shape3DButtonHangulFull_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Shape3DButtonHangulFull.Click
-        ' This handler has no On Error Resume Next, so when no EditDocument is active the
-        ' exception from these lines reaches the Click event instead of being skipped.
+        On Error Resume Next
         ActiveDoc = ActiveMdiChild
+        ' Asks for full-width Hangul input.
         ActiveDoc.SyntaxBoxControl1.ImeMode = System.Windows.Forms.ImeMode.HangulFull
     End Sub
 

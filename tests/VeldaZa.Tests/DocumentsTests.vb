@@ -212,6 +212,9 @@ Public Class DocumentsTests
         Assert.Equal("? 1MsgBox ", File.ReadAllText(vbs))
         Assert.Equal("three", File.ReadAllText(txt))
         Assert.Equal("? 1", File.ReadAllText(kix))
+        ' A name typed with no extension takes the extension of the document's syntax.
+        Answering(Sub() Member(form.ActiveMdiChild, "MenuItem6").PerformClick(), Path.Combine(dir, "four"))
+        Assert.Equal("three", File.ReadAllText(Path.Combine(dir, "four.txt")))
     End Sub
 
     <Fact>
@@ -236,6 +239,15 @@ Public Class DocumentsTests
         Assert.Empty(form.MdiChildren)
         Assert.Equal("old", File.ReadAllText(Path.Combine(dir, "all1.txt")))
         Assert.Equal("new old", File.ReadAllText(Path.Combine(dir, "all2.txt")))
+        ' With no document open, the IME buttons do nothing.
+        Raise(Member(form, "Shape3DButtonHangulFull"), "OnClick", EventArgs.Empty)
+
+        ' A changed untitled document stays open when its save is cancelled.
+        Member(form, "MenuItem90").PerformClick()
+        Editor().SelectedText = "draft"
+        Dim draft As Form = form.ActiveMdiChild
+        Assert.Equal(2, Answering(Sub() Member(draft, "MenuItem30").PerformClick(), "Yes", "Cancel").Count)
+        Assert.False(draft.IsDisposed)
     End Sub
 
     <Fact>
