@@ -324,10 +324,9 @@ Partial Public Class MainForm
 
         ElseIf e.Button Is ToolBarButtonStop Then
 
-            ' The Stop button calls Quit on the web browser control of the active browser
-            ' form.
+            ' The Stop button stops the page that the active browser form is loading.
             If ActiveMdiChild Is ActiveBrowse Then
-                ActiveBrowse.AxWebBrowser.Quit()
+                ActiveBrowse.AxWebBrowser.Stop()
             End If
 
         ElseIf e.Button Is ToolBarButtonIE Then

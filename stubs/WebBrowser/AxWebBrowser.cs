@@ -41,7 +41,7 @@ namespace AxSHDocVw
         public void GoHome() { if (history.Count > 0) Navigate2(history[0]); }
 
         // Stops a page that is still loading.
-        public void Quit() { loader?.CancelAsync(); }
+        public void Stop() { loader?.CancelAsync(); }
 
         // Loads the current page again.
         public new void Refresh()
