@@ -162,9 +162,9 @@ Public Class DownHTML
                     ' Extract the address and port number
                     temp = Split(Proxy, ":")
                     ' Continuing the example, "host:8080" splits into "host" for the address
-                    ' box and "8080" for the port box.
+                    ' box and "8080" for the port box. A bare "host" leaves the port box as it is.
                     txtProxyAddress.Text = temp(0)
-                    txtProxyPort.Text = temp(1)
+                    If UBound(temp) > 0 Then txtProxyPort.Text = temp(1)
                 Else
                     MsgBox("Proxy server not detected!", MsgBoxStyle.Exclamation, "Not found!")
                 End If
@@ -186,13 +186,21 @@ Public Class DownHTML
         If SFD.ShowDialog = DialogResult.OK Then
             strfileName = SFD.FileName
             ' False means an existing file is replaced rather than appended to. The overwrite
-            ' prompt set above has already asked the user.
-            Dim strWrite As StreamWriter = New StreamWriter(strfileName, False)
-            ' Writes the document as the editor currently holds it, including any edits made
-            ' after the download.
-            strWrite.Write(SyntaxDocument1.Text)
-            strWrite.Close()
-            strWrite = Nothing
+            ' prompt set above has already asked the user. A file that cannot be written is
+            ' reported, and the file is closed whether or not the write succeeds.
+            Try
+                Dim strWrite As StreamWriter = New StreamWriter(strfileName, False)
+                Try
+                    ' Writes the document as the editor currently holds it, including any edits made
+                    ' after the download.
+                    strWrite.Write(SyntaxDocument1.Text)
+                Finally
+                    strWrite.Close()
+                End Try
+                strWrite = Nothing
+            Catch ex As Exception
+                MsgBox("Could not save " & strfileName & "!" & vbCrLf & ex.Message, MsgBoxStyle.Exclamation, "Not saved!")
+            End Try
             txtHTML.Focus()
         End If
 

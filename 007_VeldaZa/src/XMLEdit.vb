@@ -191,27 +191,22 @@ Public Class XMLEdit
             ds.WriteXmlSchema(s)
             txtSchema.Document.Text = s.ToString
         ElseIf e.Button Is ToolBarButtonSaveXML Then
-            ' The dialog opens only when the schema document has been
-            ' modified since it was set up. Otherwise the click does nothing, and the saved
-            ' data still comes from ds, not from the editor.
-            If txtSchema.Document.Modified = True Then
-                Try
+            ' As the menu's Save XML, the dialog opens on every click, and the saved data comes
+            ' from ds, not from the schema editor.
+            Try
 
-                    If dlgSave.ShowDialog() = DialogResult.OK Then
-                        filename = dlgSave.FileName
+                If dlgSave.ShowDialog() = DialogResult.OK Then
+                    filename = dlgSave.FileName
 
 
-                        ds.AcceptChanges()
-                        ds.WriteXml(filename)
+                    ds.AcceptChanges()
+                    ds.WriteXml(filename)
 
-                    End If
-                Catch ex As Exception
-                    MessageBox.Show(ex.Message, "Exception was caught", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                End If
+            Catch ex As Exception
+                MessageBox.Show(ex.Message, "Exception was caught", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
-                End Try
-            Else
-
-            End If
+            End Try
         ElseIf e.Button Is ToolBarButtonXMLExit Then
             MeExit()
         End If

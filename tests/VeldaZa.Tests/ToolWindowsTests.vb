@@ -430,6 +430,10 @@ Public Class ToolWindowsTests
             ui.Answer(saved)
             ui.Menu(editor, "MenuItem6")
             Assert.Contains("<book><title>Emma</title><price>6</price></book>", RegularExpressions.Regex.Replace(File.ReadAllText(saved), "\s", ""))
+            ' The toolbar's Save XML File saves the same data, with the schema editor unedited.
+            ui.Answer(Path.Combine(ui.Dir, "saved2.xml"))
+            ui.Tool(editor, "ToolBarXML", "ToolBarButtonSaveXML")
+            Assert.Equal(File.ReadAllText(saved), File.ReadAllText(Path.Combine(ui.Dir, "saved2.xml")))
         End Using
     End Sub
 
@@ -458,6 +462,11 @@ Public Class ToolWindowsTests
             ui.Press(down, "btnGo")
             Assert.Contains("<p>Page http://www.product-site.example/login</p><p>C++ is a+b=c</p><p>CORP\ann:secret</p>", Member(down, "SyntaxDocument1").Text)
             Assert.Empty(ui.Messages)
+
+            ' A file that cannot be written (a full disk) is reported.
+            ui.Answer("/dev/full", "OK", "OK")
+            ui.Press(down, "ButtonSaveHTML")
+            Assert.StartsWith("Could not save /dev/full!", ui.Messages.Last())
         End Using
     End Sub
 
@@ -474,6 +483,13 @@ Public Class ToolWindowsTests
                 ui.Answer("OK")
                 useProxy.Checked = True
                 Assert.Equal("Proxy server not detected!", ui.Messages.Single())
+
+                ' A proxy given with no port fills the address alone.
+                useProxy.Checked = False
+                Microsoft.Win32.Registry.CurrentUser.CreateSubKey(settings).SetValue("ProxyServer", "proxy.example")
+                useProxy.Checked = True
+                Assert.Equal("proxy.example", Member(down, "txtProxyAddress").Text)
+                Member(down, "txtProxyAddress").Text = ""
 
                 useProxy.Checked = False
                 Microsoft.Win32.Registry.CurrentUser.CreateSubKey(settings).SetValue("ProxyServer", "ftp=files.example:21;http=127.0.0.1:" & web.Port)
