@@ -212,9 +212,9 @@ Public Module FxCommands
         Dim aValuesToConvert As Integer() = New Integer() {tnExpression}
         Dim oBitArray As BitArray = New BitArray(aValuesToConvert)
 
-        ' Inverts whatever is at tnPosition, so calling this twice with the same position
-        ' gives back the original value; 5 with position 0 gives 4.
-        oBitArray.Set(tnPosition, Not oBitArray.Get(tnPosition))
+        ' Sets the bit at tnPosition to tlSetFlag: 5 with position 0 and False gives 4, and
+        ' with True stays 5.
+        oBitArray.Set(tnPosition, tlSetFlag)
         oDestArray = Array.CreateInstance(GetType(Integer), 1)
 
         oBitArray.CopyTo(oDestArray, 0)
@@ -1510,7 +1510,8 @@ Public Module FxCommands
     End Sub
 
     ''' <summary>
-    ''' Appends cExpression to the end of the file, creating the file when it does not exist.
+    ''' Appends cExpression to the end of the file when lAdditive is True, and otherwise replaces
+    ''' the file's content; the file is created when it does not exist.
     ''' </summary>
     Public Sub StringToFile(ByVal cExpression As String, ByVal cFileName As String, ByVal lAdditive As Boolean)
 
@@ -1518,11 +1519,11 @@ Public Module FxCommands
         Dim w As StreamWriter
 
 
-        fs = New FileStream(cFileName, FileMode.OpenOrCreate, FileAccess.ReadWrite)
+        fs = New FileStream(cFileName, If(lAdditive, FileMode.OpenOrCreate, FileMode.Create), FileAccess.ReadWrite)
         w = New StreamWriter(fs)
 
         ' Seeking to the end before writing keeps the existing content; OpenOrCreate alone
-        ' would start writing at offset 0.
+        ' would start writing at offset 0. Create has emptied the file, so the end is offset 0.
         w.BaseStream.Seek(0, SeekOrigin.End)
         w.Write(cExpression)
 

@@ -32,6 +32,8 @@ Public Class FxCommandsTests
         Assert.True(BitTest(5, 2))
         Assert.False(BitTest(5, 1))
         Assert.Equal(7, BitSet(5, 1))
+        Assert.Equal(5, BitSet(5, 0, True))
+        Assert.Equal(4, BitSet(5, 0, False))
     End Sub
 
     <Fact>
@@ -91,6 +93,8 @@ Public Class FxCommandsTests
         StringToFile(" two", name, True)
         Assert.Equal("one two", FileToString(name))
         Assert.Equal(2, GetWordCount(FileToString(name)))
+        StringToFile("three", name, False)
+        Assert.Equal("three", FileToString(name))
         Assert.Equal("Hello World", ProperCase("hELLO wORLD"))
         Assert.Equal(4, InStrN("a", "banana", 2))
         Assert.Equal("two", GetLineFromString("one" & vbCrLf & "two" & vbCrLf & "three", 2))
