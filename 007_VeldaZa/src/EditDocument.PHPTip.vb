@@ -160,8 +160,8 @@ Partial Public Class EditDocument
         ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*cos*" AndAlso Not SyntaxBoxControl1.Selection.Text.ToString Like "*cosh*" Then
 
             ' Selections that contain cos but not cosh, and none of the patterns above it, end here,
-            ' for example "cos($t)". A call such as "acos($t)" never gets this far, because the acos test
-            ' above has already matched it.
+            ' for example "cos($t)". A call such as "acos($t)" never gets this far, because the
+            ' acos test above has already matched it.
             SyntaxBoxControl1.InfoTipText = "<b>cos(float arg)</b>  cos() returns the cosine of the arg parameter. The arg parameter is in radians."
 
 
