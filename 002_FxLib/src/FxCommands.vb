@@ -1364,6 +1364,8 @@ Public Module FxCommands
                     lnPosition += 1
                 Else
                     lnPosition -= 1
+                    ' A match at index 0 leaves nothing further back to search.
+                    If lnPosition < 0 Then Exit For
                 End If
 
             End If
@@ -1414,8 +1416,8 @@ Public Module FxCommands
 
     ''' <summary>
     ''' Returns text from the original string that lies between the nBeginOccurence-th begin
-    ''' delimiter and the next end delimiter after it, or an empty string when no end delimiter
-    ''' follows.
+    ''' delimiter and the next end delimiter after it, or an empty string when the begin delimiter
+    ''' is absent or no end delimiter follows.
     ''' </summary>
     Public Function StringExtract(ByVal cSearchExpression As String, ByVal cBeginDelim As String, ByVal cEndDelim As String, ByVal nBeginOccurence As Integer, ByVal nFlags As Integer) As String
 
@@ -1433,10 +1435,10 @@ Public Module FxCommands
         End If
 
         ' InStrN gives a 1-based position; plus the delimiter's length less one, that is the
-        ' 0-based index just after the delimiter; the end search starts one character after that.
+        ' 0-based index just after the delimiter, where the end search starts.
         lnFirstDelim = InStrN(cBeginDelim, cSearchExpression, nBeginOccurence)
-        If lnFirstDelim > 0 Then lnFirstDelim += cBeginDelim.Length - 1
-        lnSecondDelim = cSearchExpression.IndexOf(cEndDelim, lnFirstDelim + 1)
+        If lnFirstDelim > 0 Then lnFirstDelim += cBeginDelim.Length - 1 Else Return lcRetVal
+        lnSecondDelim = cSearchExpression.IndexOf(cEndDelim, lnFirstDelim)
 
 
         If lnSecondDelim > lnFirstDelim Then

@@ -488,7 +488,7 @@ Partial Public Class EditDocument
             SyntaxBoxControl1.InfoTipPosition = New TextPoint(Me.SyntaxBoxControl1.Caret.Position.X, Me.SyntaxBoxControl1.Caret.Position.Y)
 
             Return (True)
-        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*pow*" Then
+        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*pow*" AndAlso Not SyntaxBoxControl1.Selection.Text.ToString Like "*bcpow*" Then
 
             ' Reached for a selection such as "pow($b, 3)". This is a two-line text whose second
             ' line covers the failure result.
@@ -558,7 +558,7 @@ Partial Public Class EditDocument
             SyntaxBoxControl1.InfoTipPosition = New TextPoint(Me.SyntaxBoxControl1.Caret.Position.X, Me.SyntaxBoxControl1.Caret.Position.Y)
 
             Return (True)
-        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*sqrt*" Then
+        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*sqrt*" AndAlso Not SyntaxBoxControl1.Selection.Text.ToString Like "*bcsqrt*" Then
 
             ' Reached for a selection such as "sqrt(16)". This is one of the shortest entries,
             ' holding the signature and one sentence.
@@ -969,11 +969,11 @@ Partial Public Class EditDocument
             SyntaxBoxControl1.InfoTipPosition = New TextPoint(Me.SyntaxBoxControl1.Caret.Position.X, Me.SyntaxBoxControl1.Caret.Position.Y)
 
             Return (True)
-        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*array*" Then
+        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*array*" AndAlso Not SyntaxBoxControl1.Selection.Text.ToString Like "*in_array*" AndAlso Not SyntaxBoxControl1.Selection.Text.ToString Like "*call_user_method_array*" Then
 
             ' This is the bare *array* test, placed after all the array_* entries. Any selection
             ' that contains array and matched none of them ends here, for example a literal
-            ' "array(1, 2, 3)".
+            ' "array(1, 2, 3)". in_array and call_user_method_array go on to their own tips.
             SyntaxBoxControl1.InfoTipText = "<b>array([mixed ...])</b>  Create an array.<br>" + vbCrLf + "Returns an array of the parameters. The parameters can be given an index with the => operator.<br>" + vbCrLf + "<b>Note:</b> array() is a language construct used to represent literal arrays, and not a regular function."
 
             SyntaxBoxControl1.InfoTipVisible = True
@@ -994,7 +994,7 @@ Partial Public Class EditDocument
             SyntaxBoxControl1.InfoTipPosition = New TextPoint(Me.SyntaxBoxControl1.Caret.Position.X, Me.SyntaxBoxControl1.Caret.Position.Y)
 
             Return (True)
-        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*asort*" Then
+        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*asort*" AndAlso Not SyntaxBoxControl1.Selection.Text.ToString Like "*uasort*" Then
 
             ' This is a two-line text whose second line matches the arsort entry's.
             SyntaxBoxControl1.InfoTipText = "<b>asort(array array [, int sort_flags])</b>  Sort an array and maintain index association.<br>" + vbCrLf + "This function sorts an array such that array indices maintain their correlation with the array elements they are associated with."
@@ -1017,7 +1017,7 @@ Partial Public Class EditDocument
             SyntaxBoxControl1.InfoTipPosition = New TextPoint(Me.SyntaxBoxControl1.Caret.Position.X, Me.SyntaxBoxControl1.Caret.Position.Y)
 
             Return (True)
-        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*count*" Then
+        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*count*" AndAlso Not SyntaxBoxControl1.Selection.Text.ToString Like "*ccvs_count*" Then
 
             ' This is a three-line text. The count(NULL) inside it is plain characters.
             SyntaxBoxControl1.InfoTipText = "<b>count(mixed var)</b>  Count elements in a variable.<br>" + vbCrLf + "Returns the number of elements in var, which is typically an array since anything else will have one element.<br>" + vbCrLf + "If var is not an array, 1 will be returned (exception: count(NULL) equals 0)."
@@ -1108,7 +1108,7 @@ Partial Public Class EditDocument
             SyntaxBoxControl1.InfoTipPosition = New TextPoint(Me.SyntaxBoxControl1.Caret.Position.X, Me.SyntaxBoxControl1.Caret.Position.Y)
 
             Return (True)
-        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*ksort*" Then
+        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*ksort*" AndAlso Not SyntaxBoxControl1.Selection.Text.ToString Like "*uksort*" Then
 
             ' This is a two-line text. It sits above the generic *sort* test, which ksort also
             ' contains.
@@ -1246,11 +1246,12 @@ Partial Public Class EditDocument
             SyntaxBoxControl1.InfoTipPosition = New TextPoint(Me.SyntaxBoxControl1.Caret.Position.X, Me.SyntaxBoxControl1.Caret.Position.Y)
 
             Return (True)
-        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*sort*" Then
+        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*sort*" AndAlso Not SyntaxBoxControl1.Selection.Text.ToString Like "*uasort*" AndAlso Not SyntaxBoxControl1.Selection.Text.ToString Like "*uksort*" AndAlso Not SyntaxBoxControl1.Selection.Text.ToString Like "*usort*" Then
 
             ' This is the generic *sort* test, placed below every more specific sort name above
             ' it: array_multisort, arsort, asort, krsort, ksort, natcasesort, natsort and rsort.
-            ' Each of those is therefore matched first.
+            ' Each of those is therefore matched first. uasort, uksort and usort, tested below,
+            ' are skipped here.
             SyntaxBoxControl1.InfoTipText = "<b>sort(array array [, int sort_flags])</b>  Sort an array.<br>" + vbCrLf + "This function sorts an array. Elements will be arranged from lowest to highest when this function has completed."
 
 
@@ -1387,7 +1388,7 @@ Partial Public Class EditDocument
             SyntaxBoxControl1.InfoTipPosition = New TextPoint(Me.SyntaxBoxControl1.Caret.Position.X, Me.SyntaxBoxControl1.Caret.Position.Y)
 
             Return (True)
-        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*bcpow*" Then
+        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*bcpow*" AndAlso Not SyntaxBoxControl1.Selection.Text.ToString Like "*bcpowmod*" Then
 
             ' This is a two-line text, with the optional scale covered on the second line.
             SyntaxBoxControl1.InfoTipText = "<b>bcpow(string x, int y [, int scale])</b>  Raise an arbitrary precision number to another.<br>" + vbCrLf + "Raise x to the power y. The optional scale can be used to set the number of digits after the decimal place in the result."
@@ -1821,10 +1822,11 @@ Partial Public Class EditDocument
             SyntaxBoxControl1.InfoTipCount = 1
             SyntaxBoxControl1.InfoTipImage = Me.ImageListAuto.Images(8)
 
-        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*COM*" Then
+        ElseIf SyntaxBoxControl1.Selection.Text.ToString Like "*COM*" AndAlso Not SyntaxBoxControl1.Selection.Text.ToString Like "*com_*" Then
 
             ' This is the generic *COM* test. Under Option Compare Text it matches com, Com or COM
-            ' anywhere in the selection, for example "$obj = new COM($name)".
+            ' anywhere in the selection, for example "$obj = new COM($name)". The com_ functions
+            ' below are skipped here.
             SyntaxBoxControl1.InfoTipText = "<i>string</i> <b>COM::COM(string module_name [, string server_name [, int codepage]])</b><br>" + vbCrLf + "The COM class provides a framework to integrate (D)COM components into your php scripts."
             SyntaxBoxControl1.InfoTipVisible = True
             SyntaxBoxControl1.InfoTipCount = 1

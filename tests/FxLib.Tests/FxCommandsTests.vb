@@ -97,6 +97,7 @@ Public Class FxCommandsTests
         Assert.Equal("three", FileToString(name))
         Assert.Equal("Hello World", ProperCase("hELLO wORLD"))
         Assert.Equal(4, InStrN("a", "banana", 2))
+        Assert.Equal(0, InStrRevN("b", "banana", 2))
         Assert.Equal("two", GetLineFromString("one" & vbCrLf & "two" & vbCrLf & "three", 2))
     End Sub
 
@@ -112,6 +113,8 @@ Public Class FxCommandsTests
         Assert.Equal("x", StringExtract("<a>x</a>", "<a>", "</a>"))
         Assert.Equal("X", StringExtract("<A>X</A>", "<a>", "</a>", 1, 1))
         Assert.Equal("value", StringExtract("key==value", "=="))
+        Assert.Equal("", StringExtract("x</a>", "<a>", "</a>"))
+        Assert.Equal("", StringExtract("<a></a><a>x</a>", "<a>", "</a>"))
     End Sub
 
     <Fact>

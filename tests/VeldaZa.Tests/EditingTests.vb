@@ -206,7 +206,8 @@ Public Class EditingTests
         Assert.Contains(":all maxOccurs="""" minOccurs="""">", Listed(ed))
         Raise(ed, "OnKeyDown", New KeyEventArgs(Keys.Oemcomma Or Keys.Shift))
         Assert.Contains("<img src="""" alt=""""/>", Listed(ed))
-        For Each entry As String In {"<base> <base href=""""/>", "<bdo> <bdo dir=""""></bdo>", "<img> <img src="""" alt=""""/>"}
+        For Each entry As String In {"<base> <base href=""""/>", "<bdo> <bdo dir=""""></bdo>", "<img> <img src="""" alt=""""/>", "<area> <area shape="""" alt=""""/>",
+                                     "<col> <col width=""""></col>", "<colgroup> <colgroup span="""" style=""color:#000000;""></colgroup>"}
             Dim item() As String = entry.Split({" "c}, 2)
             Assert.Equal(item(1), Member(CType(Member(ed, "autoList"), ListBox).Items.Cast(Of Object)().Single(Function(i) Member(i, "Text") = item(0)), "InsertText"))
         Next
@@ -239,7 +240,8 @@ Public Class EditingTests
         Raise(ed, "OnMouseHover", EventArgs.Empty)
         Assert.Contains("ReDim [PRESERVE]", ed.InfoTipText)
         ChooseSyntax("PHP", False)
-        For Each name As String In {"acosh", "asinh", "cosh", "sinh", "tanh", "expm1", "mt_getrandmax", "srand", "array_rand"}
+        For Each name As String In {"acosh", "asinh", "cosh", "sinh", "tanh", "expm1", "mt_getrandmax", "srand", "array_rand", "bcpow", "bcpowmod", "bcsqrt",
+                                    "uasort", "uksort", "usort", "in_array", "call_user_method_array", "ccvs_count", "com_get"}
             ed.Text = name & "(1)"
             ed.Select(0, name.Length)
             Raise(ed, "OnMouseHover", EventArgs.Empty)
